@@ -1,0 +1,6 @@
+Public Structure regenDb
+
+    Public success As Boolean
+    Public message As String
+
+End Structure

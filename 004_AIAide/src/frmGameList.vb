@@ -1,0 +1,152 @@
+Imports System.Resources
+Imports AICore_Data
+Imports AICore_General.aiGlobals
+Imports AICore_General.aiUtilities
+
+
+Public Class frmGameList
+    Private _gameId As Integer
+    'create the resource manager
+    Private ReadOnly _locRm As ResourceManager = _
+        New ResourceManager("AI_Aide.frmGameListStrings", GetType(frmMain).Assembly)
+    Private selectGame As String
+
+    Private Sub Localize()
+        Me.Text = _locRm.GetString("[TITLE]")
+        cmdLoad.Text = _locRm.GetString("[BTN_LOAD]")
+        cmdCancel.Text = _locRm.GetString("[BTN_CANCEL]")
+        ' These need variables for use throughout
+        selectGame = _locRm.GetString("[SELECT_GAME]")
+
+    End Sub
+
+    Private Sub frmGameList_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+
+        Dim mdbConn As New aiDBFunctions(sConnString)
+        Dim sSQL As String
+        Dim ds As DataSet
+        Dim i As Integer, sData As String
+
+        lstGameList.Items.Clear()
+
+        sSQL = "Select * from Games"
+        ds = mdbConn.ExecSQL(sSQL, sqlType.Query)
+        ' With no result table the list stays empty and nothing can be selected.
+        If ds.Tables.Count >= 1 Then
+            For i = 0 To ds.Tables(0).Rows.Count - 1
+                sData = ds.Tables(0).Rows(i).Item("GameName") & " - " & ds.Tables(0).Rows(i).Item("EmpireName") & "(" & ds.Tables(0).Rows(i).Item("CurrentDate") & ")"
+                lstGameList.Items.Add(sData)
+            Next
+        End If
+        ' Runs after the list is filled, so selectGame is set before Load can be clicked, and it
+        ' overwrites the designer captions.
+        Localize()
+
+    End Sub
+
+    Private Sub lstGameList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lstGameList.SelectedIndexChanged
+        ' The GameID is taken as list position plus one, so this holds only while the Games rows
+        ' come back in GameID order from 1 with no gaps. A cleared selection gives -1 + 1 = 0.
+        _gameId = lstGameList.SelectedIndex + 1
+    End Sub
+
+    Private Sub cmdLoad_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdLoad.Click
+
+        Dim mdbConn As New aiDBFunctions(sConnString)
+        Dim sSQL As String, ds As DataSet
+        Dim sMsg As String, raceId As Integer
+        Dim ds2 As DataSet
+        Dim iAtmos As Integer
+        Dim gameName As String
+
+        ' Zero means no game has been picked, or the selection was cleared.
+        If _gameId = 0 Then
+            MsgBox(selectGame)
+            Exit Sub
+        End If
+
+        'Load our game (start with game info
+
+        sSQL = "Select * from Games where GameID = " & _gameId
+        ds = mdbConn.ExecSQL(sSQL, sqlType.Query)
+
+        'Get our race id from the Games table
+        raceId = ds.Tables(0).Rows(0).Item("RaceID")
+
+        dtGameTime = ds.Tables(0).Rows(0).Item("CurrentDate")
+
+        gameName = ds.Tables(0).Rows(0).Item("GameName")
+
+        uRace.raceEmpire = ds.Tables(0).Rows(0).Item("EmpireName")
+
+        'Now load the race information for this game
+        sSQL = "Select * from Races where RaceID = " & raceId
+        ds = mdbConn.ExecSQL(sSQL, sqlType.Query)
+        ' Rows(0) throws if no race row comes back; dtGameTime and uRace.raceEmpire have already
+        ' been set from the Games row by then.
+        With ds.Tables(0).Rows(0)
+            uRace.aggressiveness = .Item("Aggressiveness")
+            uRace.arrogance = .Item("Arrogance")
+            ' A value matching no Case leaves uRace.govtMod as it was before this load.
+            Select Case .Item("GovtMod")
+                Case "Representative"
+                    uRace.govtMod = govtModifer.Representative
+                Case "Theocracy"
+                    uRace.govtMod = govtModifer.Theocracy
+                Case "Personal"
+                    uRace.govtMod = govtModifer.Personality
+                Case "Consciousness"
+                    uRace.govtMod = govtModifer.Consciousness
+            End Select
+            ' Kept so the atmosphere name can be looked up after this block.
+            iAtmos = .Item("Atmosphere")
+            ' As with govtMod, an unmatched value keeps the previous scope.
+            Select Case .Item("GovtScope")
+                Case "Individual"
+                    uRace.govtScope = govtScope.individual
+                Case "Tribal"
+                    uRace.govtScope = govtScope.Tribe
+                Case "State/Clan"
+                    uRace.govtScope = govtScope.State
+                Case "Nation"
+                    uRace.govtScope = govtScope.State
+            End Select
+            uRace.groundCombatMod = .Item("GroundCombatMod")
+            uRace.intelMod = .Item("IntelMod")
+            uRace.raceName = .Item("RaceName")
+            uRace.racePlural = .Item("RacePlural")
+            uRace.raceID = .Item("RaceID")
+            uRace.researchMod = .Item("ResearchMod")
+            uRace.spaceCombatMod = .Item("SpaceCombatMod")
+            uRace.taxRate = .Item("TaxRate")
+            uRace.willpower = .Item("Willpower")
+            uRace.xenophobia = .Item("Xenophobia")
+            uRace.namePattern = .Item("NamePattern")
+            uRace.RGB = .Item("RGB")
+            uRace.raceAdjective = .Item("RaceAdjective")
+        End With
+        ' Cant forget our atmoshere  
+        sSQL = "Select AtmoName from Atmosphere where AtmosphereID = " & iAtmos
+        ds2 = mdbConn.ExecSQL(sSQL, sqlType.Query)
+        uRace.atmosphere = ds2.Tables(0).Rows(0).Item("AtmoName")
+
+        ' The shared game id is set only after all three lookups have succeeded.
+        iGameID = _gameId
+
+        ' Tell the worldIve opened a game.
+        ' Hopefully by now all the sub
+        ' systems have been loaded...
+
+        MsgBox("Game " & gameName & " loaded.")
+
+        sMsg = "Game Created with name (" & gameName & "), current date (" & _
+               dtGameTime & "), race (" & uRace.raceName & ")"
+        WriteLog(sMsg, logFiles.General, logLevel.Info, gameName)
+
+        ' Advise the world my state has changed...
+        eGameState = gameState.Game
+        Me.Close()
+
+    End Sub
+
+End Class

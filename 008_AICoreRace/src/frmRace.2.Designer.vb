@@ -1,0 +1,51 @@
+Partial Class frmRace
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents tabTraitsDisads As System.Windows.Forms.TabPage
+    Friend WithEvents chkWarp2 As System.Windows.Forms.CheckBox
+    Friend WithEvents tipRace As System.Windows.Forms.ToolTip
+    Friend WithEvents chkECM2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStealth2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMorale2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStrong2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLongLife2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSpending As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLoyal2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCapital3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGravity3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGrade3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEspionage3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIndustrial3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTroop3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkResearch3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkWarp1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkECM1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStealth1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRace5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRace4 As System.Windows.Forms.CheckBox
+    Friend WithEvents tabTraitsAdvantage As System.Windows.Forms.TabPage
+    Friend WithEvents chkRace3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRace2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRace1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCapital2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGravity2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGrowth2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGrade2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLoyal1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMorale1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStrong1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLongLife1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCapitalist1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGravity1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGrowth1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGrade1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIndustrial2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEspionage2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTroop2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkResearch2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIndustrial1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEspionage1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTroop1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkResearch1 As System.Windows.Forms.CheckBox
+End Class
