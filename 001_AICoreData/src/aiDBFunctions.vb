@@ -177,7 +177,7 @@ Public Class aiDBFunctions
         Try
             ' The file path comes from sDBPath and dbName, not from _sConn, so both must name the
             ' same file.
-            SQLiteConnection.CreateFile(sDBPath & "\" & dbName)
+            SQLiteConnection.CreateFile(sDBPath & "/" & dbName)
         Catch ex As Exception
             transString = "Error Source: " & ex.Source & vbCrLf & "Error Message: " & ex.Message
             RaiseEvent DBError(transString, 1009, "Function:Regenerate Database", "Create db File")
@@ -190,8 +190,8 @@ Public Class aiDBFunctions
         Try
             Try
                 Dim file As StreamReader
-                If IO.File.Exists("SQL\SQL_Index.txt") = True Then
-                    file = My.Computer.FileSystem.OpenTextFileReader("SQL\SQL_Index.txt")
+                If IO.File.Exists("SQL/SQL_Index.txt") = True Then
+                    file = My.Computer.FileSystem.OpenTextFileReader("SQL/SQL_Index.txt")
                 Else
                     WriteLog("SQL_Index file is missing.", logFiles.DB, logLevel.errorOnly)
                     Return RegenerateDatabase()
@@ -219,8 +219,8 @@ Public Class aiDBFunctions
                     End If
                 Loop
                 file.Close()
-                If IO.File.Exists("SQL\SQL_Insert.txt") = True Then
-                    file = My.Computer.FileSystem.OpenTextFileReader("SQL\SQL_Insert.txt")
+                If IO.File.Exists("SQL/SQL_Insert.txt") = True Then
+                    file = My.Computer.FileSystem.OpenTextFileReader("SQL/SQL_Insert.txt")
                     ' The FillTables result is ignored; insert failures are only reported through
                     ' DBError and do not change success.
                     Me.FillTables(file)

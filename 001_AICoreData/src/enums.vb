@@ -2,6 +2,11 @@ Public Enum queryType
 
     AllRecords
     WhereClause
+    All = AllRecords
+    ID = WhereClause
+    SystemConfig = AllRecords
+    Filtered = WhereClause
+    qRecordCriteria = WhereClause
 
 End Enum
 
@@ -9,5 +14,7 @@ Public Enum sqlType
 
     NonQuery
     ExecuteReader
+    DataSet = ExecuteReader
+    Query = ExecuteReader
 
 End Enum

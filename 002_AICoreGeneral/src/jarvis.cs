@@ -83,16 +83,15 @@ namespace AICore_General
 			using (SpeechSynthesizer speechSynthesizer = new SpeechSynthesizer())
 			{
 				num = 0;
-				// Voices are keyed 0, 1, 2… in enumeration order; adding a key already in
-				// voiceList throws, so building a second instance fails unless the list is cleared
-				// first.
+				// Voices are keyed 0, 1, 2… in enumeration order; a second instance sets the same
+				// keys again.
 				using (IEnumerator<InstalledVoice> enumerator = speechSynthesizer.GetInstalledVoices(aiGlobals.currCultureInfo).GetEnumerator())
 				{
 					while (enumerator.MoveNext())
 					{
 						InstalledVoice current = enumerator.Current;
 						VoiceInfo info = current.VoiceInfo;
-						aiGlobals.voiceList.Add(num, info);
+						aiGlobals.voiceList[num] = info;
 						num = checked(num + 1);
 					}
 				}

@@ -92,7 +92,7 @@ Public Class frmDesignMode
 
         ' The relative path is resolved against the current working directory, not the
         ' executable's folder.
-        sr = My.Computer.FileSystem.OpenTextFileReader("SQL\SQL_Insert.txt")
+        sr = My.Computer.FileSystem.OpenTextFileReader("SQL/SQL_Insert.txt")
         _oAIData.FillTables(sr)
         sr.Close()
     End Sub

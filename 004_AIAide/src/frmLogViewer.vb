@@ -31,7 +31,7 @@ Public Class frmLogViewer
         For Each sFile As String In My.Computer.FileSystem.GetFiles(sLogPath)
             ' The last piece after splitting on "\" is the bare file name, e.g. "C:\Logs\run.log"
             ' gives "run.log".
-            Dim sLogFile() As String = Split(sFile, "\")
+            Dim sLogFile() As String = Split(sFile, "/")
             Dim sLogName As String = sLogFile(sLogFile.Length - 1)
             lstFiles.Items.Add(sLogName)
         Next
@@ -48,7 +48,7 @@ Public Class frmLogViewer
     End Sub
 
     Private Sub lstFiles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstFiles.SelectedIndexChanged
-        rtfLog.LoadFile(sLogPath & "\" & _
+        rtfLog.LoadFile(sLogPath & "/" & _
                         lstFiles.SelectedItem.ToString, _
                         RichTextBoxStreamType.PlainText)
         lblLogName.Text = lstFiles.SelectedItem.ToString
@@ -61,19 +61,19 @@ Public Class frmLogViewer
     End Sub
 
     Private Sub mnuView_Click(sender As Object, e As EventArgs) Handles mnuView.Click
-        rtfLog.LoadFile(sLogPath & "\" & _
+        rtfLog.LoadFile(sLogPath & "/" & _
                         lstFiles.SelectedItem.ToString, _
                         RichTextBoxStreamType.PlainText)
         lblLogName.Text = lstFiles.SelectedItem.ToString
     End Sub
 
     Private Sub mnuDelete_Click(sender As Object, e As EventArgs) Handles mnuDelete.Click
-        File.Delete(sLogPath & "\" & _
+        File.Delete(sLogPath & "/" & _
                     lstFiles.SelectedItem.ToString)
         ' The list is rebuilt from disk so the deleted file drops out.
         lstFiles.Items.Clear()
         For Each sFile As String In My.Computer.FileSystem.GetFiles(sLogPath)
-            Dim sLogFile() As String = Split(sFile, "\")
+            Dim sLogFile() As String = Split(sFile, "/")
             Dim sLogName As String = sLogFile(sLogFile.Length - 1)
             lstFiles.Items.Add(sLogName)
         Next
@@ -85,7 +85,7 @@ Public Class frmLogViewer
         ' sent.
         If fromAddress = "" Then Exit Sub
         Dim folderPath As String = sLogPath
-        Dim sZippedLogs As String = sZippedLogsPath & "\logs.zip"
+        Dim sZippedLogs As String = sZippedLogsPath & "/logs.zip"
         ' remove previous version.
         File.Delete(sZippedLogs)
         ZipFile.CreateFromDirectory(folderPath, sZippedLogs)

@@ -84,20 +84,20 @@ GetType(frmMain).Assembly)
     ''' </summary>
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Validate directory structure exists
-        sLogPath = My.Computer.FileSystem.CurrentDirectory & "\Logs"
+        sLogPath = My.Computer.FileSystem.CurrentDirectory & "/Logs"
         If System.IO.Directory.Exists(sLogPath) Then
             'Do nothing
         Else
             System.IO.Directory.CreateDirectory(sLogPath)
         End If
-        sDBPath = My.Computer.FileSystem.CurrentDirectory & "\Database"
+        sDBPath = My.Computer.FileSystem.CurrentDirectory & "/Database"
         If System.IO.Directory.Exists(sDBPath) Then
             'Do nothing
         Else
             System.IO.Directory.CreateDirectory(sDBPath)
         End If
 
-        sZippedLogsPath = My.Computer.FileSystem.CurrentDirectory & "\Zips"
+        sZippedLogsPath = My.Computer.FileSystem.CurrentDirectory & "/Zips"
         If System.IO.Directory.Exists(sZippedLogsPath) Then
             'Do nothing
         Else

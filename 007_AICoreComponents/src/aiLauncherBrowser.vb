@@ -55,7 +55,7 @@ Public Class aiLauncherBrowser
             Dim msg As String
             Dim ftpPath As String = "ftp://ftp.updates.example/public_html/launcher/AI_Aide/"
             Dim ftp_HashPath As String = ""
-            Dim filePath As String = My.Computer.FileSystem.CurrentDirectory & "\"
+            Dim filePath As String = My.Computer.FileSystem.CurrentDirectory & "/"
             _newsFileR = ftpPath & "News.rtf"
             _newsFileL = filePath & "News.rtf"
             myftp.userName = "launcher@updates.example"
@@ -274,7 +274,7 @@ Public Class aiLauncherBrowser
         _funcName = "CheckSchema"
         Dim prgInfo As New crudProgramInfo
 
-        If File.Exists("Database\" & dbName) Then
+        If File.Exists("Database/" & dbName) Then
             'A database exists -> check schema
             prgInfo.ReadProgramInfoByComp("Database Schema")
 
@@ -336,7 +336,7 @@ Public Class aiLauncherBrowser
         Dim FileName As String
         Dim ftpPath As String = "ftp://ftp.updates.example/public_html/launcher/AI_Aide/"
         Dim ftp_HashPath As String = ""
-        Dim localPath As String = My.Computer.FileSystem.CurrentDirectory & "\"
+        Dim localPath As String = My.Computer.FileSystem.CurrentDirectory & "/"
         Dim i As Integer = 0
 
         myftp.userName = "updateuser"
@@ -367,7 +367,7 @@ Public Class aiLauncherBrowser
                             'Update database if there is a SQL
                             If FileName.ToUpper.EndsWith(".SQL") Then
                                 _bUpdateDatabase = True
-                                _UpdateSQL.Add(index, localPath & "SQL\" & FileName)
+                                _UpdateSQL.Add(index, localPath & "SQL/" & FileName)
                                 index += 1
                             End If
 
@@ -427,7 +427,7 @@ Public Class aiLauncherBrowser
     Private Sub DeleteExpiredFiles()
         _funcName = "DeleteExpiredFiles"
         Dim index As Integer = 0
-        Dim LocalPath As String = My.Computer.FileSystem.CurrentDirectory & "\"
+        Dim LocalPath As String = My.Computer.FileSystem.CurrentDirectory & "/"
 
         txtUpdate.AppendText(vbCrLf & "Performing cleanup...")
         Dim files As List(Of String) = fileHelper.GetFilesRecursive(AppDomain.CurrentDomain.BaseDirectory)

@@ -419,7 +419,7 @@ Partial Public Class frmRace
         Loop
 
         'choose a default racial picture
-        Dim iRaceQty As Integer = Directory.EnumerateFileSystemEntries((Application.StartupPath & "\Graphics\RacePics")).Count()
+        Dim iRaceQty As Integer = Directory.EnumerateFileSystemEntries((Application.StartupPath & "/Graphics/RacePics")).Count()
 
         Dim iRaceCnt As Integer = iRaceQty - 1
         objDiceSet.NumberDice = 1
@@ -431,7 +431,7 @@ Partial Public Class frmRace
         ' The picture number is written with three digits, matching file names such as
         ' Race007.bmp.
         Dim sPic As String = "Race" + iRace.ToString("000") + ".bmp"
-        picRace.ImageLocation = Application.StartupPath & "\Graphics\RacePics\" + sPic
+        picRace.ImageLocation = Application.StartupPath & "/Graphics/RacePics/" + sPic
 
         ' Generate Racial Names
         Dim sName As String = GenerateRaceName()
@@ -561,14 +561,14 @@ Partial Public Class frmRace
 #Region "Picture Change Events"
     Private Sub picRace_Click(sender As System.Object, e As System.EventArgs) Handles picRace.Click
         ' The dialog opens in the same folder the random picture is drawn from.
-        dlgPic.InitialDirectory = Application.StartupPath & "\Graphics\RacePics"
+        dlgPic.InitialDirectory = Application.StartupPath & "/Graphics/RacePics"
         dlgPic.ShowDialog(Me)
         dlgPic.Title = "Select Racial Pic"
         picRace.ImageLocation = dlgPic.FileName
     End Sub
 
     Private Sub picShip_Click(sender As System.Object, e As System.EventArgs) Handles picShip.Click
-        dlgPic.InitialDirectory = Application.StartupPath & "\Graphics\ShipPics"
+        dlgPic.InitialDirectory = Application.StartupPath & "/Graphics/ShipPics"
         dlgPic.ShowDialog(Me)
         dlgPic.Title = "Select Ship Pic"
     End Sub

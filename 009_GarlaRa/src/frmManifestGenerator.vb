@@ -32,7 +32,7 @@ Public Class frmManifestGenerator
         Dim myMessage As String = String.Empty
 
         ' Set form title
-        Me.Text = Me.Text & " " & GetFileVersionInfo(My.Application.Info.DirectoryPath & "\" & "GarlaRa.exe").ToString
+        Me.Text = Me.Text & " " & GetFileVersionInfo(My.Application.Info.DirectoryPath & "/" & "GarlaRa.exe").ToString
 
         ' Instantiate file dictionary
         _files = New Dictionary(Of Integer, myFileInfo)
