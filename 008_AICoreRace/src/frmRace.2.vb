@@ -1,3 +1,4 @@
+Imports AICore_General
 Imports AICore_General.aiGlobals
 Imports AICore_General.aiUtilities
 

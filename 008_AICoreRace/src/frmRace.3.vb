@@ -459,4 +459,163 @@ Partial Public Class frmRace
         txtXenophobia.Text = _iXen.ToString
     End Sub
 
+    ''' <summary>
+    ''' Shared by the trait boxes below. Checking charges iCost (a negative cost is a refund) and
+    ''' locks the counterparts; unchecking undoes both. The result is the change to the box's
+    ''' modifier: +iModifier on check and -iModifier on uncheck. Costs are those cmdRandom_Click
+    ''' budgets for each box; a penalty refunds 2 less than its counterpart costs, and at least 2.
+    ''' </summary>
+    Private Function TraitCost(box As CheckBox, iCost As Integer, iModifier As Integer, ParamArray counterparts() As CheckBox) As Integer
+        Dim iSign As Integer = If(box.Checked, 1, -1)
+        _iPoints -= iSign * iCost
+        For Each oOther As CheckBox In counterparts
+            oOther.Enabled = Not box.Checked
+        Next
+        Return iSign * iModifier
+    End Function
+
+    Private Sub chkResearch1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkResearch1.CheckedChanged
+        _iRm += TraitCost(chkResearch1, 2, 5, chkResearch2, chkResearch3)
+    End Sub
+
+    Private Sub chkResearch2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkResearch2.CheckedChanged
+        _iRm += TraitCost(chkResearch2, 4, 10, chkResearch1, chkResearch3)
+    End Sub
+
+    Private Sub chkResearch3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkResearch3.CheckedChanged
+        _iRm += TraitCost(chkResearch3, -2, -5, chkResearch1, chkResearch2)
+    End Sub
+
+    Private Sub chkTroop1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTroop1.CheckedChanged
+        _iGcm += TraitCost(chkTroop1, 2, 5, chkTroop2, chkTroop3)
+    End Sub
+
+    Private Sub chkTroop2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTroop2.CheckedChanged
+        _iGcm += TraitCost(chkTroop2, 4, 10, chkTroop1, chkTroop3)
+    End Sub
+
+    Private Sub chkTroop3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTroop3.CheckedChanged
+        _iGcm += TraitCost(chkTroop3, -2, -5, chkTroop1, chkTroop2)
+    End Sub
+
+    Private Sub chkEspionage1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEspionage1.CheckedChanged
+        _iIm += TraitCost(chkEspionage1, 2, 5, chkEspionage2, chkEspionage3)
+    End Sub
+
+    Private Sub chkEspionage2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEspionage2.CheckedChanged
+        _iIm += TraitCost(chkEspionage2, 4, 10, chkEspionage1, chkEspionage3)
+    End Sub
+
+    Private Sub chkEspionage3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEspionage3.CheckedChanged
+        _iIm += TraitCost(chkEspionage3, -2, -5, chkEspionage1, chkEspionage2)
+    End Sub
+
+    Private Sub chkIndustrial1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIndustrial1.CheckedChanged
+        TraitCost(chkIndustrial1, 2, 0, chkIndustrial2, chkIndustrial3)
+    End Sub
+
+    Private Sub chkIndustrial2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIndustrial2.CheckedChanged
+        TraitCost(chkIndustrial2, 4, 0, chkIndustrial1, chkIndustrial3)
+    End Sub
+
+    Private Sub chkIndustrial3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIndustrial3.CheckedChanged
+        TraitCost(chkIndustrial3, -2, 0, chkIndustrial1, chkIndustrial2)
+    End Sub
+
+    Private Sub chkGrade1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGrade1.CheckedChanged
+        _iScm += TraitCost(chkGrade1, 4, 1, chkGrade2, chkGrade3)
+    End Sub
+
+    Private Sub chkGrade2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGrade2.CheckedChanged
+        _iScm += TraitCost(chkGrade2, 8, 2, chkGrade1, chkGrade3)
+    End Sub
+
+    Private Sub chkGrade3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGrade3.CheckedChanged
+        _iScm += TraitCost(chkGrade3, -2, -1, chkGrade1, chkGrade2)
+    End Sub
+
+    Private Sub chkGrowth1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGrowth1.CheckedChanged
+        TraitCost(chkGrowth1, 4, 0, chkGrowth2, chkDecreasedGrowth)
+    End Sub
+
+    Private Sub chkGrowth2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGrowth2.CheckedChanged
+        TraitCost(chkGrowth2, 6, 0, chkGrowth1, chkDecreasedGrowth)
+    End Sub
+
+    Private Sub chkDecreasedGrowth_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDecreasedGrowth.CheckedChanged
+        TraitCost(chkDecreasedGrowth, -2, 0, chkGrowth1, chkGrowth2)
+    End Sub
+
+    Private Sub chkGravity1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGravity1.CheckedChanged
+        TraitCost(chkGravity1, 4, 0, chkGravity2, chkGravity3)
+    End Sub
+
+    Private Sub chkGravity2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGravity2.CheckedChanged
+        TraitCost(chkGravity2, 8, 0, chkGravity1, chkGravity3)
+    End Sub
+
+    Private Sub chkGravity3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGravity3.CheckedChanged
+        TraitCost(chkGravity3, -2, 0, chkGravity1, chkGravity2)
+    End Sub
+
+    Private Sub chkCapitalist1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCapitalist1.CheckedChanged
+        _iTax += TraitCost(chkCapitalist1, 4, 5, chkCapital2, chkCapital3)
+    End Sub
+
+    Private Sub chkCapital2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCapital2.CheckedChanged
+        _iTax += TraitCost(chkCapital2, 8, 10, chkCapitalist1, chkCapital3)
+    End Sub
+
+    Private Sub chkSpending_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSpending.CheckedChanged
+        TraitCost(chkSpending, -2, 0)
+    End Sub
+
+    Private Sub chkStrongHull1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkStrongHull1.CheckedChanged
+        TraitCost(chkStrongHull1, 4, 0, chkFragile1)
+    End Sub
+
+    Private Sub chkFragile1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFragile1.CheckedChanged
+        TraitCost(chkFragile1, -2, 0, chkStrongHull1)
+    End Sub
+
+    Private Sub chkStrongHull2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkStrongHull2.CheckedChanged
+        TraitCost(chkStrongHull2, 8, 0, chkFragile2)
+    End Sub
+
+    Private Sub chkFragile2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFragile2.CheckedChanged
+        TraitCost(chkFragile2, -6, 0, chkStrongHull2)
+    End Sub
+
+    Private Sub chkDeadlyWpn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDeadlyWpn.CheckedChanged
+        TraitCost(chkDeadlyWpn, 4, 0, chkHumane)
+    End Sub
+
+    Private Sub chkHumane_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHumane.CheckedChanged
+        TraitCost(chkHumane, -2, 0, chkDeadlyWpn)
+    End Sub
+
+    Private Sub chkOptDef_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOptDef.CheckedChanged
+        TraitCost(chkOptDef, 4, 0, chkOffense)
+    End Sub
+
+    Private Sub chkCrowd_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCrowd.CheckedChanged
+        TraitCost(chkCrowd, 4, 0, chkSparsePop)
+    End Sub
+
+    Private Sub chkSparsePop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSparsePop.CheckedChanged
+        TraitCost(chkSparsePop, -2, 0, chkCrowd)
+    End Sub
+
+    Private Sub chkOptimistic_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOptimistic.CheckedChanged
+        TraitCost(chkOptimistic, 2, 0, chkPessimistic)
+    End Sub
+
+    Private Sub chkPessimistic_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPessimistic.CheckedChanged
+        TraitCost(chkPessimistic, -2, 0, chkOptimistic)
+    End Sub
+
+    Private Sub chkWar_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkWar.CheckedChanged
+        TraitCost(chkWar, -2, 0)
+    End Sub
+
 End Class

@@ -1,9 +1,43 @@
 Imports System.IO
 Imports AICore_General
+Imports AICore_Race.aiRaceGeneration
 Partial Public Class frmRace
     Inherits System.Windows.Forms.Form
 
 #Region "Buttons"
+    ''' <summary>
+    ''' Starts the choices over: every trait, race, atmosphere and government box is cleared
+    ''' (their handlers refund what they charged), and the budget and modifiers return to their
+    ''' starting values. The stats, names and pictures stay.
+    ''' </summary>
+    Private Sub cmdReset_Click(sender As Object, e As System.EventArgs) Handles cmdReset.Click
+        ResetChoices(Me)
+        _iPoints = 6
+        _iRm = 0
+        _iIm = 0
+        _iGcm = 0
+        _iScm = 0
+        _iTax = 0
+    End Sub
+
+    Private Sub ResetChoices(oParent As Control)
+        For Each oControl As Control In oParent.Controls
+            If TypeOf oControl Is CheckBox AndAlso oControl IsNot chkIsPlayer Then
+                CType(oControl, CheckBox).Checked = False
+            ElseIf TypeOf oControl Is RadioButton Then
+                CType(oControl, RadioButton).Checked = False
+            End If
+            ResetChoices(oControl)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Leaves without saving the race.
+    ''' </summary>
+    Private Sub cmdCancel_Click(sender As Object, e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
     Private Sub cmdRandom_Click(sender As Object, e As System.EventArgs) Handles cmdRandom.Click
         ' This is compared against each level-three roll so the same advantage is not rolled twice
         ' in a row.
@@ -555,6 +589,62 @@ Partial Public Class frmRace
 
     Private Sub rdoNitro_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoNitro.CheckedChanged
         uRace.atmosphere = "Tainted - Nitrogen"
+    End Sub
+
+    ''' <summary>
+    ''' The hostile atmospheres are priced as rdoMethane_CheckedChanged prices methane: 4 points on
+    ''' check, refunded on uncheck.
+    ''' </summary>
+    Private Sub rdoSO2_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoSO2.CheckedChanged
+        If rdoSO2.Checked = True Then
+            _iPoints -= 4
+            uRace.atmosphere = "Hostile - Sulfur Dioxide"
+        Else
+            _iPoints += 4
+        End If
+    End Sub
+
+    Private Sub rdoWater_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoWater.CheckedChanged
+        If rdoWater.Checked = True Then
+            _iPoints -= 4
+            uRace.atmosphere = "Hostile - Vaporous Dihydrous Monoxide"
+        Else
+            _iPoints += 4
+        End If
+    End Sub
+#End Region
+
+#Region "Government Radio Button Change Events"
+    Private Sub rdoRep_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoRep.CheckedChanged
+        If rdoRep.Checked = True Then uRace.govtMod = govtModifer.Representative
+    End Sub
+
+    Private Sub rdoTheo_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoTheo.CheckedChanged
+        If rdoTheo.Checked = True Then uRace.govtMod = govtModifer.Theocratic
+    End Sub
+
+    Private Sub rdoPers_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoPers.CheckedChanged
+        If rdoPers.Checked = True Then uRace.govtMod = govtModifer.Personalist
+    End Sub
+
+    Private Sub rdoCon_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoCon.CheckedChanged
+        If rdoCon.Checked = True Then uRace.govtMod = govtModifer.Controlled
+    End Sub
+
+    Private Sub rdoInd_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoInd.CheckedChanged
+        If rdoInd.Checked = True Then uRace.govtScope = govtScope.Individual
+    End Sub
+
+    Private Sub rdoTribe_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoTribe.CheckedChanged
+        If rdoTribe.Checked = True Then uRace.govtScope = govtScope.Tribe
+    End Sub
+
+    Private Sub rdoClan_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoClan.CheckedChanged
+        If rdoClan.Checked = True Then uRace.govtScope = govtScope.Clan
+    End Sub
+
+    Private Sub rdoNation_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoNation.CheckedChanged
+        If rdoNation.Checked = True Then uRace.govtScope = govtScope.Nation
     End Sub
 #End Region
 

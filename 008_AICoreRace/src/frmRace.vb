@@ -58,9 +58,7 @@ Partial Public Class frmRace
     Private _bRandom As Boolean
     Private _msgBoxTitle As String
     ''' <summary>
-    ''' ReadOnly allows _locRm to be assigned only in its declaration or in a constructor of this
-    ''' class. After construction the field always refers to the same ResourceManager, though
-    ''' ReadOnly does not stop that object's own state from changing.
+    ''' Looks up keys in frmRaceStrings using the thread's CurrentUICulture.
     ''' </summary>
-    Private ReadOnly _locRm As Resources.ResourceManager
+    Private ReadOnly _locRm As Resources.ResourceManager = New Resources.ResourceManager("AICore_Race.frmRaceStrings", GetType(frmRace).Assembly)
 End Class
