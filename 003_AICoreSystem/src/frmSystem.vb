@@ -8,6 +8,7 @@ Public Class frmSystem
     Public Enum mode
         DisplayMode
         GenerateMode
+        investigate = DisplayMode
     End Enum
 
     ''' <summary>
