@@ -79,6 +79,8 @@ Public Class frmGameList
 
         uRace.raceEmpire = ds.Tables(0).Rows(0).Item("EmpireName")
 
+        sSMPwd = ds.Tables(0).Rows(0).Item("SMPassword").ToString
+
         'Now load the race information for this game
         sSQL = "Select * from Races where RaceID = " & raceId
         ds = mdbConn.ExecSQL(sSQL, sqlType.Query)
@@ -87,30 +89,11 @@ Public Class frmGameList
         With ds.Tables(0).Rows(0)
             uRace.aggressiveness = .Item("Aggressiveness")
             uRace.arrogance = .Item("Arrogance")
-            ' A value matching no Case leaves uRace.govtMod as it was before this load.
-            Select Case .Item("GovtMod")
-                Case "Representative"
-                    uRace.govtMod = govtModifer.Representative
-                Case "Theocracy"
-                    uRace.govtMod = govtModifer.Theocracy
-                Case "Personal"
-                    uRace.govtMod = govtModifer.Personality
-                Case "Consciousness"
-                    uRace.govtMod = govtModifer.Consciousness
-            End Select
+            ' The race is saved with the government enums as numbers.
+            uRace.govtMod = CType(CInt(.Item("GovtMod")), govtModifer)
             ' Kept so the atmosphere name can be looked up after this block.
             iAtmos = .Item("Atmosphere")
-            ' As with govtMod, an unmatched value keeps the previous scope.
-            Select Case .Item("GovtScope")
-                Case "Individual"
-                    uRace.govtScope = govtScope.individual
-                Case "Tribal"
-                    uRace.govtScope = govtScope.Tribe
-                Case "State/Clan"
-                    uRace.govtScope = govtScope.State
-                Case "Nation"
-                    uRace.govtScope = govtScope.State
-            End Select
+            uRace.govtScope = CType(CInt(.Item("GovtScope")), govtScope)
             uRace.groundCombatMod = .Item("GroundCombatMod")
             uRace.intelMod = .Item("IntelMod")
             uRace.raceName = .Item("RaceName")

@@ -117,6 +117,7 @@ GetType(frmMain).Assembly)
         selectedVoice = My.Settings.SelectedVoice
         alarmOn = My.Settings.AlarmOn
         alarmIncrement = My.Settings.AlarmIncrement
+        dbName = My.Settings.dbName
 
 
         'Check for command line switches
@@ -452,8 +453,9 @@ GetType(frmMain).Assembly)
     End Sub
 
     ''' <summary>
-    ''' One tactical step of 30 minutes. The strategic turn runs when the new time falls in hour 0
-    ''' of day 1; for example, 23:30 on the 31st becomes 00:00 on the 1st.
+    ''' One tactical step of 30 minutes. The strategic turn runs when the new time falls in the
+    ''' first half hour of day 1, so once a month; for example, 23:30 on the 31st becomes 00:00 on
+    ''' the 1st.
     ''' </summary>
     Private Sub btnAdvance_Click(sender As Object, e As EventArgs) Handles btnAdvance.Click
         eGameState = gameState.GameStarted
@@ -462,7 +464,7 @@ GetType(frmMain).Assembly)
         _bLogged = False
         If DatePart(DateInterval.Day, dtGameTime) = 1 Then
             'Month Start - Perform Strategic Turn
-            If DatePart(DateInterval.Hour, dtGameTime) = 0 Then
+            If DatePart(DateInterval.Hour, dtGameTime) = 0 And DatePart(DateInterval.Minute, dtGameTime) < 30 Then
                 Call PerformStrategicTurn(Me)
             End If
         End If

@@ -7,6 +7,8 @@ Imports AICore_Diplomacy
 Public Class frmNewGame
 
     Private _iRaceID As Integer
+    ''' <summary>The research points a new game's race spends on its starting technologies.</summary>
+    Private Const StartingResearchPoints As Integer = 2000
 
     Private ReadOnly _locRm As System.Resources.ResourceManager = New System.Resources.ResourceManager("AI_Aide.frmNewGameStrings", GetType(frmMain).Assembly)
 
@@ -110,8 +112,10 @@ Public Class frmNewGame
 
         ' The new game's ID is read back here because the race link below needs it.
         iGameID = mGame.GameID(1)
+        sSMPwd = txtSMPassword.Text
         With uRace
             .raceID = _iRaceID
+            .raceEmpire = txtEmpire.Text
             .isFilled = False
         End With
 
@@ -127,6 +131,10 @@ Public Class frmNewGame
         WriteLog(sMsg, logFiles.Campaign, logLevel.Normal, txtGameName.Text)
 
         eGameState = gameState.GameLoaded
+        ' The game row exists now, so its starting research can be picked.
+        Dim ofrmStartingTech As New AICore_Research.frmStartingTech With {
+            .startRP = StartingResearchPoints, .raceID = _iRaceID, .startDate = txtStartDate.Text}
+        ofrmStartingTech.Show()
         Me.Close()
 
     End Sub
