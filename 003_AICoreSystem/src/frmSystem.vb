@@ -310,16 +310,18 @@ GetType(frmSystem).Assembly)
         ' key on the stars, bodies and wormhole below.
         iSystemNum = oSystem.SystemID(1)
 
-        ' Insert Stars
+        ' Insert Stars: the primaries fill slots 1 and up, and CreateStellarPrimary writes entry 0,
+        ' so each star goes in as entry 0 and is cleared after its insert.
         oStars = New crudStellarPrimary
-        For iCount = 0 To aiSystemGeneration.genSystem.primary.Count() - 1
+        For iCount = 1 To aiSystemGeneration.genSystem.primary.GetUpperBound(0)
             With oStars
-                .Age.Add(iCount, aiSystemGeneration.genSystem.primary(iCount).stellarAge)
-                .Spectrum.Add(iCount, aiSystemGeneration.genSystem.primary(iCount).spectrum)
-                .SystemID.Add(iCount, iSystemNum)
-                .Hierarchy.Add(iCount, aiSystemGeneration.genSystem.primary(iCount).hierarchy)
-                .Distance.Add(iCount, 0)
+                .Age.Add(0, aiSystemGeneration.genSystem.primary(iCount).stellarAge)
+                .Spectrum.Add(0, aiSystemGeneration.genSystem.primary(iCount).spectrum)
+                .SystemID.Add(0, iSystemNum)
+                .Hierarchy.Add(0, aiSystemGeneration.genSystem.primary(iCount).hierarchy)
+                .Distance.Add(0, 0)
                 .CreateStellarPrimary()
+                .Clear()
             End With
         Next
 
@@ -370,6 +372,11 @@ GetType(frmSystem).Assembly)
         ' Bodies are collected for every orbit first and then written in a single call.
         oPlanets.CreateSystemBodies()
 
+        ' Only a system that rolled a wormhole has one to store.
+        If aiSystemGeneration.genSystem.wormhole.distance = 0 Then
+            Me.Close()
+            Exit Sub
+        End If
         oWorms = New crudWormholes
         With oWorms
             .Bearing.Add(0, aiSystemGeneration.genSystem.wormhole.bearing)

@@ -264,9 +264,9 @@ Partial Class aiStellarSystemInfo
         '
         'dgvOrbits
         '
-        Me.dgvOrbits.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgvOrbits.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvOrbits.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cOrbit, Me.cDistance, Me.cPlanetType, Me.cDiameter, Me.cSize, Me.cGravity, Me.cAtmosphere, Me.cAtmoComp, Me.cOrganicIndex, Me.cMineralIndex, Me.cMineralAbundance, Me.cEV, Me.cGeology, Me.cHydrosphere, Me.cHydroPercent, Me.cBiosphere, Me.cTemperature})
+        Me.dgvOrbits.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgvOrbits.Location = New System.Drawing.Point(3, 3)
         Me.dgvOrbits.Name = "dgvOrbits"
         Me.TableLayoutPanel3.SetRowSpan(Me.dgvOrbits, 3)

@@ -81,12 +81,8 @@ Public Class CampaignTests
         Dim form As New AI_Aide.frmMain
         form.Show()
         TestDatabase.Fresh()
+        AddGame("Third", 1, 1)
         Dim games As New crudGames
-        games.GameName.Add(0, "Third") : games.EmpireName.Add(0, "E") : games.RaceID.Add(0, 0)
-        games.StartDate.Add(0, "2300-01-31") : games.SystemMax.Add(0, 1) : games.CoordMax.Add(0, 1)
-        games.SMPassword.Add(0, "") : games.CurrentDate.Add(0, "2300-01-31") : games.CurrentTime.Add(0, "")
-        games.CreateGames()
-        iGameID = 1
         eGameState = gameState.GameLoaded
         dtGameTime = New Date(2300, 1, 31, 23, 30, 0)
         Try

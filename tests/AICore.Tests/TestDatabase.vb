@@ -23,6 +23,18 @@ Public Module TestDatabase
     End Function
 End Module
 
+Public Module TestGames
+    ''' <summary>Stores a game as New Game stores one and makes it the current game.</summary>
+    Public Sub AddGame(name As String, systemMax As Integer, coordMax As Integer)
+        Dim games As New AICore_Data.crudGames
+        games.GameName.Add(0, name) : games.EmpireName.Add(0, "E") : games.RaceID.Add(0, 0)
+        games.StartDate.Add(0, "2300-01-31") : games.SystemMax.Add(0, systemMax) : games.CoordMax.Add(0, coordMax)
+        games.SMPassword.Add(0, "") : games.CurrentDate.Add(0, "2300-01-31") : games.CurrentTime.Add(0, "")
+        games.CreateGames()
+        iGameID = games.GameID(1)
+    End Sub
+End Module
+
 Public Module TestRaces
     ''' <summary>Stores a race as frmRace stores one and returns its ID.</summary>
     Public Function AddRace(name As String) As Integer

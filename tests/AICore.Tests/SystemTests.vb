@@ -1,0 +1,86 @@
+Imports AICore_Data
+Imports AICore_General.aiGlobals
+Imports AICore_System
+Imports Xunit
+
+''' <summary>Generating, saving and designing star systems for a loaded game.</summary>
+<Collection("Database")>
+Public Class SystemTests
+
+    <Fact>
+    Public Sub GeneratedSystemIsSavedAsShown()
+        TestDatabase.Fresh()
+        AddGame("Stars", 500, 40)
+        For round = 1 To 3
+            frmSystem.FormMode = 1
+            Dim form As New frmSystem
+            form.Show()
+            Dim shown = aiSystemGeneration.genSystem
+            Assert.Equal(shown.name, form.txtSysName.Text)
+            Assert.InRange(Math.Abs(shown.xCoord), 0, 40)
+            Assert.InRange(shown.sysID, 1, 500)
+            Dim stars = shown.primary.GetUpperBound(0)
+            Assert.InRange(stars, 1, 4)
+            form.cmdSave.PerformClick()
+
+            Dim systems As New crudSystems
+            systems.ReadSystems(queryType.WhereClause, "SystemID = " & round)
+            Assert.Equal(shown.name, systems.SystemName(0))
+            Assert.Equal(iGameID, systems.GameID(0))
+            Assert.Equal(shown.sysID, systems.SystemNumber(0))
+            Dim primaries As New crudStellarPrimary
+            primaries.ReadStellarPrimary(queryType.WhereClause, "SystemID = " & round)
+            Assert.Equal(Enumerable.Range(1, stars).Select(Function(i) shown.primary(i).spectrum), primaries.Spectrum.Values)
+            Dim bodies As New crudSystemBodies
+            bodies.ReadSystemBodies(queryType.WhereClause, "SystemID = " & round)
+            Assert.Equal(shown.orbits.Select(Function(o) If(o.planetType, "")), bodies.PlanetaryType.Values)
+            Assert.Equal(shown.orbits.Select(Function(o) If(o.size, "")), bodies.PlanetSize.Values)
+            Dim worms As New crudWormholes
+            worms.ReadWormholes(queryType.WhereClause, "SystemID = " & round)
+            Assert.Equal(If(shown.wormhole.distance > 0, 1, 0), worms.SystemID.Count)
+        Next
+    End Sub
+End Class
+
+''' <summary>The custom system designer.</summary>
+<Collection("Database")>
+Public Class CustomSystemTests
+
+    Private Shared Sub LeaveBox(box As TextBox, text As String)
+        box.Text = text
+        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub CustomSystemRefusesCoordinatesOutsideTheGameAndHoldsUpToFourStars()
+        TestDatabase.Fresh()
+        AddGame("Custom", 100, 50)
+        Dim form As New frmCustomSystem
+        form.Show()
+        Try
+            form.cmdSysName.PerformClick()
+            Assert.NotEqual("", form.txtSysName.Text)
+            form.cmdSysID.PerformClick()
+            Assert.InRange(form.nudSysID.Value, 1, 100)
+            form.cmdX.PerformClick()
+            Assert.InRange(Math.Abs(CDbl(form.txtXCoord.Text)), 0, 50)
+
+            LeaveBox(form.txtXCoord, "50.5")
+            Assert.Equal(Color.Red, form.txtXCoord.BackColor)
+            LeaveBox(form.txtYCoord, "north")
+            Assert.Equal(Color.Red, form.txtYCoord.BackColor)
+            LeaveBox(form.txtXCoord, "-12.5")
+            Assert.Equal(SystemColors.Window, form.txtXCoord.BackColor)
+
+            For i = 1 To 5
+                form.cmdAdd.PerformClick()
+            Next
+            Assert.Equal(4, form.tabSysBodies.TabPages.Count)
+            form.cmdDelete.PerformClick()
+            Assert.Equal(3, form.tabSysBodies.TabPages.Count)
+            Assert.EndsWith(" C", form.tabSysBodies.TabPages(2).Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+End Class
