@@ -78,6 +78,9 @@ Public Class frmEconomics
 
     End Sub
 
+    ''' <summary>The PersonalityID of each cboLeader entry, in list order.</summary>
+    Private ReadOnly _leaderIDs As New List(Of Integer)
+
     Private Sub LoadPersonalities()
         'Load all the personalities for a game
         Dim psPersonality() As String
@@ -87,6 +90,7 @@ Public Class frmEconomics
         Dim crudTemp As New AICore_Data.crudPersonalities
         'Clear leader list
         cboLeader.Items.Clear()
+        _leaderIDs.Clear()
 
         crudTemp.ReadPersonalitiesByGameID(aiGlobals.iGameID)
         If crudTemp.RowCount > 0 Then
@@ -100,6 +104,7 @@ Public Class frmEconomics
                 grdPersonalities.Rows.Add(psPersonality)
                 'Add to leader list
                 cboLeader.Items.Add(crudTemp.PersonalityName(i))
+                _leaderIDs.Add(crudTemp.PersonalityID(i))
             Next
         End If
     End Sub
@@ -210,7 +215,7 @@ Public Class frmEconomics
             ' A leader of 0 means no leader was chosen.
             crudTemp.PersonalityID.Add(0, 0)
         Else
-            crudTemp.PersonalityID.Add(0, cboLeader.SelectedIndex)
+            crudTemp.PersonalityID.Add(0, _leaderIDs(cboLeader.SelectedIndex))
         End If
         ' Stores the label text, so a team saved without a roll gets the designer's "00".
         crudTemp.Rating.Add(0, lblRating.Text)
