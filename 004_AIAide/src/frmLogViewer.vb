@@ -29,7 +29,7 @@ Public Class frmLogViewer
 
     Private Sub frmLogViewer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         For Each sFile As String In My.Computer.FileSystem.GetFiles(sLogPath)
-            ' The last piece after splitting on "\" is the bare file name, e.g. "C:\Logs\run.log"
+            ' The last piece after splitting on "/" is the bare file name, e.g. "/game/Logs/run.log"
             ' gives "run.log".
             Dim sLogFile() As String = Split(sFile, "/")
             Dim sLogName As String = sLogFile(sLogFile.Length - 1)

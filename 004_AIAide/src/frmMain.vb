@@ -683,6 +683,11 @@ GetType(frmMain).Assembly)
                 Call aiUtilities.WriteLog(_enterDesignMode, logFiles.SystemLog, logLevel.Normal)
 
                 frmLogin.ShowDialog(Me)
+                ' As from the menu: a good password shows the Design Mode menu and window.
+                If bDesignMode = True Then
+                    DesignModeToolStripMenuItem.Visible = True
+                    frmDesignMode.Show()
+                End If
 
 
             Case Is = "DESF"

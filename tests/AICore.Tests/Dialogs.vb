@@ -7,6 +7,8 @@ Public Class Dialogs
 
     Public ReadOnly Shown As New List(Of String)
     Public Property Answer As String = ""
+    ''' <summary>Called with any other modal window, such as a login, to fill it in.</summary>
+    Public Property OnDialog As Action(Of Form)
     Private ReadOnly _timer As New Timer With {.Interval = 50}
 
     Public Sub New()
@@ -26,6 +28,8 @@ Public Class Dialogs
                 Else
                     form.DialogResult = DialogResult.OK
                 End If
+            ElseIf form.Modal AndAlso OnDialog IsNot Nothing Then
+                OnDialog.Invoke(form)
             End If
         Next
     End Sub

@@ -1,0 +1,122 @@
+Imports System.IO
+Imports AICore_General.aiGlobals
+Imports Xunit
+
+''' <summary>Design mode, program options, logs, debug, voice and exit.</summary>
+<Collection("Database")>
+Public Class OptionTests
+
+    Private Shared Function RunCommand(form As AI_Aide.frmMain, command As String) As String
+        form.txtConsoleOut.Clear()
+        form.txtConsole.Text = command
+        form.cmdExec.PerformClick()
+        Return form.txtConsoleOut.Text
+    End Function
+
+    <Fact>
+    Public Sub DesignModeNeedsItsPasswordAndWorksOnTheDatabase()
+        Dim form As New AI_Aide.frmMain
+        form.Show()
+        TestDatabase.Fresh()
+        bDesignMode = False
+        Dim passwords As New Queue(Of String)({"guess", "designer"})
+        Using dialogs As New Dialogs With {.OnDialog = Sub(dialog)
+                                                            Dim login = TryCast(dialog, AI_Aide.frmLogin)
+                                                            If login IsNot Nothing AndAlso passwords.Count > 0 Then
+                                                                login.PasswordTextBox.Text = passwords.Dequeue()
+                                                                login.BeginInvoke(New Action(AddressOf login.OK.PerformClick))
+                                                            End If
+                                                        End Sub}
+            RunCommand(form, "DESN")
+            Assert.Contains("Incorrect password.", dialogs.Shown)
+            Assert.True(bDesignMode)
+            Assert.True(form.DesignModeToolStripMenuItem.Visible)
+            Dim design = Application.OpenForms.OfType(Of AI_Aide.frmDesignMode).Single()
+            design.cboTables.SelectedItem = "StarNames"
+            design.cmdRead.PerformClick()
+            Assert.Equal(58, CType(design.dgvTable.DataSource, DataTable).Rows.Count)
+            design.rdoDataset.Checked = True
+            design.txtSQL.Text = "SELECT AtmoName FROM Atmosphere WHERE AtmosphereID < 3"
+            design.cmdRunSQL.PerformClick()
+            Assert.Equal(2, CType(design.dgvTable.DataSource, DataTable).Rows.Count)
+            Assert.Contains(dialogs.Shown, Function(m) m.StartsWith("Run this SQL against the database?"))
+            design.Close()
+        End Using
+        RunCommand(form, "DESF")
+        Assert.False(bDesignMode)
+        Assert.False(form.DesignModeToolStripMenuItem.Visible)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OptionsKeepTheirChoicesOnlyOnOkAndANewDatabaseNameBuildsIt()
+        TestDatabase.Fresh()
+        Dim saved = AI_Aide.My.Settings.DebugMode
+        Dim cancelled As New AI_Aide.frmOptions
+        cancelled.Show()
+        cancelled.chkDebug.Checked = Not saved
+        cancelled.Cancel_Button.PerformClick()
+        Assert.Equal(saved, AI_Aide.My.Settings.DebugMode)
+
+        Dim form As New AI_Aide.frmOptions
+        form.Show()
+        form.chkDebug.Checked = True
+        form.chkAlarm.Checked = True
+        form.nudAlarm.Value = 15
+        form.txtDBName.Text = "second.data"
+        form.OK_Button.PerformClick()
+        Try
+            Assert.True(AI_Aide.My.Settings.DebugMode)
+            Assert.True(AI_Aide.My.Settings.AlarmOn)
+            Assert.Equal(15, AI_Aide.My.Settings.AlarmIncrement)
+            Assert.Equal("second.data", AI_Aide.My.Settings.dbName)
+            Assert.True(File.Exists(Path.Combine(sDBPath, "second.data")))
+            Assert.Equal(58, New AICore_Data.crudStarNames().MaxRows)
+        Finally
+            AI_Aide.My.Settings.Reset()
+            bDebugMode = False
+            alarmOn = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LogViewerListsShowsAndDeletesTheLogs()
+        TestDatabase.Fresh()
+        AICore_General.aiUtilities.WriteLog("about the game", AICore_General.aiUtilities.logFiles.GameLog)
+        Dim form As New AI_Aide.frmLogViewer
+        form.Show()
+        Try
+            Dim names = form.lstFiles.Items.Cast(Of String).ToList()
+            Assert.Contains("Game.log", names)
+            form.lstFiles.SelectedItem = "Game.log"
+            Assert.Contains("about the game", form.rtfLog.Text)
+            form.mnuDelete.PerformClick()
+            Assert.DoesNotContain("Game.log", form.lstFiles.Items.Cast(Of String))
+            Assert.False(File.Exists(Path.Combine(sLogPath, "Game.log")))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConsoleTogglesDebugReportsAndExitsLeavingTheBanner()
+        Dim form As New AI_Aide.frmMain
+        form.Show()
+        TestDatabase.Fresh()
+        bDebugMode = False
+        RunCommand(form, "DBUG")
+        Assert.Contains("Debug Mode = True", RunCommand(form, "INFO"))
+        RunCommand(form, "DBUG")
+        Assert.False(bDebugMode)
+        Assert.Contains("VOCE>> Functionality not implemented.", RunCommand(form, "VOCE"))
+        RunCommand(form, "VOCE")
+        Assert.Equal({"Console"}, voiceList.Values.Select(Function(v) v.Name))
+
+        form.Location = New Point(33, 44)
+        form.Close()
+        For Each log In {"System", "Debug", "Errors", "Game", "Combat"}
+            Assert.Contains("Exiting Ai Aide", File.ReadAllText(Path.Combine(sLogPath, log & ".log")))
+        Next
+        Assert.Equal(New Point(33, 44), AI_Aide.My.Settings.frmMain_Location)
+    End Sub
+End Class
