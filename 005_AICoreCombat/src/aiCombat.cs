@@ -871,7 +871,7 @@ namespace AICore_Combat
                                     break;
                                 }
                             case object _ when 6 <= diceRoll && diceRoll <= 8:
-                            case object _ when 15 <= diceRoll && diceRoll <= 16:
+                            case object _ when 14 <= diceRoll && diceRoll <= 16:
                                 {
                                     dc_result = damageResult.Radiators;
                                     break;
