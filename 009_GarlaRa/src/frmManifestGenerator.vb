@@ -148,8 +148,9 @@ Public Class frmManifestGenerator
         ' version, hash, action. One update plus one delete gives 11 lines.
         writer.WriteLine(dbVersion)
 
-        ' Write checked items in Update tab
-        For Each index In Me.clbUpdate.CheckedIndices
+        ' Write checked items in Update tab. The indices are copied first, because unchecking
+        ' an item changes the live collection.
+        For Each index In Me.clbUpdate.CheckedIndices.Cast(Of Integer).ToList()
             writer.WriteLine(_files(index).fileName)
             writer.WriteLine(_files(index).filePath)
             writer.WriteLine(_files(index).fileVersion.ToString)
@@ -159,7 +160,7 @@ Public Class frmManifestGenerator
         Next
 
         ' Write checked items in Delete tab
-        For Each index In Me.clbDelete.CheckedIndices
+        For Each index In Me.clbDelete.CheckedIndices.Cast(Of Integer).ToList()
             writer.WriteLine(_files(index).fileName)
             writer.WriteLine(_files(index).filePath)
             writer.WriteLine(_files(index).fileVersion.ToString)

@@ -1,3 +1,5 @@
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Answers the message boxes a form raises while a test drives it: each one is closed with the
 ''' default button and its text is kept in Shown. Typed input (InputBox) gets Answer.

@@ -40,3 +40,35 @@ Public Class ProgramTests
         End Try
     End Sub
 End Class
+
+''' <summary>GarlaRa's manifest, as the update launcher reads it.</summary>
+Public Class ManifestTests
+
+    <Fact>
+    Public Sub ManifestListsTheTickedFilesWithTheirActions()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "manifest" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Environment.CurrentDirectory = folder
+        Using dialogs As New Dialogs
+            Dim form As New GarlaRa.frmManifestGenerator
+            form.Show()
+            form.cmdCreate.PerformClick()
+            Assert.Contains("Enter a database schema version.", dialogs.Shown)
+            form.tabFiles.SelectedIndex = 1
+            form.chkAll.Checked = True
+            Assert.Equal(form.clbDelete.Items.Count, form.clbDelete.CheckedItems.Count)
+            form.tabFiles.SelectedIndex = 0
+            Assert.False(form.chkAll.Checked)
+            Dim exe = form.clbUpdate.Items.Cast(Of String).ToList().FindIndex(Function(item) item.EndsWith("GarlaRa.exe"))
+            form.clbUpdate.SetItemChecked(exe, True)
+            form.txtDBVersion.Text = "2"
+            form.cmdCreate.PerformClick()
+            form.Close()
+        End Using
+        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(folder, "Manifest.Dat"))
+        Dim exePath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GarlaRa.exe")
+        Assert.Equal({"2", "GarlaRa.exe", "GarlaRa.exe", "1.0.0.0", AICore_General.fileHelper.sha_512(exePath), "Update"}, lines.Take(6))
+        Assert.Equal("Delete", lines.Last())
+        Assert.Equal(0, (lines.Length - 1) Mod 5)
+    End Sub
+End Class
