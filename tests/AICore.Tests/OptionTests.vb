@@ -120,3 +120,40 @@ Public Class OptionTests
         Assert.Equal(New Point(33, 44), AI_Aide.My.Settings.frmMain_Location)
     End Sub
 End Class
+
+''' <summary>
+''' The log viewer's e-mail against a real SMTP server on this machine (smtpserver.py, set up by
+''' setup-servers.sh with the host the code names pointed at this machine).
+''' </summary>
+<Collection("Database")>
+Public Class LogMailTests
+
+    <Fact>
+    Public Sub LogsAreZippedAndMailed()
+        TestDatabase.Fresh()
+        AICore_General.aiUtilities.WriteLog("something went wrong", AICore_General.aiUtilities.logFiles.ErrorsLog)
+        sZippedLogsPath = Path.Combine(sDBPath, "Zips")
+        Directory.CreateDirectory(sZippedLogsPath)
+        Dim inbox = Path.Combine(sDBPath, "Inbox")
+        Directory.CreateDirectory(inbox)
+        Dim smtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format("""{0}"" ""{1}"" /etc/ai-aide/smtp.crt /etc/ai-aide/smtp.key", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "smtpserver.py"), inbox)) With {.UseShellExecute = False})
+        Try
+            Threading.Thread.Sleep(1500)
+            Using dialogs As New Dialogs With {.Answer = "player@example.org"}
+                Dim form As New AI_Aide.frmLogViewer
+                form.Show()
+                form.btnMail.PerformClick()
+                form.Close()
+            End Using
+        Finally
+            smtp.Kill()
+        End Try
+        Dim message = File.ReadAllText(Directory.GetFiles(inbox).Single())
+        Assert.Contains("Subject: AI Aide Logs", message)
+        Assert.Contains("From: player@example.org", message)
+        Assert.Contains("logs.zip", message)
+        Dim zipped = IO.Compression.ZipFile.OpenRead(Path.Combine(sZippedLogsPath, "logs.zip"))
+        Assert.Contains("Errors.log", zipped.Entries.Select(Function(entry) entry.Name))
+        zipped.Dispose()
+    End Sub
+End Class

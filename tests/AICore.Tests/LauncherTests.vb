@@ -1,0 +1,54 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>
+''' The update launcher against a real FTP server on this machine (ftpserver.py, with the host the
+''' launcher names pointed at this machine), fed with a manifest that GarlaRa writes.
+''' </summary>
+<Collection("Database")>
+Public Class LauncherTests
+
+    <Fact>
+    Public Sub LauncherShowsTheNewsAndReplacesTheChangedFile()
+        Dim work = Path.Combine(Path.GetTempPath(), "launch" & Guid.NewGuid().ToString("N"))
+        Dim server = Path.Combine(work, "server")
+        Dim folder = Path.Combine(server, "public_html", "launcher", "AI_Aide")
+        Dim program = Path.Combine(work, "program")
+        Directory.CreateDirectory(folder)
+        Directory.CreateDirectory(program)
+        Dim release = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Graphics", "RacePics", "Race001.bmp")
+        File.Copy(release, Path.Combine(folder, "Race001.bmp"))
+        File.WriteAllText(Path.Combine(folder, "News.rtf"), "{\rtf1\ansi Welcome to the new update.\par}")
+        File.WriteAllText(Path.Combine(folder, "Update.htm"), "<html><body>Update notes</body></html>")
+        File.WriteAllText(Path.Combine(program, "Race001.bmp"), "old picture")
+
+        Environment.CurrentDirectory = program
+        Using dialogs As New Dialogs
+            Dim generator As New GarlaRa.frmManifestGenerator
+            generator.Show()
+            Dim index = generator.clbUpdate.Items.Cast(Of String).ToList().FindIndex(Function(item) item.EndsWith("Race001.bmp"))
+            generator.clbUpdate.SetItemChecked(index, True)
+            generator.txtDBVersion.Text = "1"
+            generator.cmdCreate.PerformClick()
+            generator.Close()
+            File.Move(Path.Combine(program, "Manifest.Dat"), Path.Combine(folder, "Manifest.dat"))
+
+            Dim ftp = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format("""{0}"" ""{1}""", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ftpserver.py"), server)) With {.UseShellExecute = False})
+            Try
+                Threading.Thread.Sleep(1500)
+                Dim form As New Form
+                Dim launcher As New AICore_Components.aiLauncherBrowser
+                form.Controls.Add(launcher)
+                launcher.Start(form)
+                Assert.Contains("Welcome to the new update.", launcher.rtbNews.Text)
+                Assert.Contains("Incorporating new file: Race001.bmp", launcher.txtUpdate.Text)
+                Assert.True(launcher.ReadyToLaunch)
+                form.Close()
+            Finally
+                ftp.Kill()
+            End Try
+            Assert.Contains(dialogs.Shown, Function(m) m.StartsWith("There is an update available."))
+        End Using
+        Assert.Equal(File.ReadAllBytes(release), File.ReadAllBytes(Path.Combine(program, "Race001.bmp")))
+    End Sub
+End Class
