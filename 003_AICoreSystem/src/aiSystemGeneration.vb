@@ -103,6 +103,9 @@ Public Class aiSystemGeneration
             ' before the orbit loop below. Every primary rebuilds the same shared array, and the
             ' orbits filled for the previous primary are replaced.
             genSystem.primary(i).spectrum = GetSpectrum(genSystem.primary(i).stellarAge, i)
+            ' A remnant spectrum sizes no orbits; when no earlier system left an array to keep,
+            ' the system has the single empty orbit that a clamped roll gives.
+            If genSystem.orbits Is Nothing Then ReDim genSystem.orbits(0)
 
             ' genSystem.wormhole.distance is not cleared between primaries. Once any primary sets
             ' it, GenerateWormholes runs again for each later primary and overwrites the wormhole

@@ -281,6 +281,7 @@ GetType(frmMain).Assembly)
         Select Case eGameState
             Case gameState.GamePaused
                 strTitle = "Astra Imperia Aide" & " " & uRace.raceEmpire & " - " & _pauseString
+                strStatus = _pauseString & ": "
                 btnAdvance.Enabled = True
                 btnStratAdv.Enabled = True
 

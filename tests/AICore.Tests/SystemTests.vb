@@ -17,7 +17,7 @@ Public Class SystemTests
             form.Show()
             Dim shown = aiSystemGeneration.genSystem
             Assert.Equal(shown.name, form.txtSysName.Text)
-            Assert.InRange(Math.Abs(shown.xCoord), 0, 40)
+            Assert.InRange(Math.Abs(shown.xCoord), 1.1, 41)
             Assert.InRange(shown.sysID, 1, 500)
             Dim stars = shown.primary.GetUpperBound(0)
             Assert.InRange(stars, 1, 4)
@@ -42,6 +42,33 @@ Public Class SystemTests
     End Sub
 End Class
 
+''' <summary>The generation rules the system jobs rest on.</summary>
+<Collection("Database")>
+Public Class GenerationTests
+
+    <Fact>
+    Public Sub EveryGeneratedSystemHasStarsOrbitsAndCoordinatesWithinTheLimits()
+        TestDatabase.Fresh()
+        frmSystem.Standalone = True
+        Try
+            For i = 1 To 300
+                ' A fresh program has no earlier system whose orbits a remnant star could keep.
+                aiSystemGeneration.genSystem = New starSystem
+                aiSystemGeneration.Generate()
+                Dim made = aiSystemGeneration.genSystem
+                Assert.InRange(made.primary.GetUpperBound(0), 1, 4)
+                Assert.NotNull(made.orbits)
+                For Each coordinate In {made.xCoord, made.yCoord, made.zCoord}
+                    Assert.InRange(Math.Abs(coordinate), 1.1, 51)
+                Next
+                Assert.InRange(made.sysID, 1, 1000)
+            Next
+        Finally
+            frmSystem.Standalone = False
+        End Try
+    End Sub
+End Class
+
 ''' <summary>The custom system designer.</summary>
 <Collection("Database")>
 Public Class CustomSystemTests
@@ -63,7 +90,7 @@ Public Class CustomSystemTests
             form.cmdSysID.PerformClick()
             Assert.InRange(form.nudSysID.Value, 1, 100)
             form.cmdX.PerformClick()
-            Assert.InRange(Math.Abs(CDbl(form.txtXCoord.Text)), 0, 50)
+            Assert.InRange(Math.Abs(CDbl(form.txtXCoord.Text)), 1.1, 51)
 
             LeaveBox(form.txtXCoord, "50.5")
             Assert.Equal(Color.Red, form.txtXCoord.BackColor)
