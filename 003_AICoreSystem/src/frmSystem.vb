@@ -138,8 +138,10 @@ GetType(frmSystem).Assembly)
 
         ' The grid sits below the Primary row at y = 32 and is sized to fill the rest of the
         ' 817x308 tab page.
+        ' No new-record row, so the rows below are the orbits alone and the last orbit shows.
         oGrid = New DataGridView With {
-            .Name = "grdSystem" & iTabPage
+            .Name = "grdSystem" & iTabPage,
+            .AllowUserToAddRows = False
             }
         oLoc.X = 3
         oLoc.Y = 32

@@ -118,6 +118,11 @@ Public Class OptionTests
             Assert.Contains("Exiting Ai Aide", File.ReadAllText(Path.Combine(sLogPath, log & ".log")))
         Next
         Assert.Equal(New Point(33, 44), AI_Aide.My.Settings.frmMain_Location)
+        AI_Aide.My.Settings.Save()
+        Dim nextStart As New AI_Aide.My.MySettings
+        Assert.Equal(New Point(33, 44), nextStart.frmMain_Location)
+        Assert.Equal("en-US", nextStart.Localization)
+        Assert.Equal(60, nextStart.AlarmIncrement)
     End Sub
 End Class
 

@@ -21,6 +21,8 @@ Public Class SystemTests
             Assert.InRange(shown.sysID, 1, 500)
             Dim stars = shown.primary.GetUpperBound(0)
             Assert.InRange(stars, 1, 4)
+            Dim grid = form.tabctlSystemList.TabPages(0).Controls.OfType(Of DataGridView).Single()
+            Assert.Equal(shown.orbits.Length, grid.Rows.Count)
             form.cmdSave.PerformClick()
 
             Dim systems As New crudSystems
