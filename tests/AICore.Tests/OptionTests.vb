@@ -111,6 +111,18 @@ Public Class OptionTests
         Assert.Contains("VOCE>> Functionality not implemented.", RunCommand(form, "VOCE"))
         RunCommand(form, "VOCE")
         Assert.Equal({"Console"}, voiceList.Values.Select(Function(v) v.Name))
+        Dim spoken As New StringWriter
+        Dim screen = Console.Out
+        Console.SetOut(spoken)
+        Try
+            bVoiceEnabled = True
+            gameSynth = New System.Speech.Synthesis.SpeechSynthesizer
+            RunCommand(form, "SAVE")
+        Finally
+            bVoiceEnabled = False
+            Console.SetOut(screen)
+        End Try
+        Assert.Contains("[speech:Console] Game saved.", spoken.ToString)
 
         form.Location = New Point(33, 44)
         form.Close()
