@@ -46,7 +46,6 @@ namespace AICore_General
 			Tribe = gvTribe,
 			gvClan,
 			Clan = gvClan,
-			State = gvClan,
 			gvNation,
 			Nation = gvNation
 		}
@@ -56,13 +55,10 @@ namespace AICore_General
 			gvRepublic,
 			Representative = gvRepublic,
 			gvTheocracy,
-			Theocracy = gvTheocracy,
 			Theocratic = gvTheocracy,
 			gvPersonality,
-			Personality = gvPersonality,
 			Personalist = gvPersonality,
 			gvConstitution,
-			Consciousness = gvConstitution,
 			Controlled = gvConstitution
 		}
 

@@ -6,13 +6,6 @@ Imports Xunit
 <Collection("Database")>
 Public Class OptionTests
 
-    Private Shared Function RunCommand(form As AI_Aide.frmMain, command As String) As String
-        form.txtConsoleOut.Clear()
-        form.txtConsole.Text = command
-        form.cmdExec.PerformClick()
-        Return form.txtConsoleOut.Text
-    End Function
-
     <Fact>
     Public Sub DesignModeNeedsItsPasswordAndWorksOnTheDatabase()
         Dim form As New AI_Aide.frmMain
@@ -27,7 +20,7 @@ Public Class OptionTests
                                                                 login.BeginInvoke(New Action(AddressOf login.OK.PerformClick))
                                                             End If
                                                         End Sub}
-            RunCommand(form, "DESN")
+            ProgramTests.RunCommand(form, "DESN")
             Assert.Contains("Incorrect password.", dialogs.Shown)
             Assert.True(bDesignMode)
             Assert.True(form.DesignModeToolStripMenuItem.Visible)
@@ -42,7 +35,7 @@ Public Class OptionTests
             Assert.Contains(dialogs.Shown, Function(m) m.StartsWith("Run this SQL against the database?"))
             design.Close()
         End Using
-        RunCommand(form, "DESF")
+        ProgramTests.RunCommand(form, "DESF")
         Assert.False(bDesignMode)
         Assert.False(form.DesignModeToolStripMenuItem.Visible)
         form.Close()
@@ -104,12 +97,12 @@ Public Class OptionTests
         form.Show()
         TestDatabase.Fresh()
         bDebugMode = False
-        RunCommand(form, "DBUG")
-        Assert.Contains("Debug Mode = True", RunCommand(form, "INFO"))
-        RunCommand(form, "DBUG")
+        ProgramTests.RunCommand(form, "DBUG")
+        Assert.Contains("Debug Mode = True", ProgramTests.RunCommand(form, "INFO"))
+        ProgramTests.RunCommand(form, "DBUG")
         Assert.False(bDebugMode)
-        Assert.Contains("VOCE>> Functionality not implemented.", RunCommand(form, "VOCE"))
-        RunCommand(form, "VOCE")
+        Assert.Contains("VOCE>> Functionality not implemented.", ProgramTests.RunCommand(form, "VOCE"))
+        ProgramTests.RunCommand(form, "VOCE")
         Assert.Equal({"Console"}, voiceList.Values.Select(Function(v) v.Name))
         Dim spoken As New StringWriter
         Dim screen = Console.Out
@@ -117,7 +110,7 @@ Public Class OptionTests
         Try
             bVoiceEnabled = True
             gameSynth = New System.Speech.Synthesis.SpeechSynthesizer
-            RunCommand(form, "SAVE")
+            ProgramTests.RunCommand(form, "SAVE")
         Finally
             bVoiceEnabled = False
             Console.SetOut(screen)

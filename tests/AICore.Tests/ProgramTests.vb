@@ -6,7 +6,8 @@ Imports Xunit
 <Collection("Database")>
 Public Class ProgramTests
 
-    Private Shared Function RunCommand(form As AI_Aide.frmMain, command As String) As String
+    ''' <summary>Types a command into the console and returns what it printed.</summary>
+    Friend Shared Function RunCommand(form As AI_Aide.frmMain, command As String) As String
         form.txtConsoleOut.Clear()
         form.txtConsole.Text = command
         form.cmdExec.PerformClick()

@@ -19,16 +19,20 @@ Public Class RaceTests
         Return CInt(form.txtPts.Text)
     End Function
 
+    Private Shared Sub NameRace(form As AICore_Race.frmRace, pattern As String)
+        form.txtRacialName.Text = "Velan"
+        form.txtRacePlural.Text = "Velans"
+        form.txtRaceAdjective.Text = "Velanite"
+        form.txtNamePattern.Text = pattern
+    End Sub
+
     <Fact>
     Public Sub CreateRaceStoresTheRaceAndItsTraits()
         TestDatabase.Fresh()
         Using dialogs As New Dialogs
             Dim form As New AICore_Race.frmRace
             form.Show()
-            form.txtRacialName.Text = "Velan"
-            form.txtRacePlural.Text = "Velans"
-            form.txtRaceAdjective.Text = "Velanite"
-            form.txtNamePattern.Text = "BVBLVA"
+            NameRace(form, "BVBLVA")
             form.rdoCO2.Checked = True
             form.rdoNation.Checked = True
             form.rdoRep.Checked = True
@@ -95,10 +99,7 @@ Public Class RaceTests
         Using dialogs As New Dialogs
             Dim form As New AICore_Race.frmRace
             form.Show()
-            form.txtRacialName.Text = "Velan"
-            form.txtRacePlural.Text = "Velans"
-            form.txtRaceAdjective.Text = "Velanite"
-            form.txtNamePattern.Text = "BQ"
+            NameRace(form, "BQ")
             form.cmdCreate.PerformClick()
             Assert.Contains("All race points must be spent: the balance must be zero.", dialogs.Shown)
             form.chkResearch2.Checked = True
