@@ -78,17 +78,19 @@ Public Class OptionTests
         AICore_General.aiUtilities.WriteLog("about the game", AICore_General.aiUtilities.logFiles.GameLog)
         Dim form As New AI_Aide.frmLogViewer
         form.Show()
-        Try
+        Using dialogs As New Dialogs
             Dim names = form.lstFiles.Items.Cast(Of String).ToList()
             Assert.Contains("Game.log", names)
             form.lstFiles.SelectedItem = "Game.log"
             Assert.Contains("about the game", form.rtfLog.Text)
+            form.cmdCopy.PerformClick()
+            Assert.Contains("Game.log was copied to the clipboard.", dialogs.Shown)
+            Assert.Contains("about the game", Clipboard.GetText())
             form.mnuDelete.PerformClick()
             Assert.DoesNotContain("Game.log", form.lstFiles.Items.Cast(Of String))
             Assert.False(File.Exists(Path.Combine(sLogPath, "Game.log")))
-        Finally
             form.Close()
-        End Try
+        End Using
     End Sub
 
     <Fact>
