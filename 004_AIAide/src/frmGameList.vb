@@ -28,6 +28,8 @@ Public Class frmGameList
         Dim i As Integer, sData As String
 
         lstGameList.Items.Clear()
+        ' Mono raises no SelectedIndexChanged when the list is cleared, so the old pick is dropped here.
+        _gameId = 0
 
         sSQL = "Select * from Games"
         ds = mdbConn.ExecSQL(sSQL, sqlType.Query)

@@ -23,7 +23,7 @@ Public Class frmNewGame
     Private Sub Localize()
         errorMissingEmpire = _locRm.GetString("[MISSING_EMPIRE]")
         errorMissingName = _locRm.GetString("[MISSING_NAME]")
-        errorMissingRace = _locRm.GetString("[MISSING_EMPIRE]")
+        errorMissingRace = _locRm.GetString("[MISSING_RACE]")
         smVerify = _locRm.GetString("[SM_VERIFY]")
         smFail = _locRm.GetString("[SM_FAIL]")
         raceNew = _locRm.GetString("[CREATE_NEW]")
@@ -68,7 +68,8 @@ Public Class frmNewGame
             bPass = False
         End If
 
-        If txtRace.Text.Length = 0 Then
+        ' txtRace holds the placeholder until a race is set; a race picked but not Set is applied below.
+        If txtRace.Text = _locRm.GetString("[SET_RACE]") AndAlso cboRace.SelectedIndex < 1 Then
             MsgBox(errorMissingRace, MsgBoxStyle.OkOnly, "New Game")
             cmdCreate.Focus()
             bPass = False

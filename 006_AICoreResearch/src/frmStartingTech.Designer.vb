@@ -60,6 +60,7 @@ Partial Class frmStartingTech
         Me.lblReqRP.Size = New System.Drawing.Size(2, 15)
         Me.lblReqRP.TabIndex = 20
         Me.lblReqRP.UseMnemonic = False
+        Me.lblReqRP.UseCompatibleTextRendering = True
         '
         'lblSustainCost
         '
@@ -71,6 +72,7 @@ Partial Class frmStartingTech
         Me.lblSustainCost.Size = New System.Drawing.Size(2, 15)
         Me.lblSustainCost.TabIndex = 19
         Me.lblSustainCost.UseMnemonic = False
+        Me.lblSustainCost.UseCompatibleTextRendering = True
         '
         'lblInitCost
         '
@@ -82,6 +84,7 @@ Partial Class frmStartingTech
         Me.lblInitCost.Size = New System.Drawing.Size(2, 15)
         Me.lblInitCost.TabIndex = 18
         Me.lblInitCost.UseMnemonic = False
+        Me.lblInitCost.UseCompatibleTextRendering = True
         '
         'lblProjectName
         '
@@ -93,6 +96,7 @@ Partial Class frmStartingTech
         Me.lblProjectName.Size = New System.Drawing.Size(2, 15)
         Me.lblProjectName.TabIndex = 17
         Me.lblProjectName.UseMnemonic = False
+        Me.lblProjectName.UseCompatibleTextRendering = True
         '
         'rtfDescription
         '

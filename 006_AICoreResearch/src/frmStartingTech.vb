@@ -269,7 +269,7 @@ Public Class frmStartingTech
                         "GameID = " & iGameID & " AND RaceID = " &
                             raceID & " AND ProjectID = " & preReq1)
                     For i As Integer = 0 To preReqQuery.RowCount - 1
-                        If preReqQuery.Completed(i) = True Then
+                        If preReqQuery.Completed(i) = 1 Then
                             If _remainingRP < requiredRP Then
                                 'do nothing
                             Else
@@ -305,7 +305,7 @@ Public Class frmStartingTech
                             "GameID = " & iGameID & " AND RaceID = " &
                                 raceID & " AND ProjectID = " & preReq2)
                         For i As Integer = 0 To preReqCheck.RowCount - 1
-                            If preReqCheck.Completed(i) = True Then
+                            If preReqCheck.Completed(i) = 1 Then
                                 If _remainingRP < requiredRP Then
                                     'do nothing
                                 Else
@@ -364,7 +364,7 @@ Public Class frmStartingTech
                         "GameID = " & iGameID & " AND RaceID = " &
                             raceID & " AND ProjectID = " & preReq1)
                     For i As Integer = 0 To preReqQuery.RowCount - 1
-                        If preReqQuery.Completed(i) = True Then
+                        If preReqQuery.Completed(i) = 1 Then
                             If _remainingRP < requiredRP Then
                                 'do nothing
                             Else
@@ -397,7 +397,7 @@ Public Class frmStartingTech
                             "GameID = " & iGameID & " AND RaceID = " &
                                 raceID & " AND ProjectID = " & preReq2)
                         For i As Integer = 0 To preReqCheck.RowCount - 1
-                            If preReqCheck.Completed(i) = True Then
+                            If preReqCheck.Completed(i) = 1 Then
                                 If _remainingRP < requiredRP Then
                                     'do nothing
                                 Else

@@ -29,7 +29,19 @@ Public Class CampaignTests
             Assert.Equal(0, New crudGames().MaxRows)
 
             FillNewGame(form, "First", "sm1")
+            form.cboRace.SelectedIndex = -1
             form.cmdCreate.PerformClick()
+            Assert.Contains("Please set or pick a race.", dialogs.Shown)
+            Assert.Equal(0, New crudGames().MaxRows)
+
+            FillNewGame(form, "First", "sm1")
+            ' The program sets GDI text rendering before its first window, as My.Application does.
+            Application.SetCompatibleTextRenderingDefault(False)
+            Try
+                form.cmdCreate.PerformClick()
+            Finally
+                Application.SetCompatibleTextRenderingDefault(True)
+            End Try
         End Using
         Dim games As New crudGames
         games.ReadGamesByID(1)
@@ -43,6 +55,17 @@ Public Class CampaignTests
         Assert.Equal(gameState.GamePaused, eGameState)
         Dim startingTech = Application.OpenForms.OfType(Of AICore_Research.frmStartingTech).Single()
         Assert.Equal(raceId, startingTech.raceID)
+        Dim physics = startingTech.trvTechTree.Nodes(0).Nodes(0)
+        For Each project In {"Basic Physics", "Advanced Physics"}
+            startingTech.trvTechTree.SelectedNode = physics.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = project)
+            Assert.Equal(project, startingTech.lblProjectName.Text)
+            Assert.True(startingTech.lblReqRP.ClientSize.Height >= startingTech.lblReqRP.Font.Height, "the required RP is drawn")
+            startingTech.cmdResearch.PerformClick()
+        Next
+        Assert.Equal("0", startingTech.lblRP.Text)
+        Dim projects As New crudResearchProject
+        projects.ReadResearchProject(queryType.WhereClause, "GameID = 1 AND RaceID = " & raceId)
+        Assert.Equal({1, 2}, projects.ProjectID.Values.OrderBy(Function(id) id).ToArray())
         startingTech.Close()
     End Sub
 
@@ -59,13 +82,23 @@ Public Class CampaignTests
             uRace = Nothing
             sSMPwd = ""
 
+            ' The program reopens its one game list with ShowDialog, which keeps the form.
             Dim form As New AI_Aide.frmGameList
-            form.Show()
-            form.cmdLoad.PerformClick()
-            Assert.Contains("Select a game to load.", dialogs.Shown)
-            form.lstGameList.SelectedIndex = 0
-            form.cmdLoad.PerformClick()
-            Assert.Contains("Game Second loaded.", dialogs.Shown)
+            Dim steps As New Queue(Of Action)({Sub() form.cmdLoad.PerformClick(),
+                                               Sub() form.lstGameList.SelectedIndex = 0,
+                                               Sub() form.cmdLoad.PerformClick(),
+                                               Sub() form.cmdLoad.PerformClick(),
+                                               Sub() form.Close()})
+            dialogs.OnDialog = Sub(dialog)
+                                   If dialog Is form AndAlso steps.Count > 0 AndAlso
+                                      Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name.Contains("MessageBox")) Then
+                                       form.BeginInvoke(steps.Dequeue())
+                                   End If
+                               End Sub
+            form.ShowDialog()
+            Assert.Equal({"Select a game to load.", "Game Second loaded."}, dialogs.Shown.Skip(1))
+            form.ShowDialog()
+            Assert.Equal("Select a game to load.", dialogs.Shown.Last)
         End Using
         Assert.Equal("Zorak", uRace.raceName)
         Assert.Equal("Tainted - Carbon Dioxide", uRace.atmosphere)

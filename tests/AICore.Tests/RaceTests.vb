@@ -104,6 +104,7 @@ Public Class RaceTests
             Assert.Contains("All race points must be spent: the balance must be zero.", dialogs.Shown)
             form.chkResearch2.Checked = True
             form.chkTroop1.Checked = True
+            Assert.Equal(0, Points(form))
             form.cmdCreate.PerformClick()
             Assert.Contains(dialogs.Shown, Function(m) m.StartsWith("The name pattern may hold only"))
             form.Close()
