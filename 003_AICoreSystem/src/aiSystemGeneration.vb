@@ -26,6 +26,8 @@ Public Class aiSystemGeneration
 
         'Backfill name information
         genSystem.name = GetName()
+        ' Each system starts with no wormhole; only its own primaries may roll one.
+        genSystem.wormhole = Nothing
 
         Dim handleGames As crudGames
         Dim sysMax, coordMax As Integer
@@ -112,7 +114,7 @@ Public Class aiSystemGeneration
             ' fields.
             If genSystem.wormhole.distance > 0 Then
 
-                GenerateWormholes(genSystem.primary(i).primaryType)
+                GenerateWormholes(genSystem.primary(i).spectrum)
 
             End If
 

@@ -131,7 +131,7 @@ Public Class aiStellarSystemInfo
         Select Case iCol
             Case gridColumns.PlanetType
                 'If this cell is a Planet Type cell, change the entire row per type.
-                Select Case dgvOrbits.CurrentCell.Value
+                Select Case dgvOrbits(iCol, iRow).Value
                     Case "Empty"
                         iCol = gridColumns.Size
                         dgvOrbits(iCol, iRow).Value = ""

@@ -1,5 +1,6 @@
 Imports AICore_Data
 Imports AICore_General.aiGlobals
+Imports AICore_Components
 Imports AICore_System
 Imports Xunit
 
@@ -53,12 +54,20 @@ Public Class GenerationTests
         TestDatabase.Fresh()
         frmSystem.Standalone = True
         Try
-            For i = 1 To 300
+            For i = 1 To 600
                 ' A fresh program has no earlier system whose orbits a remnant star could keep.
-                aiSystemGeneration.genSystem = New starSystem
+                aiSystemGeneration.genSystem.orbits = Nothing
                 aiSystemGeneration.Generate()
                 Dim made = aiSystemGeneration.genSystem
                 Assert.InRange(made.primary.GetUpperBound(0), 1, 4)
+                ' Remnant stars roll no wormhole, and a K or M star's +20 keeps its class above A.
+                Dim stars = made.primary.Skip(1).Select(Function(p) p.spectrum).ToList()
+                If stars.All(Function(p) {"Pulsar (P)", "White Dwarf (A-VII)", "Neutron Star (N)", "Black Hole (X)"}.Contains(p)) Then
+                    Assert.Equal(0, made.wormhole.distance)
+                End If
+                If made.wormhole.distance > 0 AndAlso {"Orange (K)", "Red (M)"}.Contains(stars.Last) Then
+                    Assert.NotEqual("A", made.wormhole.classification)
+                End If
                 Assert.NotNull(made.orbits)
                 For Each coordinate In {made.xCoord, made.yCoord, made.zCoord}
                     Assert.InRange(Math.Abs(coordinate), 1.1, 51)
@@ -108,6 +117,17 @@ Public Class CustomSystemTests
             form.cmdDelete.PerformClick()
             Assert.Equal(3, form.tabSysBodies.TabPages.Count)
             Assert.EndsWith(" C", form.tabSysBodies.TabPages(2).Text)
+
+            Dim info = form.StellarSystemInfo1
+            info.cmdAdd.PerformClick()
+            info.cmdAdd.PerformClick()
+            Assert.Equal(3, info.dgvOrbits.RowCount)
+            info.dgvOrbits(aiStellarSystemInfo.gridColumns.PlanetType, 1).Value = "Hothouse (V)"
+            Assert.NotEqual("", info.dgvOrbits(aiStellarSystemInfo.gridColumns.Size, 1).Value)
+            info.dgvOrbits(aiStellarSystemInfo.gridColumns.PlanetType, 1).Value = "Empty"
+            Assert.Equal("", info.dgvOrbits(aiStellarSystemInfo.gridColumns.Size, 1).Value)
+            info.cmdDelete.PerformClick()
+            Assert.Equal(2, info.dgvOrbits.RowCount)
         Finally
             form.Close()
         End Try
