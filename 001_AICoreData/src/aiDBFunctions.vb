@@ -318,12 +318,16 @@ Public Class aiDBFunctions
         Return arr
     End Function
     ''' <summary>
-    ''' Runs each script named in the reader on the instance command, so the connection must already
-    ''' be open. A failing script is reported and the loop continues; only the last script decides
+    ''' Runs each script named in the reader on the instance command, opening the connection if it is
+    ''' closed. A failing script is reported and the loop continues; only the last script decides
     ''' the result. For example, ok, fail, ok returns True. An empty reader returns False.
     ''' </summary>
     Public Function FillTables(ByVal file As StreamReader) As Boolean
         Dim bSuccess As Boolean = False
+        If _sqlConn.State <> ConnectionState.Open Then
+            _sqlConn.ConnectionString = _sConn
+            _sqlConn.Open()
+        End If
         Try
             Dim line As String
             Dim sql As String

@@ -53,7 +53,7 @@ Public Class frmDesignMode
 
         dgvTable.SelectAll()
         dgvTable.ClearSelection()
-        dgvTable.DataSource = DBNull.Value
+        dgvTable.DataSource = Nothing
         _oAIData.Init()
         ' Get a list of tables
         cboTables.Items.Clear()
@@ -65,8 +65,9 @@ Public Class frmDesignMode
             Next
             ' Index 0 requires the regenerated database to list at least one table.
             cboTables.SelectedIndex = 0
+        Else
+            TextBox1.Text = "Database error"
         End If
-        TextBox1.Text = "Database error"
     End Sub
 
     Private Sub cmdRead_Click(sender As Object, e As EventArgs) Handles cmdRead.Click
@@ -98,6 +99,7 @@ Public Class frmDesignMode
     End Sub
 
     Private Sub cmdRunSQL_Click(sender As Object, e As EventArgs) Handles cmdRunSQL.Click
+        _oAIData.Init()
         Dim bDS As Boolean = False
         Dim ds As DataSet
 

@@ -100,8 +100,7 @@ Public Class frmOptions
         My.Settings.LogDirectory = logDirectory
         My.Settings.ZipDirectory = zipDirectory
 
-        ' This runs only if the name text differed from dbName at some point while the dialog was
-        ' open.
+        ' This runs only if the name text differed from dbName since the last rebuild.
         If _dbNameChanged Then
             'Reinitialize the DB
             Dim bSuccess As Boolean
@@ -109,6 +108,7 @@ Public Class frmOptions
             If aiDB.ConnectionState = System.Data.ConnectionState.Open Then aiDB.Close()
             aiDB.Init()
             bSuccess = aiDB.RegenerateDatabase()
+            _dbNameChanged = False
         End If
         Localize()
 

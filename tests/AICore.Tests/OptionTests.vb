@@ -25,6 +25,11 @@ Public Class OptionTests
             Assert.True(bDesignMode)
             Assert.True(form.DesignModeToolStripMenuItem.Visible)
             Dim design = Application.OpenForms.OfType(Of AI_Aide.frmDesignMode).Single()
+            design.txtSQL.Text = "DELETE FROM StarNames"
+            design.cmdRunSQL.PerformClick()
+            Assert.Equal(0, New AICore_Data.crudStarNames().MaxRows)
+            design.cmdRedoTables.PerformClick()
+            Assert.Equal(58, New AICore_Data.crudStarNames().MaxRows)
             design.cboTables.SelectedItem = "StarNames"
             design.cmdRead.PerformClick()
             Assert.Equal(58, CType(design.dgvTable.DataSource, DataTable).Rows.Count)
@@ -33,6 +38,11 @@ Public Class OptionTests
             design.cmdRunSQL.PerformClick()
             Assert.Equal(2, CType(design.dgvTable.DataSource, DataTable).Rows.Count)
             Assert.Contains(dialogs.Shown, Function(m) m.StartsWith("Run this SQL against the database?"))
+            AddGame("Gone", 1, 1)
+            design.cmdReset.PerformClick()
+            Assert.Equal(0, New AICore_Data.crudGames().MaxRows)
+            Assert.Equal("SQL", design.TextBox1.Text)
+            Assert.Contains("StarNames", design.cboTables.Items.Cast(Of String))
             design.Close()
         End Using
         ProgramTests.RunCommand(form, "DESF")
@@ -57,6 +67,8 @@ Public Class OptionTests
         form.chkAlarm.Checked = True
         form.nudAlarm.Value = 15
         form.txtDBName.Text = "second.data"
+        form.cmdApply.PerformClick()
+        AddGame("Kept", 1, 1)
         form.OK_Button.PerformClick()
         Try
             Assert.True(AI_Aide.My.Settings.DebugMode)
@@ -65,6 +77,7 @@ Public Class OptionTests
             Assert.Equal("second.data", AI_Aide.My.Settings.dbName)
             Assert.True(File.Exists(Path.Combine(sDBPath, "second.data")))
             Assert.Equal(58, New AICore_Data.crudStarNames().MaxRows)
+            Assert.Equal(1, New AICore_Data.crudGames().MaxRows)
         Finally
             AI_Aide.My.Settings.Reset()
             bDebugMode = False
