@@ -353,7 +353,7 @@ Public Class aiLauncherBrowser
                 ' all files with that extension. (a deleteExpiredFiles() sub will do this.
 
                 FileName = _remoteManifest(i).fileName
-                If Not IsInsideFolder(localPath, FileName) Then
+                If Not IsInsideFolder(localPath, _remoteManifest(i).filePath) Then
                     Throw New IOException("Invalid file name in manifest: " & FileName)
                 End If
                 With _remoteManifest(i)
@@ -361,7 +361,7 @@ Public Class aiLauncherBrowser
                         Case Is = "Update"
                             txtUpdate.AppendText(vbCrLf & "Downloading " & FileName)
                             aiUtilities.WriteDebugLog("Downloading " & FileName)
-                            myftp.FTPDownLoad(localPath & FileName & ".NEW", ftpPath & FileName)
+                            myftp.FTPDownLoad(localPath & .filePath & ".NEW", ftpPath & FileName)
                             prgUpdate.Increment(1)
 
                             'Update database if there is a SQL
@@ -373,14 +373,16 @@ Public Class aiLauncherBrowser
 
                             Threading.Thread.Sleep(1000)
                             'rename existing program file using ".TODELETE" extension next time application is opened
-                            My.Computer.FileSystem.MoveFile(localPath & FileName, FileName & ".ToDelete")
-                            txtUpdate.AppendText(vbCrLf & "Marking " & FileName & " for deletion.")
-                            aiUtilities.WriteDebugLog("Marking " & FileName & " for deletion.")
+                            If File.Exists(localPath & .filePath) Then
+                                My.Computer.FileSystem.MoveFile(localPath & .filePath, localPath & .filePath & ".ToDelete")
+                                txtUpdate.AppendText(vbCrLf & "Marking " & FileName & " for deletion.")
+                                aiUtilities.WriteDebugLog("Marking " & FileName & " for deletion.")
+                            End If
                             prgUpdate.Increment(1)
 
                             Threading.Thread.Sleep(1000)
                             'copy .NEW (new program) over to existing filename
-                            My.Computer.FileSystem.MoveFile(localPath & FileName & ".NEW", FileName)
+                            My.Computer.FileSystem.MoveFile(localPath & .filePath & ".NEW", localPath & .filePath)
                             txtUpdate.AppendText(vbCrLf & "Incorporating new file: " & FileName)
                             aiUtilities.WriteDebugLog("Incorporating new file: " & FileName)
                             prgUpdate.Increment(1)
@@ -389,7 +391,7 @@ Public Class aiLauncherBrowser
                         Case Is = "Delete"
                             'a file to be deleted in new version
                             'rename existing program file using ".TODELETE" extension for future deletion
-                            My.Computer.FileSystem.CopyFile(localPath & FileName, FileName & ".ToDelete")
+                            My.Computer.FileSystem.MoveFile(localPath & .filePath, localPath & .filePath & ".ToDelete")
                             txtUpdate.AppendText(vbCrLf & "Marking " & FileName & " for deletion.")
                             aiUtilities.WriteDebugLog("Marking " & FileName & " for deletion.")
                             prgUpdate.Increment(1)
