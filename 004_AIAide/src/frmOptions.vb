@@ -20,6 +20,7 @@ Public Class frmOptions
 
     Private Sub Cancel_Button_Click(sender As System.Object, e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        dbName = My.Settings.dbName
         Me.Close()
     End Sub
 
@@ -31,6 +32,7 @@ Public Class frmOptions
         bVoiceEnabled = My.Settings.VoiceEnabled
         selectedVoice = My.Settings.SelectedVoice
         dbName = My.Settings.dbName
+        _dbNameChanged = False
         alarmOn = My.Settings.AlarmOn
         alarmIncrement = My.Settings.AlarmIncrement
         logDirectory = My.Settings.LogDirectory

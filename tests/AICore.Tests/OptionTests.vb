@@ -54,12 +54,24 @@ Public Class OptionTests
     <Fact>
     Public Sub OptionsKeepTheirChoicesOnlyOnOkAndANewDatabaseNameBuildsIt()
         TestDatabase.Fresh()
+        AddGame("Before", 1, 1)
+        AI_Aide.My.Settings.dbName = dbName
         Dim saved = AI_Aide.My.Settings.DebugMode
+        ' One dialog, reused as the program reuses it: typed in and cancelled, then OK unchanged.
         Dim cancelled As New AI_Aide.frmOptions
-        cancelled.Show()
-        cancelled.chkDebug.Checked = Not saved
-        cancelled.Cancel_Button.PerformClick()
-        Assert.Equal(saved, AI_Aide.My.Settings.DebugMode)
+        Dim steps As New Queue(Of Action)({Sub()
+                                               cancelled.chkDebug.Checked = Not saved
+                                               cancelled.txtDBName.Text = "cancel.data"
+                                               cancelled.Cancel_Button.PerformClick()
+                                           End Sub, Sub() cancelled.OK_Button.PerformClick()})
+        Using dialogs As New Dialogs With {.OnDialog = Sub(dialog) If dialog Is cancelled AndAlso steps.Count > 0 Then steps.Dequeue().Invoke()}
+            cancelled.ShowDialog()
+            Assert.Equal(saved, AI_Aide.My.Settings.DebugMode)
+            Assert.Equal("test.data", dbName)
+            cancelled.ShowDialog()
+        End Using
+        Assert.Equal(1, New AICore_Data.crudGames().MaxRows)
+        Assert.False(File.Exists(Path.Combine(sDBPath, "cancel.data")))
 
         Dim form As New AI_Aide.frmOptions
         form.Show()
