@@ -193,12 +193,12 @@ namespace AICore_General
 						}
 						continue;
 					}
-					if (strSaid.Contains(text3) && Operators.CompareString(text4, "command", false) == 0)
+					if (strSaid.Contains(text3) && (Operators.CompareString(text4, "command", false) == 0 || Operators.CompareString(text4, "website", false) == 0))
 					{
 						object obj3 = RuntimeHelpers.GetObjectValue(Interaction.CreateObject("sapi.spvoice", ""));
-						// The verb is checked before the kind, so a "website" line is reached only
-						// when the utterance contains neither "open" nor "close".
-						if (strSaid.Contains("open"))
+						// A "command" line opens or closes by the verb said; a "website" line goes
+						// to its own branch below.
+						if (Operators.CompareString(text4, "command", false) == 0 && strSaid.Contains("open"))
 						{
 							text2 = "Opening application";
 							object obj4 = obj3;
@@ -223,7 +223,7 @@ namespace AICore_General
 							// a document or a URL.
 							Process.Start(text5);
 						}
-						else if (strSaid.Contains("close"))
+						else if (Operators.CompareString(text4, "command", false) == 0 && strSaid.Contains("close"))
 						{
 							text2 = "Closing application";
 							object obj6 = obj3;
@@ -362,11 +362,14 @@ namespace AICore_General
 									text2 = (string)Conversions.ChangeType(RuntimeHelpers.GetObjectValue(arguments3[0]), typeof(string));
 								}
 							}
-							// After the engine is disposed the remaining lines are still read, and
-							// any later match that touches reco would use a disposed engine.
-							reco.UnloadAllGrammars();
-							reco.RecognizeAsyncStop();
-							reco.Dispose();
+							// The engine is detached before it stops, so the completion the stop
+							// raises does not restart it, and no later line touches it.
+							SpeechRecognitionEngine engine = reco;
+							reco = null;
+							engine.UnloadAllGrammars();
+							engine.RecognizeAsyncStop();
+							engine.Dispose();
+							break;
 						}
 						else
 						{

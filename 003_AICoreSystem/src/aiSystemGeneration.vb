@@ -141,9 +141,8 @@ Public Class aiSystemGeneration
                     ' straight into orbits(iOrbit - 1), so the argument must stay roll + 1.
                     genSystem.orbits(roll).planetType = GetPlanetType(roll + 1)
                     genSystem.orbits(roll).diameter = GetPlanetDiameter(genSystem.orbits(roll).planetType, genSystem.orbits(roll).size)
-                    ' GetPlanetGravity overwrites organic instead of adding to it. It must run
-                    ' after GetPlanetType and before the composition, temperature and biosphere
-                    ' steps, which all add to the base it sets.
+                    ' GetPlanetGravity adds its bonus to the base organic that GetPlanetType set,
+                    ' as the composition, temperature and biosphere steps do.
                     genSystem.orbits(roll).gravity = GetPlanetGravity(genSystem.orbits(roll).planetType, genSystem.orbits(roll).size, genSystem.orbits(roll).gravityNum, genSystem.orbits(roll).organic)
 
                     genSystem.orbits(roll).atmosphere = GetPlanetAtmosphere(genSystem.orbits(roll).gravityNum)
@@ -162,9 +161,8 @@ Public Class aiSystemGeneration
                     ' GetHydro reports the percentage only through the shared _hydroPercent field.
                     ' It must be copied right after that call, before GetHydro runs again.
                     genSystem.orbits(roll).hydroPercent = _hydroPercent
-                    ' GetTemp receives the zero-based index, while GetPlanetType above got roll +
-                    ' 1. GetTemp's orbit bands apply to this index.
-                    genSystem.orbits(roll).temperature = GetTemp(genSystem.orbits(roll).atmosphere, roll, genSystem.orbits(roll).organic)
+                    ' GetTemp takes the one-based orbit number, as GetPlanetType above does.
+                    genSystem.orbits(roll).temperature = GetTemp(genSystem.orbits(roll).atmosphere, roll + 1, genSystem.orbits(roll).organic)
                     genSystem.orbits(roll).biosphere = GetBio(genSystem.orbits(roll).atmosphere, genSystem.orbits(roll).hydrosphere, genSystem.orbits(roll).organic)
 
                     ' The -4 vacuum penalty from GetAtmoComp can leave organic below zero even
@@ -432,6 +430,10 @@ Public Class aiSystemGeneration
 
                                 genSystem.wormhole.distance = 0
 
+                            Else
+
+                                genSystem.wormhole.distance = offset
+
                             End If
 
                         End If
@@ -465,6 +467,10 @@ Public Class aiSystemGeneration
 
                                 genSystem.wormhole.distance = 0
 
+                            Else
+
+                                genSystem.wormhole.distance = offset
+
                             End If
 
                         End If
@@ -483,6 +489,10 @@ Public Class aiSystemGeneration
 
                                 genSystem.wormhole.distance = 0
 
+                            Else
+
+                                genSystem.wormhole.distance = offset
+
                             End If
 
                         End If
@@ -500,6 +510,10 @@ Public Class aiSystemGeneration
                             If offset < 0 Then
 
                                 genSystem.wormhole.distance = 0
+
+                            Else
+
+                                genSystem.wormhole.distance = offset
 
                             End If
 
@@ -864,9 +878,6 @@ Public Class aiSystemGeneration
         'Establish defaults.
         grav = "N/A"
         value = 0
-        ' organicIndex is overwritten, not added to, so whatever the caller held is replaced by
-        ' the gravity bonus alone.
-        organicIndex = 0
 
         'Roll for gravity.
         If type = "Gas Giant" Then
@@ -2138,7 +2149,7 @@ exit_:
 
         Select Case orbitNumber
 
-            ' Orbits 1 and 2 get +30 and orbits above 5 get -50, while 0 and 3 to 5 are unchanged.
+            ' Orbits 1 and 2 get +30 and orbits above 5 get -50, while 3 to 5 are unchanged.
             ' Vacuum at orbit 7 gives -40 - 50 = -90, so the roll spans -89 to 10 and is always
             ' Frigid.
             Case 1,

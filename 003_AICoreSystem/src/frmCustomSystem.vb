@@ -13,6 +13,10 @@ Public Class frmCustomSystem
     Private genStar As aiGlobals.star
     Private genSystem As aiGlobals.starSystem
     Private _primaryCount As Integer = 1
+    ''' <summary>
+    ''' Each tab's orbit grid, which Display puts back on its rebuilt tab.
+    ''' </summary>
+    Private _starInfo As New List(Of aiStellarSystemInfo)
 
     Private Sub frmCustomSystem_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Localize()
@@ -179,7 +183,7 @@ Public Class frmCustomSystem
     End Sub
 
     Private Sub PopulateTab(ByVal iTabPage As Integer)
-        Dim sysInfo As New aiStellarSystemInfo
+        Dim sysInfo As aiStellarSystemInfo = If(iTabPage < _starInfo.Count, _starInfo(iTabPage), New aiStellarSystemInfo)
         sysInfo.Location = New Point(0, 0)
         sysInfo.Size = New Size(810, 254)
         sysInfo.AddDelVisible = True
@@ -188,8 +192,10 @@ Public Class frmCustomSystem
 
     Private Sub Display()
         _oForm = Me
-        ' The collection wraps tabSysBodies itself, so Clear and Insert change the visible tabs,
-        ' and each page is rebuilt with a new aiStellarSystemInfo on every call.
+        ' The collection wraps tabSysBodies itself, so Clear and Insert change the visible tabs.
+        ' Each rebuilt page gets back its star's aiStellarSystemInfo, so what was entered stays;
+        ' only a new star gets a new one.
+        _starInfo = tabSysBodies.TabPages.Cast(Of TabPage).Select(Function(p) p.Controls.OfType(Of aiStellarSystemInfo).First()).ToList()
         _oTab = New TabControl.TabPageCollection(tabSysBodies)
         ' Indexing page 0 needs at least one tab, and Display always leaves one because
         ' _primaryCount never drops below 1.

@@ -214,9 +214,12 @@ Public Class aiLauncherBrowser
             Return tempVer
         Else
             Dim info As System.Diagnostics.FileVersionInfo = FileVersionInfo.GetVersionInfo(fileName)
-            Dim version As Version = System.Version.Parse(info.FileVersion)
+            Dim version As Version = Nothing
+            ' A file without a version resource, or with a version text that is not plain dotted
+            ' numbers, gets 0.0.0.0.
+            If System.Version.TryParse(info.FileVersion, version) Then Return version
 
-            Return version
+            Return New Version("0.0.0.0")
         End If
     End Function
 
@@ -361,7 +364,9 @@ Public Class aiLauncherBrowser
                         Case Is = "Update"
                             txtUpdate.AppendText(vbCrLf & "Downloading " & FileName)
                             aiUtilities.WriteDebugLog("Downloading " & FileName)
-                            myftp.FTPDownLoad(localPath & .filePath & ".NEW", ftpPath & FileName)
+                            If Not myftp.FTPDownLoad(localPath & .filePath & ".NEW", ftpPath & FileName) Then
+                                Throw New IOException("Download failed: " & FileName)
+                            End If
                             prgUpdate.Increment(1)
 
                             'Update database if there is a SQL

@@ -122,8 +122,7 @@ Public Class aiStellarSystemInfo
         'First - is this cell in a planet row?
         If IsNothing(e) Then Exit Sub
         iRow = e.RowIndex
-        ' The first orbit (row 0) is skipped, so its size is never set here.
-        If iRow <= 0 Then Exit Sub
+        If iRow < 0 Then Exit Sub
 
         iCol = e.ColumnIndex
 

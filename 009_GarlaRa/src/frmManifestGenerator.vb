@@ -103,9 +103,11 @@ Public Class frmManifestGenerator
             Dim returnV As New Version("0.0.0.0")
             Return returnV
         Else
-            ' Throws when the file has no version resource or its FileVersion text is not plain
-            ' dotted numbers, which stops the form from loading.
-            Return Version.Parse(FileVersionInfo.GetVersionInfo(fileName).FileVersion)
+            ' A file without a version resource, or whose FileVersion text is not plain dotted
+            ' numbers, gets 0.0.0.0 as well.
+            Dim fileV As Version = Nothing
+            If Version.TryParse(FileVersionInfo.GetVersionInfo(fileName).FileVersion, fileV) Then Return fileV
+            Return New Version("0.0.0.0")
         End If
     End Function
 
@@ -228,8 +230,11 @@ Public Class frmManifestGenerator
     End Sub
 
     Private Sub tabFiles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabFiles.SelectedIndexChanged
-        ' Set the check all checkbox to track the selected tab
+        ' Set the check all checkbox to track the selected tab, without checking or clearing the
+        ' tab's list
+        RemoveHandler chkAll.CheckedChanged, AddressOf chkAll_CheckedChanged
         chkAll.Checked = _tabCheckState(tabFiles.SelectedIndex)
+        AddHandler chkAll.CheckedChanged, AddressOf chkAll_CheckedChanged
     End Sub
 
     Private Sub chkGraphics_CheckedChanged(sender As Object, e As EventArgs) Handles chkGraphics.CheckedChanged

@@ -26,11 +26,15 @@ Public Class LauncherTests
         File.WriteAllText(picture, "old picture")
         Directory.CreateDirectory(Path.Combine(program, "SQL"))
         File.WriteAllText(Path.Combine(program, "Obsolete.bmp"), "old")
+        File.WriteAllText(Path.Combine(program, "Plain.dll"), "old")
         ' GarlaRa lists the files of the folder it runs from; these two are the release's new and dropped files.
         Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SQL", "Update2.sql")
         Dim obsolete = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Obsolete.bmp")
         File.WriteAllText(script, "UPDATE Atmosphere SET AtmoName = 'Updated' WHERE AtmosphereID = 1;")
         File.WriteAllText(obsolete, "old")
+        ' A library without a version resource, which the server does not hold.
+        Dim plain = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Plain.dll")
+        File.WriteAllText(plain, "new")
         File.Copy(script, Path.Combine(folder, "Update2.sql"))
 
         Environment.CurrentDirectory = program
@@ -41,11 +45,13 @@ Public Class LauncherTests
             generator.clbUpdate.SetItemChecked(items.FindIndex(Function(item) item.EndsWith("Race001.bmp")), True)
             generator.clbUpdate.SetItemChecked(items.FindIndex(Function(item) item.EndsWith("Update2.sql")), True)
             generator.clbDelete.SetItemChecked(items.FindIndex(Function(item) item.EndsWith("Obsolete.bmp")), True)
+            generator.clbUpdate.SetItemChecked(items.FindIndex(Function(item) item.EndsWith("Plain.dll")), True)
             generator.txtDBVersion.Text = "1"
             generator.cmdCreate.PerformClick()
             generator.Close()
             File.Delete(script)
             File.Delete(obsolete)
+            File.Delete(plain)
             File.Move(Path.Combine(program, "Manifest.Dat"), Path.Combine(folder, "Manifest.dat"))
 
             Dim ftp = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format("""{0}"" ""{1}""", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ftpserver.py"), server)) With {.UseShellExecute = False})
@@ -67,6 +73,7 @@ Public Class LauncherTests
         Assert.Equal(File.ReadAllBytes(release), File.ReadAllBytes(picture))
         Assert.Contains("'Updated'", File.ReadAllText(Path.Combine(program, "SQL", "Update2.sql")))
         Assert.False(File.Exists(Path.Combine(program, "Obsolete.bmp")))
+        Assert.Equal("old", File.ReadAllText(Path.Combine(program, "Plain.dll")))
         Dim atmosphere = New AICore_Data.aiDBFunctions(AICore_General.aiGlobals.sConnString).ReadTableAll("Atmosphere")
         Assert.Equal("Updated", atmosphere.Tables(0).Rows(0).Item("AtmoName"))
     End Sub

@@ -55,13 +55,16 @@ Public Class ManifestTests
             form.Show()
             form.cmdCreate.PerformClick()
             Assert.Contains("Enter a database schema version.", dialogs.Shown)
+            Dim exe = form.clbUpdate.Items.Cast(Of String).ToList().FindIndex(Function(item) item.EndsWith("GarlaRa.exe"))
+            form.clbUpdate.SetItemChecked(exe, True)
             form.tabFiles.SelectedIndex = 1
             form.chkAll.Checked = True
             Assert.Equal(form.clbDelete.Items.Count, form.clbDelete.CheckedItems.Count)
             form.tabFiles.SelectedIndex = 0
             Assert.False(form.chkAll.Checked)
-            Dim exe = form.clbUpdate.Items.Cast(Of String).ToList().FindIndex(Function(item) item.EndsWith("GarlaRa.exe"))
-            form.clbUpdate.SetItemChecked(exe, True)
+            ' Switching tabs keeps the ticks made by hand in each list.
+            Assert.Equal(form.clbDelete.Items.Count, form.clbDelete.CheckedItems.Count)
+            Assert.Equal(1, form.clbUpdate.CheckedItems.Count)
             form.txtDBVersion.Text = "2"
             form.cmdCreate.PerformClick()
             form.Close()

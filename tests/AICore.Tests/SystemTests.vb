@@ -53,6 +53,7 @@ Public Class GenerationTests
     Public Sub EveryGeneratedSystemHasStarsOrbitsAndCoordinatesWithinTheLimits()
         TestDatabase.Fresh()
         frmSystem.Standalone = True
+        Dim remnantWormholes = 0
         Try
             For i = 1 To 600
                 ' A fresh program has no earlier system whose orbits a remnant star could keep.
@@ -60,15 +61,20 @@ Public Class GenerationTests
                 aiSystemGeneration.Generate()
                 Dim made = aiSystemGeneration.genSystem
                 Assert.InRange(made.primary.GetUpperBound(0), 1, 4)
-                ' Remnant stars roll no wormhole, and a K or M star's +20 keeps its class above A.
+                ' Remnant stars place a wormhole at 10 to 50, and a K or M star's +20 keeps its class above A.
                 Dim stars = made.primary.Skip(1).Select(Function(p) p.spectrum).ToList()
-                If stars.All(Function(p) {"Pulsar (P)", "White Dwarf (A-VII)", "Neutron Star (N)", "Black Hole (X)"}.Contains(p)) Then
-                    Assert.Equal(0, made.wormhole.distance)
+                If stars.All(Function(p) {"Pulsar (P)", "White Dwarf (A-VII)", "Neutron Star (N)", "Black Hole (X)"}.Contains(p)) AndAlso made.wormhole.distance > 0 Then
+                    Assert.InRange(made.wormhole.distance, 10, 50)
+                    remnantWormholes += 1
                 End If
                 If made.wormhole.distance > 0 AndAlso {"Orange (K)", "Red (M)"}.Contains(stars.Last) Then
                     Assert.NotEqual("A", made.wormhole.classification)
                 End If
                 Assert.NotNull(made.orbits)
+                ' The innermost orbit gets the +30 of orbits 1 and 2, so with no thin air it is never Frigid.
+                If made.orbits.Length > 1 AndAlso {"Standard", "Dense", "Very Dense"}.Contains(made.orbits(0).atmosphere) Then
+                    Assert.NotEqual("Frigid", made.orbits(0).temperature)
+                End If
                 For Each coordinate In {made.xCoord, made.yCoord, made.zCoord}
                     Assert.InRange(Math.Abs(coordinate), 1.1, 51)
                 Next
@@ -77,6 +83,11 @@ Public Class GenerationTests
         Finally
             frmSystem.Standalone = False
         End Try
+        Assert.True(remnantWormholes > 0)
+        ' Gravity adds its bonus to the organic base of the planet type.
+        Dim organic As Double = 4
+        aiSystemGeneration.GetPlanetGravity("Terrestrial (T)", "Medium", 0, organic)
+        Assert.InRange(organic, 4.25, 5)
     End Sub
 End Class
 
@@ -122,12 +133,18 @@ Public Class CustomSystemTests
             info.cmdAdd.PerformClick()
             info.cmdAdd.PerformClick()
             Assert.Equal(3, info.dgvOrbits.RowCount)
+            info.dgvOrbits(aiStellarSystemInfo.gridColumns.PlanetType, 0).Value = "Hothouse (V)"
+            Assert.NotEmpty(CStr(info.dgvOrbits(aiStellarSystemInfo.gridColumns.Size, 0).Value))
             info.dgvOrbits(aiStellarSystemInfo.gridColumns.PlanetType, 1).Value = "Hothouse (V)"
             Assert.NotEqual("", info.dgvOrbits(aiStellarSystemInfo.gridColumns.Size, 1).Value)
             info.dgvOrbits(aiStellarSystemInfo.gridColumns.PlanetType, 1).Value = "Empty"
             Assert.Equal("", info.dgvOrbits(aiStellarSystemInfo.gridColumns.Size, 1).Value)
             info.cmdDelete.PerformClick()
             Assert.Equal(2, info.dgvOrbits.RowCount)
+            ' Adding or deleting a star keeps the orbits entered for the others.
+            form.cmdAdd.PerformClick()
+            form.cmdDelete.PerformClick()
+            Assert.Equal(2, form.tabSysBodies.TabPages(0).Controls.OfType(Of aiStellarSystemInfo).Single().dgvOrbits.RowCount)
         Finally
             form.Close()
         End Try
