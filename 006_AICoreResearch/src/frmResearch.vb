@@ -96,8 +96,9 @@ Public Class frmResearch
 						.description = crudResearch.Description(iIndex)
                     End With
 
-                    ' if node does not exist then create a grouping or parent node
-                    Dim parentNodeExist = trvTechTree.Nodes.Find(_techTheoTree(intTheoTreeIndex).projectTree, True)
+                    ' if node does not exist then create a grouping or parent node; only this
+                    ' branch's groups are searched, so a name used in the other branch does not count
+                    Dim parentNodeExist = topTheoNode.Nodes.Find(_techTheoTree(intTheoTreeIndex).projectTree, False)
                     If parentNodeExist.Length = 0 Then
                         ' Parent node does not exist so add new parent group node and subordinate node
                         topTheoNode.Nodes.Add(_techTheoTree(intTheoTreeIndex).projectTree, _techTheoTree(intTheoTreeIndex).projectTree, 1)
@@ -134,8 +135,8 @@ Public Class frmResearch
 						.description = crudResearch.Description(iIndex)
 					End With
 
-                    ' if node does not exist then create a grouping or parent node
-                    Dim parentNodeExist = trvTechTree.Nodes.Find(_techAppTree(intAppTreeIndex).projectTree, True)
+                    ' if node does not exist then create a grouping or parent node (in this branch)
+                    Dim parentNodeExist = topAppNode.Nodes.Find(_techAppTree(intAppTreeIndex).projectTree, False)
 
                     If parentNodeExist.Length = 0 Then
                         ' Parent node does not exist so add new parent group node and subordinate node

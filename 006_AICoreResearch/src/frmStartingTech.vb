@@ -69,10 +69,11 @@ Public Class frmStartingTech
                         .description = crudRes.Description(i)
                     End With
                     'check to see if node exists
-                    tmpNode = trvTechTree.Nodes.Find(_techTheoTree(totCount).projectTree, True)
-                    ' Find searches the whole tree by key, including sub-nodes. When a group
-                    ' already exists, the project goes under the most recently added group (j -
-                    ' 1), so the rows of one projectTree must arrive together.
+                    tmpNode = nodeTheo.Nodes.Find(_techTheoTree(totCount).projectTree, False)
+                    ' Find searches this branch's groups by key, so a name used in the other
+                    ' branch does not count. When a group already exists, the project goes under
+                    ' the most recently added group (j - 1), so the rows of one projectTree must
+                    ' arrive together.
                     If tmpNode.Length = 0 Then
                         'node does not exist so we're creating a new node
                         nodeTheo.Nodes.Add(_techTheoTree(totCount).projectTree, _techTheoTree(totCount).projectTree, 1)
@@ -116,7 +117,7 @@ Public Class frmStartingTech
                         .description = crudRes.Description(i)
                     End With
                     'check to see if node exists
-                    tmpAppNode = trvTechTree.Nodes.Find(_techAppTree(totAppCount).projectTree, True)
+                    tmpAppNode = nodeApp.Nodes.Find(_techAppTree(totAppCount).projectTree, False)
                     If tmpAppNode.Length = 0 Then
                         'node does not exist so we're creating a new node
                         nodeApp.Nodes.Add(_techAppTree(totAppCount).projectTree, _techAppTree(totAppCount).projectTree, 1)
@@ -226,6 +227,8 @@ Public Class frmStartingTech
 
         'only projects on the third level of the tree can be researched
         If trvTechTree.SelectedNode Is Nothing OrElse trvTechTree.SelectedNode.Level <> 2 Then Exit Sub
+        ' A project already listed is saved and paid for once.
+        If lvTech.Items.Cast(Of ListViewItem).Any(Function(item) item.Text = trvTechTree.SelectedNode.Text AndAlso item.SubItems(1).Text = trvTechTree.SelectedNode.Parent.Parent.Text) Then Exit Sub
 
         ' The lookups below are keyed by node text, which CreateTree set to the project name.
         Select Case trvTechTree.SelectedNode.Parent.Parent.Text

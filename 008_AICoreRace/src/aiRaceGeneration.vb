@@ -356,6 +356,8 @@ Public Class aiRaceGeneration
         Dim iInt As Integer = oD100.Roll
         Dim iStr As Integer = oD100.Roll
 
+        ' Each leader starts from a clean record, so no modifier of the previous one carries over.
+        _personality = New personality
         With _personality
             .name = sName
             .willpower = iWill

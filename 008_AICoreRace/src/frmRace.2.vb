@@ -201,10 +201,12 @@ Partial Public Class frmRace
                 WriteLog("Module: AICore_Race, " _
                          & "Function: cmdCreate_Click" & vbNewLine _
                          & ex.Message, aiUtilities.logFiles.lfError, aiUtilities.logLevel.llError)
+                ' A failed save is told to the user, and the form stays open with the race.
+                bContinue = False
+                MsgBox(ex.Message, MsgBoxStyle.OkOnly, _msgBoxTitle)
             Finally
-                ' The form closes whether or not the save succeeded. Failures are only written to
-                ' the error log.
-                Me.Close()
+                ' The form closes once the save succeeded.
+                If bContinue Then Me.Close()
             End Try
         Else
             ' No, show the error

@@ -274,6 +274,8 @@ Partial Public Class frmRace
             Else
                 _iPoints += 8
             End If
+            ' The point taken for the bonus advantage comes back too.
+            _iPoints += 1
             ' Switching back to oxygen unchecks rdoVacuum, which raises its refund. All eight
             ' bonus boxes are cleared here, whichever option was chosen.
             rdoOxygen.Checked = True

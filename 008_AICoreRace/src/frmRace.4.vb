@@ -290,10 +290,12 @@ Partial Public Class frmRace
         ' a larger DieSides, or it can never be rolled.
         objDiceSet.DieSides = 29
 
-        ' Nothing in this loop subtracts a cost from _iPoints. Each case checks its box only when
-        ' the remaining budget covers that case's threshold. The loop ends when _iPoints is 0 or,
-        ' through the check at the bottom, 1 or less.
+        ' Each box checked here charges its cost through its own handler. Each case checks its box
+        ' only when the remaining budget covers that case's threshold. The loop ends when _iPoints
+        ' is 0 or, through the check at the bottom, 1 or less, or when no box is left to take.
+        Dim iMisses As Integer = 0
         Do Until _iPoints = 0
+            Dim iBefore As Integer = _iPoints
 
             Select Case objDiceSet.Roll
                 Case 1  'Advanced Research- Free
@@ -448,8 +450,10 @@ Partial Public Class frmRace
                     _iPoints = 0
             End Select
             ' Every case below needs at least 2 points, so no roll can succeed with 1 left.
-            ' Leaving here stops Do Until _iPoints = 0 from rolling forever over a leftover point.
-            If _iPoints <= 1 Then Exit Do
+            ' Leaving here stops Do Until _iPoints = 0 from rolling forever over a leftover point,
+            ' as a thousand rolls in a row that take nothing stop it over a budget no box left fits.
+            If _iPoints = iBefore Then iMisses += 1 Else iMisses = 0
+            If _iPoints <= 1 Or iMisses = 1000 Then Exit Do
         Loop
 
         'choose a default racial picture

@@ -19,6 +19,8 @@ Public Class CampaignTests
     <Fact>
     Public Sub NewGameWritesTheGameAndItsRaceAndOpensStartingTechnologies()
         TestDatabase.Fresh()
+        ' The first applied project's group shares its name with a theoretical group.
+        Call New aiDBFunctions(sConnString).ExecSQL("UPDATE ResearchMaster SET ProjectTree = 'Biology' WHERE ProjectID = 8", sqlType.NonQuery)
         Dim raceId = AddRace("Zorak")
         Using dialogs As New Dialogs With {.Answer = "sm1"}
             Dim form As New AI_Aide.frmNewGame
@@ -56,7 +58,8 @@ Public Class CampaignTests
         Dim startingTech = Application.OpenForms.OfType(Of AICore_Research.frmStartingTech).Single()
         Assert.Equal(raceId, startingTech.raceID)
         Dim physics = startingTech.trvTechTree.Nodes(0).Nodes(0)
-        For Each project In {"Basic Physics", "Advanced Physics"}
+        ' A second click on a project already taken saves and pays for nothing more.
+        For Each project In {"Basic Physics", "Basic Physics", "Advanced Physics"}
             startingTech.trvTechTree.SelectedNode = physics.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = project)
             Assert.Equal(project, startingTech.lblProjectName.Text)
             Assert.True(startingTech.lblReqRP.ClientSize.Height >= startingTech.lblReqRP.Font.Height, "the required RP is drawn")

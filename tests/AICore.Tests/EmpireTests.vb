@@ -22,6 +22,8 @@ Public Class EmpireTests
 
         AddGame("Science", 10, 10)
         uRace.raceID = AddRace("Zorak")
+        ' The first applied project's group shares its name with a theoretical group.
+        Call New aiDBFunctions(sConnString).ExecSQL("UPDATE ResearchMaster SET ProjectTree = 'Biology' WHERE ProjectID = 8", sqlType.NonQuery)
         dtGameTime = New Date(2300, 3, 1)
         Dim form As New AICore_Research.frmResearch
         form.Show()

@@ -102,11 +102,25 @@ Public Class RaceTests
             NameRace(form, "BQ")
             form.cmdCreate.PerformClick()
             Assert.Contains("All race points must be spent: the balance must be zero.", dialogs.Shown)
+            ' Taking the Physical race with a bonus and dropping it again gives back every point.
+            dialogs.Answer = "1"
+            form.chkRace2.Checked = True
+            form.chkRace2.Checked = False
+            Assert.Equal(6, Points(form))
             form.chkResearch2.Checked = True
             form.chkTroop1.Checked = True
             Assert.Equal(0, Points(form))
             form.cmdCreate.PerformClick()
             Assert.Contains(dialogs.Shown, Function(m) m.StartsWith("The name pattern may hold only"))
+            ' A save that fails (here its atmosphere lookup) is told, and the race stays on the form.
+            Dim db As New aiDBFunctions(sConnString)
+            db.ExecSQL("ALTER TABLE Atmosphere RENAME TO AtmosphereAside", sqlType.NonQuery)
+            Dim shown = dialogs.Shown.Count
+            NameRace(form, "BVBLVA")
+            form.cmdCreate.PerformClick()
+            db.ExecSQL("ALTER TABLE AtmosphereAside RENAME TO Atmosphere", sqlType.NonQuery)
+            Assert.True(dialogs.Shown.Count > shown)
+            Assert.True(form.Visible)
             form.Close()
         End Using
         Assert.Equal(0, New crudRaces().MaxRows)
@@ -147,6 +161,13 @@ Public Class RaceTests
             form.txtConsole.Text = "CLRP"
             form.cmdExec.PerformClick()
             Assert.Empty(dictPersonality)
+            ' Each leader's modifiers are those of its own traits alone.
+            For i = 1 To 100
+                AICore_Race.aiRaceGeneration.createPersonality()
+                Assert.InRange(dictPersonality(i).incomeMod, 0, 10)
+                Assert.InRange(dictPersonality(i).rpBonus, -5, 10)
+            Next
+            dictPersonality.Clear()
         Finally
             form.Close()
         End Try
