@@ -146,6 +146,8 @@ Public Class frmEconomics
 
             If crudTemp.RowCount > 0 Then
                 For i = 0 To crudTemp.TeamID.Count - 1
+                    ' A team without a leader record shows no name, not the previous team's.
+                    psPersName = String.Empty
                     crudPers.ReadPersonalitiesByID(crudTemp.PersonalityID.Item(i))
                     If crudPers.RowCount > 0 Then psPersName = crudPers.PersonalityName(0)
                     psTeam = {crudTemp.TeamName(i).ToString, crudTemp.TeamType(i).ToString, psPersName, crudTemp.Rating(i).ToString}
@@ -253,6 +255,11 @@ Public Class frmEconomics
         ' Expects three comma-separated traits as written by btnCreatePers_Click. The second and
         ' third parts keep the leading space left by the ", " separator.
         varPersonality = Split(lblTraits.Text, ",")
+        ' Before a personality is created there are no traits to save.
+        If varPersonality.Length < 3 Then
+            MsgBox("Please create a personality first.")
+            Exit Sub
+        End If
 
         With crudTemp
             .PersonalityName.Add(0, txtName.Text)

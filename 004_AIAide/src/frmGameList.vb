@@ -6,6 +6,8 @@ Imports AICore_General.aiUtilities
 
 Public Class frmGameList
     Private _gameId As Integer
+    ''' <summary>The GameID of each list entry, in list order.</summary>
+    Private ReadOnly _gameIds As New List(Of Integer)
     'create the resource manager
     Private ReadOnly _locRm As ResourceManager = _
         New ResourceManager("AI_Aide.frmGameListStrings", GetType(frmMain).Assembly)
@@ -28,6 +30,7 @@ Public Class frmGameList
         Dim i As Integer, sData As String
 
         lstGameList.Items.Clear()
+        _gameIds.Clear()
         ' Mono raises no SelectedIndexChanged when the list is cleared, so the old pick is dropped here.
         _gameId = 0
 
@@ -38,6 +41,7 @@ Public Class frmGameList
             For i = 0 To ds.Tables(0).Rows.Count - 1
                 sData = ds.Tables(0).Rows(i).Item("GameName") & " - " & ds.Tables(0).Rows(i).Item("EmpireName") & "(" & ds.Tables(0).Rows(i).Item("CurrentDate") & ")"
                 lstGameList.Items.Add(sData)
+                _gameIds.Add(CInt(ds.Tables(0).Rows(i).Item("GameID")))
             Next
         End If
         ' Runs after the list is filled, so selectGame is set before Load can be clicked, and it
@@ -47,9 +51,8 @@ Public Class frmGameList
     End Sub
 
     Private Sub lstGameList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lstGameList.SelectedIndexChanged
-        ' The GameID is taken as list position plus one, so this holds only while the Games rows
-        ' come back in GameID order from 1 with no gaps. A cleared selection gives -1 + 1 = 0.
-        _gameId = lstGameList.SelectedIndex + 1
+        ' The GameID is the one stored for the entry at this position. A cleared selection gives 0.
+        _gameId = If(lstGameList.SelectedIndex < 0, 0, _gameIds(lstGameList.SelectedIndex))
     End Sub
 
     Private Sub cmdLoad_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdLoad.Click

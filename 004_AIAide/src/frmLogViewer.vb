@@ -39,8 +39,8 @@ Public Class frmLogViewer
         Localize()
         lblLogName.Text = ""
         ' Setting the index raises SelectedIndexChanged, which loads the first log and overwrites
-        ' the blank label set just above.
-        lstFiles.SelectedIndex = 0
+        ' the blank label set just above. An empty log folder leaves the list without a selection.
+        If lstFiles.Items.Count > 0 Then lstFiles.SelectedIndex = 0
     End Sub
 
     Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
@@ -61,6 +61,7 @@ Public Class frmLogViewer
     End Sub
 
     Private Sub mnuView_Click(sender As Object, e As EventArgs) Handles mnuView.Click
+        If lstFiles.SelectedItem Is Nothing Then Exit Sub
         rtfLog.LoadFile(sLogPath & "/" & _
                         lstFiles.SelectedItem.ToString, _
                         RichTextBoxStreamType.PlainText)
@@ -68,6 +69,8 @@ Public Class frmLogViewer
     End Sub
 
     Private Sub mnuDelete_Click(sender As Object, e As EventArgs) Handles mnuDelete.Click
+        ' The rebuilt list has no selection, so there is nothing to delete until a log is picked.
+        If lstFiles.SelectedItem Is Nothing Then Exit Sub
         File.Delete(sLogPath & "/" & _
                     lstFiles.SelectedItem.ToString)
         ' The list is rebuilt from disk so the deleted file drops out.
@@ -84,6 +87,13 @@ Public Class frmLogViewer
         ' InputBox returns an empty string on Cancel as well, so either way nothing is zipped or
         ' sent.
         If fromAddress = "" Then Exit Sub
+        ' An address the mail classes cannot read is refused before anything is zipped.
+        Try
+            Dim checkAddress As New MailAddress(fromAddress)
+        Catch ex As FormatException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         Dim folderPath As String = sLogPath
         Dim sZippedLogs As String = sZippedLogsPath & "/logs.zip"
         ' remove previous version.
@@ -96,7 +106,7 @@ Public Class frmLogViewer
         ' the Credentials line.
         sclient.UseDefaultCredentials = False 'Dont send users credentials
 
-        sclient.Credentials = New System.Net.NetworkCredential("logs.sender@mail.example", "YOUR_SMTP_PASSWORD")
+        sclient.Credentials = New System.Net.NetworkCredential("logs.sender@mail.example", My.Settings.MailPassword)
 
         sclient.Port = 587         'Gmail works on this port
         sclient.EnableSsl = True   'Gmail requires SSL
@@ -123,7 +133,8 @@ Public Class frmLogViewer
         ' Add the file attachment to this e-mail message.
         mymessage.Attachments.Add(mailAttachment)
         ' Only the send is guarded. A failure is written to the log with the attachment details
-        ' instead of being shown.
+        ' instead of being shown. The message, its attachment and the client are released
+        ' afterwards, so the zip is free for the next send.
         Try
             sclient.Send(mymessage)
         Catch
@@ -155,6 +166,9 @@ Public Class frmLogViewer
                 sb.Append(vbCrLf)
             Next
             WriteLog(sb.ToString)
+        Finally
+            mymessage.Dispose()
+            sclient.Dispose()
         End Try
     End Sub
 

@@ -597,6 +597,9 @@ GetType(frmMain).Assembly)
                         strPrompt = "FUNC>> ADDT>> "
                         If eGameState = gameState.GameNotStarted Then
                             strOut.AppendFormat("{0}{1}", strPrompt, _locRm.GetString("[NO_GAME_ACT]"))
+                        ElseIf strCommand.Length < 16 OrElse Not strCommand.Substring(10, 6).All(AddressOf Char.IsDigit) Then
+                            ' Any other argument gets the command's format and leaves the time as it is.
+                            strOut.AppendFormat("{0}{1}", strPrompt, _locRm.GetString("[ADDT]"))
                         Else
                             Dim dDays As Double
                             Dim dHours As Double
@@ -604,8 +607,8 @@ GetType(frmMain).Assembly)
 
                             ' The offsets are fixed: "FUNC ADDT " is ten characters, followed by
                             ' two digits each for days, hours and minutes. "FUNC ADDT 010230" adds
-                            ' 1 day, 2 hours and 30 minutes. The command must be at least 16
-                            ' characters long, and these six characters must be digits.
+                            ' 1 day, 2 hours and 30 minutes. The check above makes sure the six
+                            ' characters are there and are digits.
                             dDays = CDbl(strCommand.Substring(10, 2))
                             dHours = CDbl(strCommand.Substring(12, 2))
                             dMinutes = CDbl(strCommand.Substring(14, 2))

@@ -7,6 +7,8 @@ Imports AICore_Diplomacy
 Public Class frmNewGame
 
     Private _iRaceID As Integer
+    ''' <summary>The RaceID of each cboRace entry, in list order; the create-new item has 0.</summary>
+    Private ReadOnly _raceIDs As New List(Of Integer)
     ''' <summary>The research points a new game's race spends on its starting technologies.</summary>
     Private Const StartingResearchPoints As Integer = 2000
 
@@ -141,8 +143,8 @@ Public Class frmNewGame
     End Sub
     Private Sub cmdCreateRace_Click(sender As Object, e As EventArgs) Handles cmdCreateRace.Click
         Dim frmNewRace As New AICore_Race.frmRace
-        ' After a new race is made, the list is rebuilt with the create-new item first, so
-        ' positions still line up with race IDs.
+        ' After a new race is made, the list is rebuilt with the create-new item first, along
+        ' with the race IDs of its entries.
         If cboRace.Text = raceNew Then
             frmNewRace.ShowDialog(Me)
             _iRaceID = uRace.raceID
@@ -152,16 +154,18 @@ Public Class frmNewGame
             Dim dsRaces As DataSet
             Dim db As New aiDBFunctions(sConnString)
             cboRace.Items.Clear()
+            _raceIDs.Clear()
             cboRace.Items.Add(raceNew)
+            _raceIDs.Add(0)
             dsRaces = db.ReadTableAll("Races")
             Dim i As Integer
             For i = 0 To dsRaces.Tables(0).Rows.Count - 1
                 cboRace.Items.Add(dsRaces.Tables(0).Rows(i).Item("RaceName"))
+                _raceIDs.Add(CInt(dsRaces.Tables(0).Rows(i).Item("RaceID")))
             Next i
         Else
-            ' The list position serves as the race ID. Entry 0 is the create-new item, so the
-            ' first Races row gets 1.
-            _iRaceID = cboRace.SelectedIndex
+            ' The race ID stored for the picked entry.
+            _iRaceID = _raceIDs(cboRace.SelectedIndex)
             txtRace.Text = cboRace.Text
             txtRace.ForeColor = Color.FromKnownColor(KnownColor.WindowText)
         End If
@@ -178,15 +182,18 @@ Public Class frmNewGame
         Localize()
 
         cboRace.Items.Clear()
+        _raceIDs.Clear()
         ' GetString returns Nothing for a missing key. In that case the create-new item is left
         ' out.
         If Not raceNew Is Nothing Then
             cboRace.Items.Add(raceNew)
+            _raceIDs.Add(0)
         End If
 
         dsRaces = db.ReadTableAll("Races")
         For i = 0 To dsRaces.Tables(0).Rows.Count - 1
             cboRace.Items.Add(dsRaces.Tables(0).Rows(i).Item("RaceName"))
+            _raceIDs.Add(CInt(dsRaces.Tables(0).Rows(i).Item("RaceID")))
         Next i
 
     End Sub
@@ -194,7 +201,7 @@ Public Class frmNewGame
         Dim frmView As New AICore_Race.frmViewRace
         ' Entry 0 is the create-new item, so there is nothing to view.
         If cboRace.SelectedIndex > 0 Then
-            AICore_Race.frmViewRace.RaceID = cboRace.SelectedIndex
+            AICore_Race.frmViewRace.RaceID = _raceIDs(cboRace.SelectedIndex)
             frmView.Show()
         Else
             MsgBox(selectRace)

@@ -70,6 +70,18 @@ Public Class frmOptions
     Private Sub cmdApply_Click(sender As System.Object, e As System.EventArgs) Handles cmdApply.Click
         Dim currLocal As String = cboLocal.Text
 
+        ' A language or voice name that is not known is refused before anything changes.
+        Try
+            Dim knownCulture As New CultureInfo(currLocal)
+            If chkVoice.Checked Then
+                Dim knownVoice As New System.Speech.Synthesis.SpeechSynthesizer()
+                knownVoice.SelectVoice(cboVoices.Text)
+            End If
+        Catch ex As ArgumentException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
+
         'Update settings
         bDebugMode = chkDebug.Checked
         bVoiceEnabled = chkVoice.Checked
@@ -80,13 +92,13 @@ Public Class frmOptions
         If bVoiceEnabled Then
             selectedVoice = cboVoices.Text
             gameSynth = New System.Speech.Synthesis.SpeechSynthesizer()
-            ' SelectVoice throws if the combo text matches no installed voice name.
+            ' The name was checked above, so SelectVoice finds an installed voice.
             gameSynth.SelectVoice(selectedVoice)
             gameSynth.SpeakAsync("Voice Response Initialized")
         End If
 
         bLocalizationSet = False
-        ' An unknown culture name throws here, before any setting below is saved.
+        ' The culture name was checked above.
         currCultureInfo = New CultureInfo(currLocal)
 
         'Update Settings

@@ -21,6 +21,9 @@ Public Class CampaignTests
         TestDatabase.Fresh()
         ' The first applied project's group shares its name with a theoretical group.
         Call New aiDBFunctions(sConnString).ExecSQL("UPDATE ResearchMaster SET ProjectTree = 'Biology' WHERE ProjectID = 8", sqlType.NonQuery)
+        ' A deleted race leaves a gap, so the list position is not the race's ID.
+        AddRace("Gone")
+        Call New aiDBFunctions(sConnString).ExecSQL("DELETE FROM Races WHERE RaceID = 1", sqlType.NonQuery)
         Dim raceId = AddRace("Zorak")
         Using dialogs As New Dialogs With {.Answer = "sm1"}
             Dim form As New AI_Aide.frmNewGame
@@ -76,6 +79,9 @@ Public Class CampaignTests
     Public Sub LoadGameRestoresTheGameItsDateRaceAndAtmosphere()
         TestDatabase.Fresh()
         AddRace("Zorak")
+        ' A deleted game leaves a gap, so the list position is not the game's ID.
+        AddGame("Gone", 1, 1)
+        Call New aiDBFunctions(sConnString).ExecSQL("DELETE FROM Games WHERE GameID = 1", sqlType.NonQuery)
         Using dialogs As New Dialogs With {.Answer = "pw"}
             Dim newGame As New AI_Aide.frmNewGame
             newGame.Show()
@@ -131,6 +137,13 @@ Public Class CampaignTests
 
             form.txtConsole.Text = "FUNC ADDT 010230"
             form.cmdExec.PerformClick()
+            Assert.Equal(New Date(2300, 2, 2, 3, 0, 0), dtGameTime)
+            ' A short or non-numeric argument gets the format and leaves the time alone.
+            For Each sCommand In {"FUNC ADDT 12", "FUNC ADDT 01AB30"}
+                form.txtConsole.Text = sCommand
+                form.cmdExec.PerformClick()
+                Assert.Contains("FUNC ADDT DDHHMM", form.txtConsoleOut.Text)
+            Next
             Assert.Equal(New Date(2300, 2, 2, 3, 0, 0), dtGameTime)
             form.txtConsole.Text = "SAVE"
             form.cmdExec.PerformClick()

@@ -57,6 +57,8 @@ Public Class EmpireTests
             Dim form As New AI_Aide.frmEconomics
             form.Show()
             form.tabEcon.SelectedIndex = 3
+            form.btnSavePers.PerformClick()
+            Assert.Contains("Please create a personality first.", dialogs.Shown)
             For i = 1 To 2
                 form.btnCreatePers.PerformClick()
                 form.btnSavePers.PerformClick()
@@ -69,6 +71,9 @@ Public Class EmpireTests
             form.cboType.SelectedIndex = 2
             form.txtTeamName.Text = "Shadows"
             form.btnSaveTeam.PerformClick()
+            form.cboLeader.SelectedIndex = -1
+            form.txtTeamName.Text = "Loners"
+            form.btnSaveTeam.PerformClick()
             Dim leader = form.cboLeader.Items(1).ToString
             form.Close()
 
@@ -77,6 +82,8 @@ Public Class EmpireTests
             Assert.Equal(2, again.grdPersonalities.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
             Dim team = again.grdTeams.Rows(0)
             Assert.Equal({"Shadows", "Espionage", leader}, {team.Cells(0).Value, team.Cells(1).Value, team.Cells(2).Value})
+            ' A team without a leader shows none, not the leader of the team before it.
+            Assert.Equal({"Loners", ""}, {again.grdTeams.Rows(1).Cells(0).Value, again.grdTeams.Rows(1).Cells(2).Value})
             again.Close()
         End Using
     End Sub

@@ -75,6 +75,16 @@ Public Class OptionTests
 
         Dim form As New AI_Aide.frmOptions
         form.Show()
+        ' A language that is not known is refused, and nothing changes.
+        Using dialogs As New Dialogs
+            form.cboLocal.Text = "klingon"
+            form.chkDebug.Checked = Not saved
+            form.cmdApply.PerformClick()
+            Assert.NotEmpty(dialogs.Shown)
+            Assert.Equal(saved, bDebugMode)
+            Assert.Equal("en-US", AI_Aide.My.Settings.Localization)
+        End Using
+        form.cboLocal.Text = "en-US"
         form.chkDebug.Checked = True
         form.chkAlarm.Checked = True
         form.nudAlarm.Value = 15
@@ -100,6 +110,16 @@ Public Class OptionTests
     <Fact>
     Public Sub LogViewerListsShowsAndDeletesTheLogs()
         TestDatabase.Fresh()
+        ' An empty log folder opens as an empty list.
+        Dim logs = sLogPath
+        sLogPath = Path.Combine(sDBPath, "NoLogs")
+        Directory.CreateDirectory(sLogPath)
+        Dim empty As New AI_Aide.frmLogViewer
+        empty.Show()
+        Assert.Equal(0, empty.lstFiles.Items.Count)
+        empty.mnuDelete.PerformClick()
+        empty.Close()
+        sLogPath = logs
         AICore_General.aiUtilities.WriteLog("about the game", AICore_General.aiUtilities.logFiles.GameLog)
         Dim form As New AI_Aide.frmLogViewer
         form.Show()
@@ -113,6 +133,10 @@ Public Class OptionTests
             Assert.Contains("about the game", Clipboard.GetText())
             form.mnuDelete.PerformClick()
             Assert.DoesNotContain("Game.log", form.lstFiles.Items.Cast(Of String))
+            ' The rebuilt list has no selection, so a second Delete removes nothing.
+            Dim left = form.lstFiles.Items.Count
+            form.mnuDelete.PerformClick()
+            Assert.Equal(left, Directory.GetFiles(sLogPath).Length)
             Assert.False(File.Exists(Path.Combine(sLogPath, "Game.log")))
             form.Close()
         End Using
@@ -176,9 +200,13 @@ Public Class LogMailTests
         Dim smtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format("""{0}"" ""{1}"" /etc/ai-aide/smtp.crt /etc/ai-aide/smtp.key", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "smtpserver.py"), inbox)) With {.UseShellExecute = False})
         Try
             Threading.Thread.Sleep(1500)
-            Using dialogs As New Dialogs With {.Answer = "player@example.org"}
+            Using dialogs As New Dialogs With {.Answer = "player at example"}
                 Dim form As New AI_Aide.frmLogViewer
                 form.Show()
+                ' An address that is not one is answered, and nothing is sent.
+                form.btnMail.PerformClick()
+                Assert.Equal(2, dialogs.Shown.Count)
+                dialogs.Answer = "player@example.org"
                 form.btnMail.PerformClick()
                 form.Close()
             End Using
