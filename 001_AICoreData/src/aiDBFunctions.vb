@@ -166,7 +166,7 @@ Public Class aiDBFunctions
     ''' <summary>
     ''' Creates an empty database file, runs every script listed in SQL\SQL_Index.txt, then the
     ''' insert scripts listed in SQL\SQL_Insert.txt. Both paths are relative to the working
-    ''' directory. Most failures start the whole method over, including file creation.
+    ''' directory. A failure returns False.
     ''' </summary>
     Public Function RegenerateDatabase() As Boolean
         Dim sql As String
@@ -182,7 +182,7 @@ Public Class aiDBFunctions
             transString = "Error Source: " & ex.Source & vbCrLf & "Error Message: " & ex.Message
             RaiseEvent DBError(transString, 1009, "Function:Regenerate Database", "Create db File")
             WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
-            Return RegenerateDatabase()
+            Return False
         End Try
         _sqlConn.ConnectionString = _sConn
         transString = _sConn
@@ -194,7 +194,7 @@ Public Class aiDBFunctions
                     file = My.Computer.FileSystem.OpenTextFileReader("SQL/SQL_Index.txt")
                 Else
                     WriteLog("SQL_Index file is missing.", logFiles.DB, logLevel.errorOnly)
-                    Return RegenerateDatabase()
+                    Return False
                 End If
                 Dim line As String
                 WriteLog("Reading SQL_Index file...", logFiles.DB, logLevel.all)
@@ -214,7 +214,7 @@ Public Class aiDBFunctions
                         Catch ex As Exception
                             RaiseEvent DBError(ex.Message, 1011, "Function:Regenerate Database", sql)
                             WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
-                            Return RegenerateDatabase()
+                            Return False
                         End Try
                     End If
                 Loop
@@ -227,7 +227,7 @@ Public Class aiDBFunctions
                     file.Close()
                 Else
                     WriteLog("SQL_Insert file is missing.", logFiles.DB, logLevel.errorOnly)
-                    Return RegenerateDatabase()
+                    Return False
                 End If
             Catch ex As Exception
                 ' A failure caught here is reported without starting over; the method goes on to
@@ -238,7 +238,7 @@ Public Class aiDBFunctions
         Catch ex As Exception
             RaiseEvent DBError(ex.Message, 1012, "Function:Regenerate Database", "Read SQL Index File failed")
             WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
-            Return RegenerateDatabase()
+            Return False
         End Try
         _sqlCommand.Dispose()
         _sqlConn.Close()
@@ -269,13 +269,15 @@ Public Class aiDBFunctions
         Return bRtn
     End Function
     ''' <summary>
-    ''' sTable is placed into the SQL as given, so it must be a valid table name. The instance
-    ''' connection must be closed on entry, because Open is called unconditionally.
+    ''' sTable is placed into the SQL as given, so it must be a valid table name. A connection
+    ''' left open by Insert or ExecSQL is used as it is.
     ''' </summary>
     Public Function ReadTableAll(ByVal sTable As String) As DataSet
         Dim ds As DataSet
-        _sqlConn.ConnectionString = _sConn
-        _sqlConn.Open()
+        If _sqlConn.State <> ConnectionState.Open Then
+            _sqlConn.ConnectionString = _sConn
+            _sqlConn.Open()
+        End If
         Try
             Dim _sda As New SQLiteDataAdapter("Select * from " & sTable, _sConn)
             ds = New DataSet
@@ -293,12 +295,14 @@ Public Class aiDBFunctions
 
     ''' <summary>
     ''' Keys are schema row indexes, so skipped non-table rows leave gaps. For example, rows [table
-    ''' A, other, table B] give keys 0 and 2. The connection must be closed on entry.
+    ''' A, other, table B] give keys 0 and 2. A connection left open is used as it is.
     ''' </summary>
     Public Function GetTableList() As Hashtable
         Dim arr As New Hashtable
-        _sqlConn.ConnectionString = _sConn
-        _sqlConn.Open()
+        If _sqlConn.State <> ConnectionState.Open Then
+            _sqlConn.ConnectionString = _sConn
+            _sqlConn.Open()
+        End If
         Try
             Dim schema As DataTable = _sqlConn.GetSchema(SQLiteMetaDataCollectionNames.Tables)
             For i As Integer = 0 To schema.Rows.Count - 1
@@ -311,9 +315,10 @@ Public Class aiDBFunctions
             RaiseEvent DBError(ex.Message, 1008, "Function:GetTableList", "")
             WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
         Finally
-            ' The command is disposed here, so Init is needed before it is used again.
+            ' The command is disposed here, and Init gives a fresh one for later calls.
             _sqlCommand.Dispose()
             _sqlConn.Close()
+            Me.Init()
         End Try
         Return arr
     End Function

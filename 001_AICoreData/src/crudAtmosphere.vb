@@ -11,10 +11,9 @@ Public Class crudAtmosphere
 
 #Region "Parameters, Properties, & Variables"
     ''' <summary>
-    ''' Shared across all crudAtmosphere instances; it holds the count from the last ReadAtmosphere
-    ''' on any of them.
+    ''' The count from this instance's last ReadAtmosphere; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 #End Region
 
 #Region "Public Parameters"
@@ -42,6 +41,7 @@ Public Class crudAtmosphere
             Dim sc As New aiDBFunctions(aiGlobals.sConnString)
             ' Counts by loading every row; each access runs a new query.
             Dim dsReturnVal As DataSet = sc.ExecSQL("SELECT * FROM Atmosphere", sqlType.ExecuteReader)
+            sc.Close()
             Return dsReturnVal.Tables(0).Rows.Count
         End Get
     End Property
@@ -65,6 +65,7 @@ Public Class crudAtmosphere
     Public Sub Clear()
         AtmosphereID.Clear()
         Name.Clear()
+        _rowCount = 0
     End Sub
 #End Region
 
@@ -113,8 +114,10 @@ Public Class crudAtmosphere
 
         Dim i As Integer
         ' There is no Try here. A failing query or a NULL value reaches the caller, and entries
-        ' added before the failure stay in the dictionaries.
+        ' added before the failure stay in the dictionaries. The rows are in hand, so the
+        ' connection is closed at once, whatever follows.
         dsReturnVal = sc.ExecSQL(sb.ToString, sqlType.ExecuteReader)
+        sc.Close()
 
         i = 0
         Do Until i = dsReturnVal.Tables(0).Rows.Count

@@ -13,9 +13,9 @@ Public Class crudColonies
 
 #Region "Parameters, Properties, & Variables"
     ''' <summary>
-    ''' Shared, so every crudColonies instance reports the count from whichever instance read last.
+    ''' The count from this instance's last read; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 #End Region
 
 #Region "Public Parameters"
@@ -34,6 +34,7 @@ Public Class crudColonies
             Dim sc As New aiDBFunctions(aiGlobals.sConnString)
             ' Loads every row to count them; each access runs a new query.
             Dim dsReturnVal As DataSet = sc.ExecSQL("SELECT * FROM Colonies", sqlType.ExecuteReader)
+            sc.Close()
             Return dsReturnVal.Tables(0).Rows.Count
         End Get
     End Property
@@ -71,6 +72,7 @@ Public Class crudColonies
         BodyID.Clear()
         GameID.Clear()
         RaceID.Clear()
+        _rowCount = 0
     End Sub
 #End Region
 
@@ -100,9 +102,8 @@ Public Class crudColonies
             ' SQLite's last_insert_rowid() reports the last insert made on its own connection. It
             ' is read through the same sc, after the INSERT and before sc.Close() in Finally.
             dsReturnVal = sc.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
-            ' The new key is stored under index 1, not 0. Add throws if index 1 already holds a
-            ' value; the catch logs that and the inserted row remains.
-            ColonyID.Add(1, CInt(dsReturnVal.Tables(0).Rows(0)(0)))
+            ' The new key is stored under index 0, where Update and Delete read it.
+            ColonyID(0) = CInt(dsReturnVal.Tables(0).Rows(0)(0))
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)

@@ -11,9 +11,9 @@ Public Class crudEmpireTitles
 
 #Region "Properties"
     ''' <summary>
-    ''' Shared across instances, so RowCount reflects the most recent read by any crudEmpireTitles.
+    ''' The count from this instance's last read; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     Public Property TitleID As Dictionary(Of Integer, Integer)
     Public Property Title As Dictionary(Of Integer, String)
@@ -27,6 +27,7 @@ Public Class crudEmpireTitles
         Get
             Dim dBAccess As aiDBFunctions = New aiDBFunctions(sConnString)
             Dim rs As DataSet = dBAccess.ExecSQL("SELECT * FROM EmpireTitles", sqlType.ExecuteReader)
+            dBAccess.Close()
             Return rs.Tables(0).Rows.Count
         End Get
     End Property
@@ -52,6 +53,7 @@ Public Class crudEmpireTitles
         Title.Clear()
         Prefix.Clear()
         Suffix.Clear()
+        _rowCount = 0
     End Sub
 
 #End Region

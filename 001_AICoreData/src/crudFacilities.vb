@@ -3,12 +3,11 @@ Imports AICore_General.aiGlobals
 ''' <remarks>A facility can take one of 2 forms: a leadership role...i.e. Science, Diplomacy or it can be a building.</remarks>
 Public Class crudFacilities
     'fields
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
     'Properties
     Public ReadOnly Property RowCount As Integer
         Get
-            ' _rowCount is Shared, so this reports the row count of the most recent successful
-            ' read by any crudFacilities instance.
+            ' The row count of this instance's last successful read; 0 after Clear.
             Return _rowCount
         End Get
     End Property
@@ -23,6 +22,7 @@ Public Class crudFacilities
             'need to populate this with the max rows when the 'SetUp' function is run
             Dim results As DataSet
             results = myDB.execSQL("SELECT * FROM Facilities", sqlType.ExecuteReader)
+            myDB.Close()
             Return results.Tables(0).Rows.Count
         End Get
     End Property
@@ -52,6 +52,7 @@ Public Class crudFacilities
         LeaderID.Clear()
         SlotsUsed.Clear()
         SlotType.Clear()
+        _rowCount = 0
     End Sub
 
     ''' <summary>

@@ -1,7 +1,7 @@
 Imports AICore_General.aiUtilities
 
 Public Class crudFacilityType
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     Public ReadOnly Property RowCount As Integer
         Get
@@ -13,6 +13,7 @@ Public Class crudFacilityType
         Get
             Dim tDB As New aiDBFunctions(AICore_General.aiGlobals.sConnString)
             Dim dSet As DataSet = tDB.ExecSQL("SELECT * FROM FacilityType", sqlType.ExecuteReader)
+            tDB.Close()
             Return dSet.Tables(0).Rows.Count
         End Get
     End Property
@@ -63,6 +64,8 @@ Public Class crudFacilityType
         OrbitalSlots.Clear()
         Cost.Clear()
         Description.Clear()
+
+        _rowCount = 0
 
     End Sub
 
@@ -167,6 +170,9 @@ Public Class crudFacilityType
 
         If fieldList.ContainsValue("TypeID") Then
             sbSQL.AppendFormat("TypeID={0},", TypeID(0))
+        End If
+        If fieldList.ContainsValue("Name") Then
+            sbSQL.AppendFormat("Name='{0}',", Name(0).Replace("'", "''"))
         End If
         If fieldList.ContainsValue("ImprovementPts") Then
             sbSQL.AppendFormat("ImprovementPts='{0}',", ImprovementPts(0))

@@ -12,9 +12,9 @@ Public Class crudGames
 #Region " Property Declarations "
 
     ''' <summary>
-    ''' This field is Shared, so RowCount gives the count from the last ReadGames on any instance.
+    ''' RowCount gives the count from this instance's last ReadGames; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
     Public Property GameID As Dictionary(Of Integer, Integer)
     Public Property GameName As Dictionary(Of Integer, String)
     Public Property EmpireName As Dictionary(Of Integer, String)
@@ -39,6 +39,8 @@ Public Class crudGames
             Dim ds As DataSet
 
             ds = db.ExecSQL("SELECT * FROM Games", sqlType.ExecuteReader)
+
+            db.Close()
 
             Return ds.Tables(0).Rows.Count
         End Get
@@ -96,6 +98,7 @@ Public Class crudGames
         SMPassword.Clear()
         CurrentDate.Clear()
         CurrentTime.Clear()
+        _rowCount = 0
     End Sub
 
     ''' <summary>
@@ -140,7 +143,7 @@ Public Class crudGames
             ' must run before db.Close.
             ds = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
 
-            Me.GameID.Add(1, ds.Tables(0).Rows(0).Item(0))
+            Me.GameID(0) = ds.Tables(0).Rows(0).Item(0)
 
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & HidePassword(sb.ToString, pw))
@@ -204,8 +207,8 @@ Public Class crudGames
                 x += 1
             Loop
 
-            ' Only set when the loop finishes. After an exception, _rowCount keeps its earlier
-            ' value.
+            ' Only set when the loop finishes. After an exception, _rowCount stays at the 0 that
+            ' Clear set.
             _rowCount = x
 
         Catch ex As Exception

@@ -9,9 +9,9 @@ Public Class crudLedger
 
 #Region "Parameters, Properties, & Variables"
     ''' <summary>
-    ''' Shared, so every crudLedger instance reports the count from whichever instance read last.
+    ''' The count from this instance's last read; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 #End Region
 
 #Region "Public Parameters"
@@ -31,6 +31,7 @@ Public Class crudLedger
             Dim sc As New aiDBFunctions(aiGlobals.sConnString)
             ' Loads every row just to count them; each access runs a new query.
             Dim dsReturnVal As DataSet = sc.ExecSQL("SELECT * FROM Ledger", sqlType.ExecuteReader)
+            sc.Close()
             Return dsReturnVal.Tables(0).Rows.Count
         End Get
     End Property
@@ -71,6 +72,7 @@ Public Class crudLedger
         LineCost.Clear()
         LineDate.Clear()
         LineTime.Clear()
+        _rowCount = 0
     End Sub
 #End Region
 
@@ -93,7 +95,7 @@ Public Class crudLedger
         ' Doubling each single quote keeps the text inside the SQL string literal, e.g. O'Neil is
         ' written as 'O''Neil'.
         sb.AppendFormat("'{0}', ", Replace(LineItem(0), "'", "''"))
-        sb.AppendFormat("{0}, ", LineCost(0))
+        sb.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", LineCost(0))
         sb.AppendFormat("'{0}', ", LineDate(0))
         sb.AppendFormat("'{0}')", LineTime(0))
 
@@ -104,9 +106,8 @@ Public Class crudLedger
             ' is therefore read through the same sc, right after the INSERT and before sc.Close()
             ' runs in Finally.
             dsReturnVal = sc.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
-            ' The new key is stored under index 1, not 0. Add throws if index 1 already holds a
-            ' value; the catch logs that and the inserted row stays in the table.
-            LedgerID.Add(1, CInt(dsReturnVal.Tables(0).Rows(0)(0)))
+            ' The new key is stored under index 0, where Update and Delete read it.
+            LedgerID(0) = CInt(dsReturnVal.Tables(0).Rows(0)(0))
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
@@ -225,7 +226,7 @@ Public Class crudLedger
         ' Only the dictionary values are checked, and they must equal these column names exactly;
         ' the keys are ignored. Every new value is taken from index 0 of its property.
         If fieldList.ContainsValue("LineItem") Then sb.AppendFormat("LineItem = '{0}',", Replace(LineItem(0), "'", "''"))
-        If fieldList.ContainsValue("LineCost") Then sb.AppendFormat("LineCost = {0},", LineCost(0))
+        If fieldList.ContainsValue("LineCost") Then sb.AppendFormat(Globalization.CultureInfo.InvariantCulture, "LineCost = {0},", LineCost(0))
         If fieldList.ContainsValue("LineDate") Then sb.AppendFormat("LineDate = '{0}', ", LineDate(0))
         If fieldList.ContainsValue("LineTime") Then sb.AppendFormat("LineTime = '{0}' ", LineTime(0))
         ' TrimEnd() drops the trailing space, then TrimEnd(","c) drops the trailing comma,

@@ -7,10 +7,10 @@ Imports AICore_General
 ''' </summary>
 Public Class crudPersonalities
     ''' <summary>
-    ''' This is Shared, so every instance sees the count from the most recent successful read by
-    ''' any instance.
+    ''' The count from this instance's most recent successful read; Clear sets it to 0, so a
+    ''' failed read leaves 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     ' Data Members.
     Public Property PersonalityID As Dictionary(Of Integer, Integer)
@@ -48,6 +48,8 @@ Public Class crudPersonalities
             Dim DBFunctions As New aiDBFunctions(aiGlobals.sConnString)
             Dim readPers As DataSet
             readPers = DBFunctions.ExecSQL("SELECT * FROM Personality", sqlType.ExecuteReader)
+
+            DBFunctions.Close()
 
             Return readPers.Tables(0).Rows.Count()
         End Get
@@ -123,6 +125,7 @@ Public Class crudPersonalities
         Loyalty.Clear()
         BirthDate.Clear()
         GameID.Clear()
+        _rowCount = 0
     End Sub
 
     ' CREATE: Creates a new record in the DB.
@@ -159,7 +162,7 @@ Public Class crudPersonalities
         strSQL.AppendFormat("{0}, ", JumpMod(0))
         strSQL.AppendFormat("{0}, ", Loyalty(0))
         strSQL.AppendFormat("{0}, ", CostMod(0))
-        strSQL.AppendFormat("{0}, ", XPRate(0))
+        strSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", XPRate(0))
         strSQL.AppendFormat("'{0}',", BirthDate(0))
         strSQL.AppendFormat("{0})", GameID(0))
         Try
@@ -170,9 +173,8 @@ Public Class crudPersonalities
 
             ' Insert Successful - Get Personality ID of last record created.
             Dim dsReadPers As DataSet = DBFunctions.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
-            ' The new ID is stored under key 1, not 0. Add throws if key 1 is already present,
-            ' and that exception lands in the Catch below after the row was already inserted.
-            PersonalityID.Add(1, CInt(dsReadPers.Tables(0).Rows(0).Item(0)))
+            ' The new ID is stored under key 0, with the values it was made from.
+            PersonalityID(0) = CInt(dsReadPers.Tables(0).Rows(0).Item(0))
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
@@ -301,7 +303,7 @@ Public Class crudPersonalities
         strSQL.AppendFormat("JumpMod = {0}, ", JumpMod(0))
         strSQL.AppendFormat("Loyalty = {0}, ", Loyalty(0))
         strSQL.AppendFormat("CostMod = {0}, ", CostMod(0))
-        strSQL.AppendFormat("XPRate = {0},", XPRate(0))
+        strSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "XPRate = {0},", XPRate(0))
         strSQL.AppendFormat("BirthDate = '{0}',", BirthDate(0))
         strSQL.AppendFormat("GameID = {0}", GameID(0))
         ' Without this WHERE, every row in Personality would be updated.

@@ -5,9 +5,9 @@ Imports AICore_General.aiGlobals
 ''' </summary>
 Public Class crudProgramInfo
     ''' <summary>
-    ''' Shared, so RowCount reflects the last ReadProgramInfo on any instance.
+    ''' RowCount reflects this instance's last ReadProgramInfo; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
     Public Property ProgramInfoID As Dictionary(Of Integer, Integer)
     Public Property Version As Dictionary(Of Integer, String)
     Public Property ComponentName As Dictionary(Of Integer, String)
@@ -23,6 +23,7 @@ Public Class crudProgramInfo
             Dim ds As DataSet
             ' Reads and counts every row each time the property is read.
             ds = _aiDB.ExecSQL("SELECT * FROM ProgramInfo", sqlType.ExecuteReader)
+            _aiDB.Close()
             Return ds.Tables(0).Rows.Count
         End Get
     End Property
@@ -38,6 +39,7 @@ Public Class crudProgramInfo
         ProgramInfoID.Clear()
         Version.Clear()
         ComponentName.Clear()
+        _rowCount = 0
     End Sub
     Public Sub ReadProgramInfo(queryType As queryType, Optional whereClause As String = "")
         Dim _ds As DataSet

@@ -9,9 +9,9 @@ Public Class crudRaceGame
 
 #Region "Properties"
     ''' <summary>
-    ''' Shared across instances, so RowCount reports the most recent read by any instance.
+    ''' RowCount reports this instance's most recent read; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     Public Property RaceID As Dictionary(Of Integer, Integer)
     Public Property GameID As Dictionary(Of Integer, Integer)
@@ -21,6 +21,7 @@ Public Class crudRaceGame
 
             Dim dBAccess As aiDBFunctions = New aiDBFunctions(sConnString)
             Dim rs As DataSet = dBAccess.ExecSQL("SELECT * FROM RaceGame", sqlType.ExecuteReader)
+            dBAccess.Close()
             Return rs.Tables(0).Rows.Count
 
         End Get
@@ -44,6 +45,7 @@ Public Class crudRaceGame
     Public Sub Clear()
         RaceID.Clear()
         GameID.Clear()
+        _rowCount = 0
     End Sub
 
 #End Region

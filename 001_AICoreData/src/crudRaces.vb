@@ -4,7 +4,7 @@ Imports AICore_General.aiGlobals
 Imports AICore_General.aiUtilities
 
 Public Class crudRaces
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
     Public ReadOnly Property RowCount As Integer
         Get
             Return _rowCount
@@ -18,6 +18,7 @@ Public Class crudRaces
         Get
             Dim qDB As New aiDBFunctions(sConnString)
             Dim ds As DataSet = qDB.ExecSQL("SELECT * FROM Races", sqlType.ExecuteReader)
+            qDB.Close()
             Return ds.Tables(0).Rows.Count
         End Get
     End Property
@@ -100,6 +101,7 @@ Public Class crudRaces
         IsPlayer.Clear()
         RaceColor.Clear()
         NamePattern.Clear()
+        _rowCount = 0
     End Sub
     Public Sub CreateRaces()
         Dim DB As New aiDBFunctions(sConnString)
@@ -131,7 +133,7 @@ Public Class crudRaces
         sql.AppendFormat("{0}, ", GroundMod(0))
         sql.AppendFormat("{0}, ", SpaceMod(0))
         sql.AppendFormat("{0}, ", ResearchMod(0))
-        sql.AppendFormat("{0}, ", TaxRate(0))
+        sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", TaxRate(0))
         sql.AppendFormat("{0}, ", IsPlayer(0))
         sql.AppendFormat("'{0}', ", SqlText(RaceColor(0)))
         sql.AppendFormat("'{0}')", SqlText(NamePattern(0)))
@@ -144,7 +146,7 @@ Public Class crudRaces
             'so we know what it is.
             Dim ds As DataSet = DB.ExecSQL("SELECT last_insert_rowid();",
                 sqlType.ExecuteReader)
-            RaceID.Add(1, CInt(ds.Tables(0).Rows(0)(0)))
+            RaceID(0) = CInt(ds.Tables(0).Rows(0)(0))
         Catch ex As Exception
             ' CreateRaces returns nothing, so these log entries are the only record that an insert
             ' failed.
@@ -188,7 +190,7 @@ Public Class crudRaces
             While i <> ds.Tables(0).Rows.Count
                 rowData = ds.Tables(0).Rows(i)
                 ' A NULL column makes CType throw. The Catch then logs the error, leaves the
-                ' dictionaries partly filled and leaves RowCount at its previous value.
+                ' dictionaries partly filled and leaves RowCount at the 0 that Clear set.
                 RaceID.Add(i, CType(rowData.Item("RaceID"), Integer))
                 RaceName.Add(i, CType(rowData.Item("RaceName"), String))
                 RacePlural.Add(i, CType(rowData.Item("RacePlural"), String))
@@ -216,7 +218,7 @@ Public Class crudRaces
                 rowData = Nothing
                 i += 1
             End While
-            ' _rowCount is Shared, so RowCount reflects the last successful read by any instance.
+            ' RowCount reflects this instance's last successful read.
             _rowCount = i
         Catch ex As Exception
             WriteLog("SQL Executed: " + sql.ToString,
@@ -261,7 +263,7 @@ Public Class crudRaces
         If fieldList.ContainsValue("GroundCombatMod") Then sql.AppendFormat("GroundCombatMod={0},", GroundMod(0))
         If fieldList.ContainsValue("SpaceCombatMod") Then sql.AppendFormat("SpaceCombatMod={0},", SpaceMod(0))
         If fieldList.ContainsValue("ResearchMod") Then sql.AppendFormat("ResearchMod={0},", ResearchMod(0))
-        If fieldList.ContainsValue("TaxRate") Then sql.AppendFormat("TaxRate={0},", TaxRate(0))
+        If fieldList.ContainsValue("TaxRate") Then sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "TaxRate={0},", TaxRate(0))
         If fieldList.ContainsValue("IsPlayer") Then sql.AppendFormat("IsPlayer={0},", IsPlayer(0))
         If fieldList.ContainsValue("RGB") Then sql.AppendFormat("RGB='{0}',", SqlText(RaceColor(0)))
         ' NamePattern is appended without a trailing comma, so it must stay the last column

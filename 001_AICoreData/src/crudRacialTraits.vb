@@ -3,12 +3,12 @@ Imports AICore_General.aiGlobals
 
 Public Class crudRacialTraits
 
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     Public ReadOnly Property RowCount As Integer
         Get
-            ' Shared, so this reflects the most recent successful read by any crudRacialTraits
-            ' instance.
+            ' This instance's most recent successful read; Clear sets it to 0, so a failed read
+            ' leaves 0.
             Return _rowCount
         End Get
     End Property
@@ -22,6 +22,7 @@ Public Class crudRacialTraits
             'need to populate this with the max rows when the 'SetUp' function is run
             Dim results As DataSet
             results = myDB.execSQL("SELECT * FROM RacialTraits", sqlType.ExecuteReader)
+            myDB.Close()
             Return results.Tables(0).Rows.Count
         End Get
     End Property
@@ -41,6 +42,7 @@ Public Class crudRacialTraits
         'must be implemented
         RaceID.Clear()
         Trait.Clear()
+        _rowCount = 0
     End Sub
 
     ''' <summary>

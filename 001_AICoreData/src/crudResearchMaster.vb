@@ -7,10 +7,9 @@ Imports AICore_General
 Public Class crudResearchMaster
 
     ' Private and public properties
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
     ''' <summary>
-    ''' This is backed by a Shared field, so it reports the row count of the last successful read by
-    ''' any instance, not just this one.
+    ''' The row count of this instance's last successful read; 0 after Clear.
     ''' </summary>
     Public ReadOnly Property RowCount As Integer
         Get
@@ -28,6 +27,7 @@ Public Class crudResearchMaster
             Dim ds As DataSet
 
             ds = db.ExecSQL("SELECT * FROM ResearchMaster", sqlType.ExecuteReader)
+            db.Close()
             Return (ds.Tables(0).Rows.Count)
         End Get
     End Property
@@ -69,6 +69,7 @@ Public Class crudResearchMaster
         PreReq1.Clear()
         PreReq2.Clear()
         Description.Clear()
+        _rowCount = 0
     End Sub
 
     ' Insert a new record
@@ -94,8 +95,8 @@ Public Class crudResearchMaster
             ' Sun's Core becomes 'Sun''s Core'.
             sb.AppendFormat("'{0}', ", Replace(ProjectName(intCounter), "'", "''"))
             sb.AppendFormat("{0}, ", InitCost(intCounter))
-            ' ContinueCost is a Double, written unquoted with current-culture formatting.
-            sb.AppendFormat("{0}, ", ContinueCost(intCounter))
+            ' ContinueCost is a Double, written unquoted with a decimal point whatever the culture.
+            sb.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", ContinueCost(intCounter))
             sb.AppendFormat("'{0}', ", Replace(ProjectType(intCounter), "'", "''"))
             sb.AppendFormat("'{0}', ", Replace(ProjectTree(intCounter), "'", "''"))
             sb.AppendFormat("{0}, ", ReqRP(intCounter))
@@ -121,8 +122,8 @@ Public Class crudResearchMaster
             ' get the last id value inserted into the db
             ds = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
 
-            ' Load the ID
-            ProjectID.Add(1, CType(ds.Tables(0).Rows(0).Item(0), Integer))
+            ' Load the ID of the last record inserted, under its own key
+            ProjectID(ProjectID.Count - 1) = CType(ds.Tables(0).Rows(0).Item(0), Integer)
 
         Catch ex As Exception
             ' Failures are logged with the statement and not rethrown, so callers get no signal
@@ -230,7 +231,7 @@ Public Class crudResearchMaster
             sb.AppendFormat("InitCost={0},", InitCost(0))
         End If
         If fieldList.ContainsValue("ContinueCost") Then
-            sb.AppendFormat("ContinueCost={0},", ContinueCost(0))
+            sb.AppendFormat(Globalization.CultureInfo.InvariantCulture, "ContinueCost={0},", ContinueCost(0))
         End If
         If fieldList.ContainsValue("ProjectType") Then
             sb.AppendFormat("ProjectType='{0}',", Replace(ProjectType(0), "'", "''"))

@@ -9,10 +9,9 @@ Imports AICore_General
 Public Class crudResearchProject
 
     ' Private and public properties
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
     ''' <summary>
-    ''' This is backed by a Shared field, so it reports the row count of the last successful read by
-    ''' any instance, not just this one.
+    ''' The row count of this instance's last successful read; 0 after Clear.
     ''' </summary>
     Public ReadOnly Property RowCount As Integer
         Get
@@ -30,6 +29,7 @@ Public Class crudResearchProject
             Dim ds As DataSet
 
             ds = db.ExecSQL("SELECT * FROM ResearchProject", sqlType.ExecuteReader)
+            db.Close()
             Return (ds.Tables(0).Rows.Count)
         End Get
     End Property
@@ -62,6 +62,7 @@ Public Class crudResearchProject
         CurrentRP.Clear()
         RPNeeded.Clear()
         Completed.Clear()
+        _rowCount = 0
     End Sub
 
     ' Insert a new record
@@ -87,7 +88,7 @@ Public Class crudResearchProject
             sb.AppendFormat("{0}, ", ProjectID(intCounter))
             ' The date is formatted with the current culture and written as quoted text.
             sb.AppendFormat("'{0}', ", DateStarted(intCounter))
-            sb.AppendFormat("{0}, ", CurrentRP(intCounter))
+            sb.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", CurrentRP(intCounter))
             sb.AppendFormat("{0}, ", RPNeeded(intCounter))
             sb.AppendFormat("{0}),", Completed(intCounter))
 
@@ -105,13 +106,8 @@ Public Class crudResearchProject
         ' Execute sql
         Try
 
+            ' The table has no ID column of its own, so there is no new ID to load.
             db.ExecSQL(sb.ToString, sqlType.NonQuery)
-
-            ' get the last id value inserted into the db
-            ds = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
-
-            ' Load the ID
-            RaceID.Add(1, CType(ds.Tables(0).Rows(0).Item(0), Integer))
 
         Catch ex As Exception
             ' Failures are logged with the statement and not rethrown, so callers get no signal
@@ -225,7 +221,7 @@ Public Class crudResearchProject
             sb.AppendFormat("DateStarted='{0}',", DateStarted(0))
         End If
         If fieldList.ContainsValue("CurrentRP") Then
-            sb.AppendFormat("CurrentRP={0},", CurrentRP(0))
+            sb.AppendFormat(Globalization.CultureInfo.InvariantCulture, "CurrentRP={0},", CurrentRP(0))
         End If
         If fieldList.ContainsValue("RPNeeded") Then
             sb.AppendFormat("RPNeeded={0},", RPNeeded(0))

@@ -9,7 +9,7 @@ Public Class crudStarNames
 
 #Region "Properties"
     ''' <summary>
-    ''' Per instance here, unlike the Shared counters of the other table classes.
+    ''' Per instance, as in the other table classes; Clear sets it to 0.
     ''' </summary>
     Private _rowCount As Integer
 
@@ -29,6 +29,7 @@ Public Class crudStarNames
 
             Dim dBAccess As aiDBFunctions = New aiDBFunctions(sConnString)
             Dim rs As DataSet = dBAccess.ExecSQL("SELECT * FROM StarNames", sqlType.ExecuteReader)
+            dBAccess.Close()
             Return rs.Tables(0).Rows.Count
 
         End Get
@@ -47,6 +48,7 @@ Public Class crudStarNames
     Public Sub Clear()
         StarNameID.Clear()
         StarName.Clear()
+        _rowCount = 0
     End Sub
 
 
@@ -62,7 +64,7 @@ Public Class crudStarNames
 
     ''' <summary>
     ''' Clears, then loads matching rows under keys 0 to Count-1. whereClause is appended as given.
-    ''' On a failed read the error is logged and RowCount keeps its previous value.
+    ''' On a failed read the error is logged and RowCount stays 0.
     ''' </summary>
     Public Sub ReadStarNames(queryType As queryType, Optional ByVal whereClause As String = "")
 

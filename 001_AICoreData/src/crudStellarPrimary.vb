@@ -11,10 +11,9 @@ Public Class crudStellarPrimary
 #Region " Property Declarations "
 
     ''' <summary>
-    ''' This field is Shared, so RowCount gives the count from the last ReadStellarPrimary on any
-    ''' instance.
+    ''' RowCount gives the count from this instance's last ReadStellarPrimary; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
     Public Property StellarPrimaryID As Dictionary(Of Integer, Integer)
     Public Property SystemID As Dictionary(Of Integer, Integer)
     Public Property Distance As Dictionary(Of Integer, Integer)
@@ -36,6 +35,8 @@ Public Class crudStellarPrimary
 
             ' Counts by loading every row, so the cost grows with the size of the table.
             ds = db.ExecSQL("SELECT * FROM StellarPrimary", sqlType.ExecuteReader)
+
+            db.Close()
 
             Return ds.Tables(0).Rows.Count
         End Get
@@ -71,6 +72,7 @@ Public Class crudStellarPrimary
         Age.Clear()
         Spectrum.Clear()
         Hierarchy.Clear()
+        _rowCount = 0
     End Sub
 
     Public Sub CreateStellarPrimary()
@@ -96,7 +98,7 @@ Public Class crudStellarPrimary
             ' must run after the INSERT and before db.Close.
             ds = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
 
-            Me.StellarPrimaryID.Add(1, ds.Tables(0).Rows(0).Item(0))
+            Me.StellarPrimaryID(0) = ds.Tables(0).Rows(0).Item(0)
 
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString)
@@ -161,8 +163,8 @@ Public Class crudStellarPrimary
                 x += 1
             Loop
 
-            ' Only set when the loop finishes. After an exception, _rowCount keeps its earlier
-            ' value.
+            ' Only set when the loop finishes. After an exception, _rowCount stays at the 0 that
+            ' Clear set.
             _rowCount = x
 
         Catch ex As Exception

@@ -6,10 +6,10 @@ Imports AICore_General
 ''' </summary>
 Public Class crudSystemBodies
     ''' <summary>
-    ''' Shared by all instances, so RowCount returns the count from the most recent successful read
-    ''' on any instance.
+    ''' RowCount returns the count from this instance's most recent successful read; Clear sets it
+    ''' to 0.
     ''' </summary>
-    Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     ''' <summary>
     ''' The key is the row's position in the last read or the batch to insert, not the database
@@ -54,6 +54,7 @@ Public Class crudSystemBodies
             Dim dsRst As DataSet
 
             dsRst = _DB.ExecSQL("SELECT * FROM SystemBodies", sqlType.ExecuteReader)
+            _DB.Close()
             Return dsRst.Tables(0).Rows.Count
         End Get
     End Property
@@ -99,6 +100,7 @@ Public Class crudSystemBodies
         Biosphere.Clear()
         Temperature.Clear()
         OrbitalShell.Clear()
+        _rowCount = 0
     End Sub
     Public Sub CreateSystemBodies()
         Dim _DB As New aiDBFunctions(sConnString)
@@ -113,25 +115,25 @@ Public Class crudSystemBodies
         sbSQL.Append("IMExploit, EV, Geology, Hydrosphere, HydroPercent, Biosphere, Temperature, OrbitalShell) ")
         sbSQL.Append("VALUES ")
         ' Runs once per SystemID key. Every other dictionary must hold keys 0 to Count-1, or the
-        ' lookup throws before the Try and nothing is logged. At least one row is needed, because
-        ' SystemID(0) is read after the insert.
+        ' lookup throws before the Try and nothing is logged. With no rows the insert fails and is
+        ' logged.
         Do Until iPos = SystemID.Count
             sbSQL.AppendFormat("({0}, ", SystemID(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(PlanetaryType(iPos)))
             sbSQL.AppendFormat("'{0}', ", SqlText(PlanetSize(iPos)))
             sbSQL.AppendFormat("{0}, ", Diameter(iPos))
-            sbSQL.AppendFormat("{0}, ", Gravity(iPos))
-            sbSQL.AppendFormat("{0}, ", OrganicIndex(iPos))
-            sbSQL.AppendFormat("{0}, ", MineralIndex(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", Gravity(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", OrganicIndex(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", MineralIndex(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(AtmosphericPressure(iPos)))
-            sbSQL.AppendFormat("{0}, ", NumericPressure(iPos))
-            sbSQL.AppendFormat("{0}, ", HMRating(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", NumericPressure(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", HMRating(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(HMCategory(iPos)))
-            sbSQL.AppendFormat("{0}, ", RadioRating(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", RadioRating(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(RadioCategory(iPos)))
-            sbSQL.AppendFormat("{0}, ", NMRating(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", NMRating(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(NMCategory(iPos)))
-            sbSQL.AppendFormat("{0}, ", IMRating(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", IMRating(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(IMCategory(iPos)))
             sbSQL.AppendFormat("{0}, ", HMExploit(iPos))
             sbSQL.AppendFormat("{0}, ", RadioExploit(iPos))
@@ -140,7 +142,7 @@ Public Class crudSystemBodies
             sbSQL.AppendFormat("{0}, ", EV(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(Geology(iPos)))
             sbSQL.AppendFormat("'{0}', ", SqlText(Hydrosphere(iPos)))
-            sbSQL.AppendFormat("{0}, ", HydroPercent(iPos))
+            sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", HydroPercent(iPos))
             sbSQL.AppendFormat("'{0}', ", SqlText(Biosphere(iPos)))
             sbSQL.AppendFormat("'{0}', ", SqlText(Temperature(iPos)))
             ' Each tuple ends with a comma so the rows join into one multi-row insert. The last
@@ -161,10 +163,9 @@ Public Class crudSystemBodies
             Dim dsRst As DataSet
             Dim iLoop As Integer
 
-            ' Reads back every body in the first row's system, not only the rows just inserted.
-            ' The keys line up with the inserted rows only when all rows share SystemID(0) and the
-            ' system had no bodies before. With no ORDER BY, the order is whatever SQLite returns.
-            dsRst = _DB.ExecSQL("SELECT BodyID FROM SystemBodies WHERE SystemID = " & SystemID(0), sqlType.ExecuteReader)
+            ' Reads back only the rows this insert added: their IDs are the last ones handed out,
+            ' in the order of the rows, so key i gets the ID of row i.
+            dsRst = _DB.ExecSQL("SELECT BodyID FROM SystemBodies WHERE BodyID > last_insert_rowid() - changes() ORDER BY BodyID", sqlType.ExecuteReader)
             For iLoop = 0 To dsRst.Tables(0).Rows.Count - 1
                 BodyID.Add(iLoop, dsRst.Tables(0).Rows(iLoop).Item("BodyID"))
             Next
@@ -239,8 +240,8 @@ Public Class crudSystemBodies
             dsReturn = _DB.ExecSQL(sbSQL.ToString, sqlType.ExecuteReader)
 
             ' A NULL or mistyped column fails the conversion into the typed dictionary. The error
-            ' is logged, the dictionaries keep the rows read so far, and _rowCount keeps its old
-            ' value.
+            ' is logged, the dictionaries keep the rows read so far, and _rowCount stays at the 0
+            ' that Clear set.
             Do Until iPos = dsReturn.Tables(0).Rows.Count
                 Dim drResult As DataRow = dsReturn.Tables(0).Rows(iPos)
                 BodyID.Add(iPos, drResult.Item("BodyID"))
@@ -305,18 +306,18 @@ Public Class crudSystemBodies
         If fieldList.ContainsValue("PlanetaryType") Then sbSQL.AppendFormat("PlanetaryType = '{0}',", SqlText(PlanetaryType(0)))
         If fieldList.ContainsValue("PlanetSize") Then sbSQL.AppendFormat("PlanetSize = '{0}',", SqlText(PlanetSize(0)))
         If fieldList.ContainsValue("Diameter") Then sbSQL.AppendFormat("Diameter = {0},", Diameter(0))
-        If fieldList.ContainsValue("Gravity") Then sbSQL.AppendFormat("Gravity = {0},", Gravity(0))
-        If fieldList.ContainsValue("OrganicIndex") Then sbSQL.AppendFormat("OrganicIndex = {0},", OrganicIndex(0))
-        If fieldList.ContainsValue("MineralIndex") Then sbSQL.AppendFormat("MineralIndex = {0},", MineralIndex(0))
+        If fieldList.ContainsValue("Gravity") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "Gravity = {0},", Gravity(0))
+        If fieldList.ContainsValue("OrganicIndex") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "OrganicIndex = {0},", OrganicIndex(0))
+        If fieldList.ContainsValue("MineralIndex") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "MineralIndex = {0},", MineralIndex(0))
         If fieldList.ContainsValue("AtmosphericPressure") Then sbSQL.AppendFormat("AtmosphericPressure = '{0}',", SqlText(AtmosphericPressure(0)))
-        If fieldList.ContainsValue("NumericPressure") Then sbSQL.AppendFormat("NumericPressure = {0},", NumericPressure(0))
-        If fieldList.ContainsValue("HMRating") Then sbSQL.AppendFormat("HMRating = {0},", HMRating(0))
+        If fieldList.ContainsValue("NumericPressure") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "NumericPressure = {0},", NumericPressure(0))
+        If fieldList.ContainsValue("HMRating") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "HMRating = {0},", HMRating(0))
         If fieldList.ContainsValue("HMCategory") Then sbSQL.AppendFormat("HMCategory = '{0}',", SqlText(HMCategory(0)))
-        If fieldList.ContainsValue("RadioRating") Then sbSQL.AppendFormat("RadioRating = {0},", RadioRating(0))
+        If fieldList.ContainsValue("RadioRating") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "RadioRating = {0},", RadioRating(0))
         If fieldList.ContainsValue("RadioCategory") Then sbSQL.AppendFormat("RadioCategory = '{0}',", SqlText(RadioCategory(0)))
-        If fieldList.ContainsValue("NMRating") Then sbSQL.AppendFormat("NMRating = {0},", NMRating(0))
+        If fieldList.ContainsValue("NMRating") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "NMRating = {0},", NMRating(0))
         If fieldList.ContainsValue("NMCategory") Then sbSQL.AppendFormat("NMCategory = '{0}',", SqlText(NMCategory(0)))
-        If fieldList.ContainsValue("IMRating") Then sbSQL.AppendFormat("IMRating = {0},", IMRating(0))
+        If fieldList.ContainsValue("IMRating") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "IMRating = {0},", IMRating(0))
         If fieldList.ContainsValue("IMCategory") Then sbSQL.AppendFormat("IMCategory = '{0}',", SqlText(IMCategory(0)))
         If fieldList.ContainsValue("HMExploit") Then sbSQL.AppendFormat("HMExploit = {0},", HMExploit(0))
         If fieldList.ContainsValue("RadioExploit") Then sbSQL.AppendFormat("RadioExploit = {0},", RadioExploit(0))
@@ -325,7 +326,7 @@ Public Class crudSystemBodies
         If fieldList.ContainsValue("EV") Then sbSQL.AppendFormat("EV = {0},", EV(0))
         If fieldList.ContainsValue("Geology") Then sbSQL.AppendFormat("Geology = '{0}',", SqlText(Geology(0)))
         If fieldList.ContainsValue("Hydrosphere") Then sbSQL.AppendFormat("Hydrosphere = '{0}',", SqlText(Hydrosphere(0)))
-        If fieldList.ContainsValue("HydroPercent") Then sbSQL.AppendFormat("HydroPercent = {0},", HydroPercent(0))
+        If fieldList.ContainsValue("HydroPercent") Then sbSQL.AppendFormat(Globalization.CultureInfo.InvariantCulture, "HydroPercent = {0},", HydroPercent(0))
         If fieldList.ContainsValue("Biosphere") Then sbSQL.AppendFormat("Biosphere = '{0}',", SqlText(Biosphere(0)))
         If fieldList.ContainsValue("Temperature") Then sbSQL.AppendFormat("Temperature = '{0}',", SqlText(Temperature(0)))
         ' OrbitalShell is last, so it takes no trailing comma. The check below trims the comma

@@ -7,7 +7,7 @@ Imports AICore_General
 ''' </summary>
 Public Class crudSystems
     'Private Variables
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     'Auto-Generated Properties
     Public Property SystemID As New Dictionary(Of Integer, Integer)
@@ -27,13 +27,14 @@ Public Class crudSystems
 
             ds = crud.ExecSQL("SELECT * FROM Systems", sqlType.ExecuteReader)
 
+            crud.Close()
+
             Return ds.Tables(0).Rows.Count
         End Get
     End Property
 
     ''' <summary>
-    ''' _rowCount is shared, so this reports the size of the last successful read by any crudSystems
-    ''' object. A failed read leaves it unchanged.
+    ''' The size of this instance's last successful read. A failed read leaves the 0 that Clear set.
     ''' </summary>
     Public ReadOnly Property RowCount As Integer
         Get
@@ -50,6 +51,7 @@ Public Class crudSystems
         SystemName.Clear()
         GameID.Clear()
         SystemNumber.Clear()
+        _rowCount = 0
     End Sub
 
 
@@ -64,9 +66,9 @@ Public Class crudSystems
         'Build the SQL Statement
         sql.Append("INSERT INTO Systems (XCoord, YCoord, ZCoord, SystemName, GameID, SystemNumber)")
         sql.Append(" VALUES ")
-        sql.AppendFormat("({0}, ", XCoord(0))
-        sql.AppendFormat("{0}, ", YCoord(0))
-        sql.AppendFormat("{0}, ", ZCoord(0))
+        sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "({0}, ", XCoord(0))
+        sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", YCoord(0))
+        sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "{0}, ", ZCoord(0))
         ' Doubling single quotes stops a name from closing the literal early, e.g. Rigel's Reach
         ' becomes 'Rigel''s Reach'.
         sql.AppendFormat("'{0}', ", Replace(SystemName(0), "'", "''"))
@@ -80,8 +82,8 @@ Public Class crudSystems
             'Retrieve the SystemID of the newly created system and add it to the dictionary
             Dim ds As DataSet = crud.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' last_insert_rowid reports the latest insert on this connection, so it has to run
-            ' before Close. The new id is stored under key 1.
-            SystemID.Add(1, ds.Tables(0).Rows(0)(0))
+            ' before Close. The new id is stored under key 0.
+            SystemID(0) = ds.Tables(0).Rows(0)(0)
 
         Catch ex As Exception
             'Log the error
@@ -158,9 +160,9 @@ Public Class crudSystems
         'Build the SQL Statement
         sql.Append("UPDATE Systems ")
         sql.Append("SET ")
-        sql.AppendFormat("XCoord = {0}, ", XCoord(0))
-        sql.AppendFormat("YCoord = {0}, ", YCoord(0))
-        sql.AppendFormat("ZCoord = {0}, ", ZCoord(0))
+        sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "XCoord = {0}, ", XCoord(0))
+        sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "YCoord = {0}, ", YCoord(0))
+        sql.AppendFormat(Globalization.CultureInfo.InvariantCulture, "ZCoord = {0}, ", ZCoord(0))
         sql.AppendFormat("SystemName = '{0}', ", Replace(SystemName(0), "'", "''"))
         sql.AppendFormat("SystemNumber = {0}", SystemNumber(0))
         sql.AppendFormat(" WHERE SystemID = {0}", SystemID(0))

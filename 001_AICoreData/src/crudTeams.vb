@@ -7,7 +7,7 @@ Imports AICore_General
 ''' </summary>
 Public Class crudTeams
     'Private Variables
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     'Public Properties
     Public ReadOnly Property MaxRows As Integer
@@ -18,12 +18,13 @@ Public Class crudTeams
 
             ds = crud.ExecSQL("SELECT * FROM Teams", sqlType.ExecuteReader)
 
+            crud.Close()
+
             Return ds.Tables(0).Rows.Count
         End Get
     End Property
     ''' <summary>
-    ''' Shared across instances, so this is the size of the last successful read by any crudTeams
-    ''' object.
+    ''' The size of this instance's last successful read; 0 after Clear.
     ''' </summary>
     Public ReadOnly Property RowCount As Integer
         Get
@@ -47,6 +48,7 @@ Public Class crudTeams
         TeamType.Clear()
         PersonalityID.Clear()
         GameID.Clear()
+        _rowCount = 0
     End Sub
 
     ''' <summary>
@@ -88,8 +90,8 @@ Public Class crudTeams
             'Retrieve the TeamID of the newly created system(s) and add it to the dictionary
             Dim ds As DataSet = crud.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' After a multi-row insert, last_insert_rowid gives only the last new row's id. It is
-            ' stored under key 1 and must be read before Close.
-            TeamID.Add(1, ds.Tables(0).Rows(0)(0))
+            ' stored under that row's key and must be read before Close.
+            TeamID(Rating.Count - 1) = ds.Tables(0).Rows(0)(0)
         Catch ex As Exception
             'Log the error
             aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
@@ -134,7 +136,7 @@ Public Class crudTeams
             ds = crud.ExecSQL(sql.ToString, sqlType.ExecuteReader)
 
             ' Keys follow result order from 0. An error mid-loop keeps the rows read so far and
-            ' leaves RowCount unchanged.
+            ' leaves RowCount at the 0 that Clear set.
             Do While (index <> ds.Tables(0).Rows.Count)
                 dr = ds.Tables(0).Rows(index)
                 TeamID.Add(index, dr("TeamID"))

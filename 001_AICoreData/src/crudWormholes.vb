@@ -10,9 +10,9 @@ Public Class crudWormholes
 
 #Region "Properties"
     ''' <summary>
-    ''' Shared, so RowCount reports the last read made by any instance, not just this one.
+    ''' RowCount reports this instance's last read; Clear sets it to 0.
     ''' </summary>
-    Private Shared _rowCount As Integer
+    Private _rowCount As Integer
 
     Public Property WormholeID As Dictionary(Of Integer, Integer)
     Public Property SystemID As Dictionary(Of Integer, Integer)
@@ -31,6 +31,7 @@ Public Class crudWormholes
         Get
             Dim dBAccess As aiDBFunctions = New aiDBFunctions(sConnString)
             Dim rs As DataSet = dBAccess.ExecSQL("SELECT * FROM Wormholes", sqlType.ExecuteReader)
+            dBAccess.Close()
             Return rs.Tables(0).Rows.Count
         End Get
     End Property
@@ -65,6 +66,7 @@ Public Class crudWormholes
         Capacity.Clear()
         Visibility.Clear()
         Approaches.Clear()
+        _rowCount = 0
     End Sub
 
 #End Region
@@ -99,9 +101,8 @@ Public Class crudWormholes
             ' get ID for newly inserted row
             Dim rs As DataSet = dBAccess.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' last_insert_rowid() reports the last insert on its own connection, so it has to run
-            ' through this dBAccess before Close. The new ID goes under key 1. If key 1 is already
-            ' taken, Add throws after the row is written and only the log shows it.
-            WormholeID.Add(1, CType(rs.Tables(0).Rows(0).Item(0), Integer))
+            ' through this dBAccess before Close. The new ID goes under key 0.
+            WormholeID(0) = CType(rs.Tables(0).Rows(0).Item(0), Integer)
 
         Catch ex As Exception
 
@@ -153,10 +154,12 @@ Public Class crudWormholes
             Do Until rowCtr = rs.Tables(0).Rows.Count
                 With rs.Tables(0).Rows(rowCtr)
                     ' Values convert implicitly from Object. A NULL column throws, which ends the
-                    ' read in the Catch with the rows so far kept and _rowCount unchanged.
+                    ' read in the Catch with the rows so far kept and _rowCount left at 0.
                     WormholeID.Add(rowCtr, .Item("WormholeID"))
                     SystemID.Add(rowCtr, .Item("SystemID"))
                     Distance.Add(rowCtr, .Item("Distance"))
+                    Classification.Add(rowCtr, .Item("Classification"))
+                    Bearing.Add(rowCtr, .Item("Bearing"))
                     Capacity.Add(rowCtr, .Item("Capacity"))
                     Visibility.Add(rowCtr, .Item("Visibility"))
                     Approaches.Add(rowCtr, .Item("Approaches"))
@@ -243,8 +246,7 @@ Public Class crudWormholes
     End Function
 
     ''' <summary>
-    ''' Deletes the row whose ID is at key 0, as a read fills it. CreateWormholes puts its new ID
-    ''' under key 1.
+    ''' Deletes the row whose ID is at key 0, as a read or CreateWormholes fills it.
     ''' </summary>
     Public Function DeleteWormholes() As Boolean
 

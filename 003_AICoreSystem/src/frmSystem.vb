@@ -310,7 +310,7 @@ GetType(frmSystem).Assembly)
 
         ' The system row is created first so its generated ID can be used as the SystemID foreign
         ' key on the stars, bodies and wormhole below.
-        iSystemNum = oSystem.SystemID(1)
+        iSystemNum = oSystem.SystemID(0)
 
         ' Insert Stars: the primaries fill slots 1 and up, and CreateStellarPrimary writes entry 0,
         ' so each star goes in as entry 0 and is cleared after its insert.

@@ -114,7 +114,7 @@ Public Class frmNewGame
         End With
 
         ' The new game's ID is read back here because the race link below needs it.
-        iGameID = mGame.GameID(1)
+        iGameID = mGame.GameID(0)
         sSMPwd = txtSMPassword.Text
         With uRace
             .raceID = _iRaceID

@@ -180,7 +180,7 @@ Partial Public Class frmRace
                 End With ' oRace
 
                 ' Put the ID of the created record back into our structure
-                Dim iRaceID As Integer = oRace.RaceID(1)
+                Dim iRaceID As Integer = oRace.RaceID(0)
                 uRace.raceID = iRaceID
 
                 ' Create the traits for the race

@@ -31,7 +31,7 @@ Public Module TestGames
         games.StartDate.Add(0, "2300-01-31") : games.SystemMax.Add(0, systemMax) : games.CoordMax.Add(0, coordMax)
         games.SMPassword.Add(0, "") : games.CurrentDate.Add(0, "2300-01-31") : games.CurrentTime.Add(0, "")
         games.CreateGames()
-        iGameID = games.GameID(1)
+        iGameID = games.GameID(0)
     End Sub
 End Module
 
@@ -48,6 +48,6 @@ Public Module TestRaces
             .TaxRate.Add(0, 0.15) : .IsPlayer.Add(0, 1) : .RaceColor.Add(0, "Red") : .NamePattern.Add(0, "BVBLVA")
             .CreateRaces()
         End With
-        Return oRace.RaceID(1)
+        Return oRace.RaceID(0)
     End Function
 End Module
