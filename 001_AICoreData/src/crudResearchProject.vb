@@ -72,7 +72,6 @@ Public Class crudResearchProject
         Dim intCounter As Integer
         Dim sb As New StringBuilder
         Dim lastChar As Char
-        Dim ds As DataSet
 
         sb.Append("INSERT INTO ResearchProject ")
         sb.Append("(GameID, RaceID, ProjectID, DateStarted,  ")

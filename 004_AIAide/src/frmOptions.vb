@@ -74,8 +74,9 @@ Public Class frmOptions
         Try
             Dim knownCulture As New CultureInfo(currLocal)
             If chkVoice.Checked Then
-                Dim knownVoice As New System.Speech.Synthesis.SpeechSynthesizer()
-                knownVoice.SelectVoice(cboVoices.Text)
+                Using knownVoice As New System.Speech.Synthesis.SpeechSynthesizer()
+                    knownVoice.SelectVoice(cboVoices.Text)
+                End Using
             End If
         Catch ex As ArgumentException
             MsgBox(ex.Message)
