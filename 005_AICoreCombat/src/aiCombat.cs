@@ -261,9 +261,9 @@ namespace AICore_Combat
 
                         break;
                     }
-                // The pattern guards are inclusive at both ends, so the bands meet without gaps or
+                // The ranges are inclusive at both ends, so the bands meet without gaps or
                 // overlaps.
-                case var @case when 1 <= @case && @case <= 2:
+                case >= 1 and <= 2:
                     {
                         switch (wpnClass)
                         {
@@ -295,7 +295,7 @@ namespace AICore_Combat
 
                         break;
                     }
-                case var case1 when 3 <= case1 && case1 <= 5:
+                case >= 3 and <= 5:
                     {
                         switch (wpnClass)
                         {
@@ -327,7 +327,7 @@ namespace AICore_Combat
 
                         break;
                     }
-                case var case2 when 6 <= case2 && case2 <= 10:
+                case >= 6 and <= 10:
                     {
                         switch (wpnClass)
                         {
@@ -359,7 +359,7 @@ namespace AICore_Combat
 
                         break;
                     }
-                case var case3 when 11 <= case3 && case3 <= 15:
+                case >= 11 and <= 15:
                     {
                         switch (wpnClass)
                         {
@@ -391,7 +391,7 @@ namespace AICore_Combat
 
                         break;
                     }
-                case var case4 when 16 <= case4 && case4 <= 25:
+                case >= 16 and <= 25:
                     {
                         switch (wpnClass)
                         {
@@ -423,7 +423,7 @@ namespace AICore_Combat
 
                         break;
                     }
-                case var case5 when 26 <= case5 && case5 <= 35:
+                case >= 26 and <= 35:
                     {
                         switch (wpnClass)
                         {
@@ -594,7 +594,7 @@ namespace AICore_Combat
         /// </summary>
         public bool LockOn(int Signature, int Resolution, int ECM, int ECCM, int Acquisition, CrewGrade crewGrade, bool Active, PlanetaryZone Zone)
         {
-            int ight_col = default;
+            int intLockValue = default;
             switch (Zone)
             {
                 case PlanetaryZone.None:
@@ -624,15 +624,15 @@ namespace AICore_Combat
                 ECM = 0;
             // Example: Signature 60, Resolution 10, ECM 20 against ECCM 5 (net 15), Acquisition
             // 10, Veteran +5 gives 50. An active lock then succeeds on rolls 1 to 49.
-            ight_col = Signature - Resolution - ECM + Acquisition + GetCrewModifier(crewGrade);
+            intLockValue = Signature - Resolution - ECM + Acquisition + GetCrewModifier(crewGrade);
 
             if (!Active)
-                ight_col = ight_col - 25;
+                intLockValue = intLockValue - 25;
 
             var lockAttempt = new aiDice(NumSides: 100, NumDice: 1, AddTo: 0);
             // The comparison is strictly less, so a lock value of 1 or below can never succeed on
             // a roll of 1 or more.
-            if (lockAttempt.Roll() < ight_col)
+            if (lockAttempt.Roll() < intLockValue)
                 return true;
             else
                 return false;
@@ -835,7 +835,7 @@ namespace AICore_Combat
         public damageResult DetermineDAC(int damageColumn, bool thirdD10 = false)
         {
 
-            // Creates a locally scoped enum to return the result.
+            // Holds the result to return.
             damageResult dc_result = default;
 
 
@@ -862,21 +862,19 @@ namespace AICore_Combat
                                     dc_result = damageResult.NSpaceEngines;
                                     break;
                                 }
-                            // Matching with when guards on the discarded object pattern lets one
-                            // case cover a range of the int roll.
-                            case object _ when 4 <= diceRoll && diceRoll <= 5:
-                            case object _ when 17 <= diceRoll && diceRoll <= 18:
+                            case >= 4 and <= 5:
+                            case >= 17 and <= 18:
                                 {
                                     dc_result = damageResult.CapitalHP;
                                     break;
                                 }
-                            case object _ when 6 <= diceRoll && diceRoll <= 8:
-                            case object _ when 14 <= diceRoll && diceRoll <= 16:
+                            case >= 6 and <= 8:
+                            case >= 14 and <= 16:
                                 {
                                     dc_result = damageResult.Radiators;
                                     break;
                                 }
-                            case object _ when 9 <= diceRoll && diceRoll <= 13:
+                            case >= 9 and <= 13:
                                 {
                                     dc_result = damageResult.shipStructure;
                                     break;
@@ -905,15 +903,15 @@ namespace AICore_Combat
                                     dc_result = damageResult.NSpaceEngines;
                                     break;
                                 }
-                            case object _ when 4 <= diceRoll && diceRoll <= 5:
-                            case object _ when 17 <= diceRoll && diceRoll <= 18:
+                            case >= 4 and <= 5:
+                            case >= 17 and <= 18:
                                 {
                                     dc_result = damageResult.CapitalHP;
                                     break;
                                 }
                             // Column 2 sends everything from 6 to 16 to shipStructure and has no
                             // Radiators band.
-                            case object _ when 6 <= diceRoll && diceRoll <= 16:
+                            case >= 6 and <= 16:
                                 {
                                     dc_result = damageResult.shipStructure;
                                     break;
@@ -942,20 +940,20 @@ namespace AICore_Combat
                                     dc_result = damageResult.FTL;
                                     break;
                                 }
-                            case object _ when 4 <= diceRoll && diceRoll <= 5:
-                            case object _ when 17 <= diceRoll && diceRoll <= 18:
+                            case >= 4 and <= 5:
+                            case >= 17 and <= 18:
                                 {
                                     dc_result = damageResult.StandardHP;
                                     break;
                                 }
-                            case object _ when 6 <= diceRoll && diceRoll <= 8:
-                            case object _ when 14 <= diceRoll && diceRoll <= 16:
+                            case >= 6 and <= 8:
+                            case >= 14 and <= 16:
                                 {
                                     dc_result = damageResult.shipStructure;
                                     break;
                                 }
                             // Column 3 sends the middle band 9 to 13 to Power, not to structure.
-                            case object _ when 9 <= diceRoll && diceRoll <= 13:
+                            case >= 9 and <= 13:
                                 {
                                     dc_result = damageResult.Power;
                                     break;
