@@ -369,8 +369,7 @@ Public Class aiRaceGeneration
 
         End With
 
-        Dim bAlive As Boolean = True
-        _personality.alive = bAlive
+        _personality.alive = True
         ' The default age is set before the trait rolls so that Youth (20), Old Aged (40) or
         ' Elderly (50) can override it.
         _personality.age = 30
@@ -403,8 +402,7 @@ Public Class aiRaceGeneration
             .negativeTrait = sNeg
         End With
 
-        Dim dtTime As Date = dtGameTime
-        _personality.birthDate = dtTime
+        _personality.birthDate = dtGameTime
 
         ' Keys run 1..n only while no entry is ever removed. After a removal, Count + 1 can match
         ' an existing key and Add throws.
