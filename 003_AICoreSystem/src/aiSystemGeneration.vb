@@ -298,11 +298,11 @@ Public Class aiSystemGeneration
     Public Shared Function GetSpectrum(sAge As String, iPrimary As Integer) As String
 
         Dim specRoll As New aiDice(100, 1, 0)
-        Dim num As New aiDice(10, 2, 0)
+        Dim orbitDice As New aiDice(10, 2, 0)
 
         Dim spec As String = "Blue"
         Dim roll As Integer
-        Dim mod1 As Integer
+        Dim orbitMod As Integer
         ' dist holds the percent chance that this spectrum places a wormhole. offset is used only
         ' by the Mature remnant spectra.
         Dim dist, offset As Integer
@@ -318,7 +318,7 @@ Public Class aiSystemGeneration
                     Case 1 To 5
 
                         spec = "Blue (O)"
-                        mod1 = -15
+                        orbitMod = -15
                         dist = 25
 
                         ' A second 1d100 decides the wormhole: a roll at or below dist succeeds,
@@ -335,7 +335,7 @@ Public Class aiSystemGeneration
                     Case 6 To 10
 
                         spec = "Blue-White (B)"
-                        mod1 = -12
+                        orbitMod = -12
                         dist = 20
 
                         If dist >= specRoll.Roll Then
@@ -348,7 +348,7 @@ Public Class aiSystemGeneration
                     Case 11 To 15
 
                         spec = "White (A)"
-                        mod1 = -10
+                        orbitMod = -10
                         dist = 20
 
                         If dist >= specRoll.Roll Then
@@ -361,7 +361,7 @@ Public Class aiSystemGeneration
                     Case 16 To 35
 
                         spec = "Yellow-White (F)"
-                        mod1 = -8
+                        orbitMod = -8
                         dist = 15
 
                         If dist >= specRoll.Roll Then
@@ -374,7 +374,7 @@ Public Class aiSystemGeneration
                     Case 36 To 55
 
                         spec = "Yellow (G)"
-                        mod1 = -8
+                        orbitMod = -8
                         dist = 10
 
                         If dist >= specRoll.Roll Then
@@ -387,7 +387,7 @@ Public Class aiSystemGeneration
                     Case 56 To 75
 
                         spec = "Orange (K)"
-                        mod1 = -8
+                        orbitMod = -8
                         dist = 5
 
                         If dist >= specRoll.Roll Then
@@ -400,7 +400,7 @@ Public Class aiSystemGeneration
                     Case 76 To 100
 
                         spec = "Red (M)"
-                        mod1 = -8
+                        orbitMod = -8
                         dist = 5
 
                         If dist >= specRoll.Roll Then
@@ -442,7 +442,7 @@ Public Class aiSystemGeneration
                     Case 16 To 60
 
                         spec = "Red Giant (M-III)"
-                        mod1 = -8
+                        orbitMod = -8
                         dist = 5
 
                         If dist >= specRoll.Roll Then
@@ -455,7 +455,7 @@ Public Class aiSystemGeneration
                     Case 61 To 80
 
                         spec = "White Dwarf (A-VII)"
-                        mod1 = -10
+                        orbitMod = -10
                         dist = 50
 
                         If dist >= specRoll.Roll Then
@@ -524,16 +524,16 @@ Public Class aiSystemGeneration
 
         End Select
 
-        ' num is 2d10 and mod1 shifts it to give the orbit array's upper bound. Yellow (G) at -8
+        ' orbitDice is 2d10 and orbitMod shifts it to give the orbit array's upper bound. Yellow (G) at -8
         ' spans -6 to 12, which is 0 to 12 after clamping, i.e. 1 to 13 orbits. Blue (O) at -15
-        ' tops out at 5. Pulsar, Neutron Star and Black Hole never set mod1, so for them the array
+        ' tops out at 5. Pulsar, Neutron Star and Black Hole never set orbitMod, so for them the array
         ' is not reallocated and keeps its previous size.
-        num.AddTo = mod1
+        orbitDice.AddTo = orbitMod
 
         'Do this to prevent negative values being passed back when creating the array.
-        If mod1 < 0 Then
+        If orbitMod < 0 Then
 
-            roll = num.Roll
+            roll = orbitDice.Roll
 
             If roll < 0 Then roll = 0
 
