@@ -188,10 +188,8 @@ Public Class frmEconomics
     Private Function IsANonHeaderLinkCell(cellEvent As DataGridViewCellEventArgs) As Boolean
         ' Always checks grdLedger's columns, not the sender, so this helper only fits grdLedger
         ' events.
-        Dim senderGrid = DirectCast(grdLedger, DataGridView)
-
         ' RowIndex -1 is the column header row, so header clicks never count.
-        If TypeOf senderGrid.Columns(cellEvent.ColumnIndex) Is DataGridViewLinkColumn AndAlso cellEvent.RowIndex <> -1 Then
+        If TypeOf grdLedger.Columns(cellEvent.ColumnIndex) Is DataGridViewLinkColumn AndAlso cellEvent.RowIndex <> -1 Then
             Return True
         Else
             Return False
@@ -199,9 +197,7 @@ Public Class frmEconomics
     End Function
 
     Private Function IsANonHeaderButtonCell(cellEvent As DataGridViewCellEventArgs) As Boolean
-        Dim senderGrid = DirectCast(grdLedger, DataGridView)
-
-        If TypeOf senderGrid.Columns(cellEvent.ColumnIndex) Is DataGridViewButtonColumn AndAlso cellEvent.RowIndex <> -1 Then
+        If TypeOf grdLedger.Columns(cellEvent.ColumnIndex) Is DataGridViewButtonColumn AndAlso cellEvent.RowIndex <> -1 Then
             Return True
         Else
             Return False
