@@ -84,7 +84,7 @@ Public Class aiDBFunctions
     End Function
     Public Function Close() As Boolean
         Try
-            ' The command is disposed but not replaced, so callers such as UpdataDatabase follow
+            ' The command is disposed but not replaced, so callers such as UpdateDatabase follow
             ' Close with Init.
             _sqlCommand.Dispose()
             _sqlConn.Close()
@@ -132,16 +132,14 @@ Public Class aiDBFunctions
     ''' <returns>
     ''' True / False
     ''' </returns>
-    Public Function UpdataDatabase(fileList As Dictionary(Of Integer, String)) As Boolean
+    Public Function UpdateDatabase(fileList As Dictionary(Of Integer, String)) As Boolean
         Dim sql As String
-        Dim transString As String = ""
         Dim success As Boolean = False
         ' Close then Init gives a fresh command; the connection string is reassigned because Init
         ' leaves it empty.
         Me.Close()
         Me.Init()
         _sqlConn.ConnectionString = _sConn
-        transString = _sConn
         If _sqlConn.State = ConnectionState.Closed Then _sqlConn.Open()
         'Loop through fileList dictionary executing the SQL statements from each text file, until the end of the list.
         For i = 0 To fileList.Count
@@ -185,7 +183,6 @@ Public Class aiDBFunctions
             Return False
         End Try
         _sqlConn.ConnectionString = _sConn
-        transString = _sConn
         If _sqlConn.State = ConnectionState.Closed Then _sqlConn.Open()
         Try
             Try

@@ -38,10 +38,10 @@ Public Class crudAtmosphere
     ''' </returns>
     ReadOnly Property MaxRows As Integer
         Get
-            Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+            Dim db As New aiDBFunctions(aiGlobals.sConnString)
             ' Counts by loading every row; each access runs a new query.
-            Dim dsReturnVal As DataSet = sc.ExecSQL("SELECT * FROM Atmosphere", sqlType.ExecuteReader)
-            sc.Close()
+            Dim dsReturnVal As DataSet = db.ExecSQL("SELECT * FROM Atmosphere", sqlType.ExecuteReader)
+            db.Close()
             Return dsReturnVal.Tables(0).Rows.Count
         End Get
     End Property
@@ -97,7 +97,7 @@ Public Class crudAtmosphere
     ''' clause of the SQL statement.
     ''' </param>
     Public Sub ReadAtmosphere(queryType As queryType, Optional whereClause As String = "")
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim dsReturnVal As DataSet
         Dim sb As New StringBuilder
 
@@ -116,8 +116,8 @@ Public Class crudAtmosphere
         ' There is no Try here. A failing query or a NULL value reaches the caller, and entries
         ' added before the failure stay in the dictionaries. The rows are in hand, so the
         ' connection is closed at once, whatever follows.
-        dsReturnVal = sc.ExecSQL(sb.ToString, sqlType.ExecuteReader)
-        sc.Close()
+        dsReturnVal = db.ExecSQL(sb.ToString, sqlType.ExecuteReader)
+        db.Close()
 
         i = 0
         Do Until i = dsReturnVal.Tables(0).Rows.Count

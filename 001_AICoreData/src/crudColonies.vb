@@ -31,10 +31,10 @@ Public Class crudColonies
     ''' <returns></returns>
     ReadOnly Property MaxRow As Integer
         Get
-            Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+            Dim db As New aiDBFunctions(aiGlobals.sConnString)
             ' Loads every row to count them; each access runs a new query.
-            Dim dsReturnVal As DataSet = sc.ExecSQL("SELECT * FROM Colonies", sqlType.ExecuteReader)
-            sc.Close()
+            Dim dsReturnVal As DataSet = db.ExecSQL("SELECT * FROM Colonies", sqlType.ExecuteReader)
+            db.Close()
             Return dsReturnVal.Tables(0).Rows.Count
         End Get
     End Property
@@ -82,7 +82,7 @@ Public Class crudColonies
     ''' the unique primary key to the ColonyID property.
     ''' </summary>
     Public Sub CreateColonies()
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sb As New StringBuilder
 
         sb.Append("INSERT INTO Colonies ")
@@ -97,18 +97,18 @@ Public Class crudColonies
         sb.AppendFormat("{0})", RaceID(0))
 
         Try
-            sc.ExecSQL(sb.ToString, sqlType.NonQuery)
+            db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Dim dsReturnVal As New DataSet
             ' SQLite's last_insert_rowid() reports the last insert made on its own connection. It
-            ' is read through the same sc, after the INSERT and before sc.Close() in Finally.
-            dsReturnVal = sc.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
+            ' is read through the same db, after the INSERT and before db.Close() in Finally.
+            dsReturnVal = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' The new key is stored under index 0, where Update and Delete read it.
             ColonyID(0) = CInt(dsReturnVal.Tables(0).Rows(0)(0))
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Sub
 #End Region
@@ -134,7 +134,7 @@ Public Class crudColonies
     ''' clause of the SQL statement.
     ''' </param>
     Public Sub ReadColonies(queryType As queryType, Optional whereClause As String = "")
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim dsReturnVal As DataSet
         Dim sb As New StringBuilder
 
@@ -152,7 +152,7 @@ Public Class crudColonies
 
         Dim i As Integer
         Try
-            dsReturnVal = sc.ExecSQL(sb.ToString, sqlType.ExecuteReader)
+            dsReturnVal = db.ExecSQL(sb.ToString, sqlType.ExecuteReader)
 
             i = 0
             Do Until i = dsReturnVal.Tables(0).Rows.Count
@@ -174,7 +174,7 @@ Public Class crudColonies
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Sub
 #End Region
@@ -194,7 +194,7 @@ Public Class crudColonies
     ''' </param>
     ''' <returns></returns>
     Public Function UpdateColonies(fieldList As Dictionary(Of Integer, String)) As Boolean
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sb As New StringBuilder
 
         sb.Append("UPDATE Colonies ")
@@ -215,7 +215,7 @@ Public Class crudColonies
         sb.AppendFormat("WHERE ColonyID = {0}", ColonyID(0))
 
         Try
-            sc.ExecSQL(sb.ToString, sqlType.NonQuery)
+            db.ExecSQL(sb.ToString, sqlType.NonQuery)
             ' True means the statement ran without an exception, not that a row matched
             ' ColonyID(0).
             Return True
@@ -224,7 +224,7 @@ Public Class crudColonies
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Function
 #End Region
@@ -236,7 +236,7 @@ Public Class crudColonies
     ''' </summary>
     ''' <returns></returns>
     Public Function DeleteColonies() As Boolean
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sb As New StringBuilder
 
         sb.Append("DELETE FROM Colonies ")
@@ -244,14 +244,14 @@ Public Class crudColonies
         sb.AppendFormat("WHERE ColonyID = {0}", ColonyID(0))
 
         Try
-            sc.ExecSQL(sb.ToString, sqlType.NonQuery)
+            db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Function
 #End Region

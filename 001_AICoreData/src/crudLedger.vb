@@ -28,10 +28,10 @@ Public Class crudLedger
     ''' <returns></returns>
     ReadOnly Property MaxRow As Integer
         Get
-            Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+            Dim db As New aiDBFunctions(aiGlobals.sConnString)
             ' Loads every row just to count them; each access runs a new query.
-            Dim dsReturnVal As DataSet = sc.ExecSQL("SELECT * FROM Ledger", sqlType.ExecuteReader)
-            sc.Close()
+            Dim dsReturnVal As DataSet = db.ExecSQL("SELECT * FROM Ledger", sqlType.ExecuteReader)
+            db.Close()
             Return dsReturnVal.Tables(0).Rows.Count
         End Get
     End Property
@@ -82,7 +82,7 @@ Public Class crudLedger
     ''' the unique primary key to the LedgerID property.
     ''' </summary>
     Public Sub CreateLedger()
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sb As New StringBuilder
 
         sb.Append("INSERT INTO Ledger ")
@@ -100,19 +100,19 @@ Public Class crudLedger
         sb.AppendFormat("'{0}')", LineTime(0))
 
         Try
-            sc.ExecSQL(sb.ToString, sqlType.NonQuery)
+            db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Dim dsReturnVal As New DataSet
             ' SQLite's last_insert_rowid() reports the last insert made on its own connection. It
-            ' is therefore read through the same sc, right after the INSERT and before sc.Close()
+            ' is therefore read through the same db, right after the INSERT and before db.Close()
             ' runs in Finally.
-            dsReturnVal = sc.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
+            dsReturnVal = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' The new key is stored under index 0, where Update and Delete read it.
             LedgerID(0) = CInt(dsReturnVal.Tables(0).Rows(0)(0))
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Sub
 #End Region
@@ -153,7 +153,7 @@ Public Class crudLedger
     ''' clause of the SQL statement.
     ''' </param>
     Public Sub ReadLedger(queryType As queryType, Optional whereClause As String = "")
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim dsReturnVal As DataSet
         Dim sb As New StringBuilder
 
@@ -171,7 +171,7 @@ Public Class crudLedger
 
         Dim i As Integer
         Try
-            dsReturnVal = sc.ExecSQL(sb.ToString, sqlType.ExecuteReader)
+            dsReturnVal = db.ExecSQL(sb.ToString, sqlType.ExecuteReader)
 
             i = 0
             Do Until i = dsReturnVal.Tables(0).Rows.Count
@@ -194,7 +194,7 @@ Public Class crudLedger
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Sub
 #End Region
@@ -218,7 +218,7 @@ Public Class crudLedger
     ''' failed.
     ''' </returns>
     Public Function UpdateLedger(fieldList As Dictionary(Of Integer, String)) As Boolean
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sb As New StringBuilder
 
         sb.Append("UPDATE Ledger ")
@@ -240,7 +240,7 @@ Public Class crudLedger
         sb.AppendFormat("WHERE LedgerID = {0}", LedgerID(0))
 
         Try
-            sc.ExecSQL(sb.ToString, sqlType.NonQuery)
+            db.ExecSQL(sb.ToString, sqlType.NonQuery)
             ' True means the statement ran without an exception, not that a row matched
             ' LedgerID(0).
             Return True
@@ -249,7 +249,7 @@ Public Class crudLedger
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Function
 #End Region
@@ -264,7 +264,7 @@ Public Class crudLedger
     ''' failed.
     ''' </returns>
     Public Function DeleteLedger() As Boolean
-        Dim sc As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sb As New StringBuilder
 
         sb.Append("DELETE FROM Ledger ")
@@ -272,14 +272,14 @@ Public Class crudLedger
         sb.AppendFormat("WHERE LedgerID = {0}", LedgerID(0))
 
         Try
-            sc.ExecSQL(sb.ToString, sqlType.NonQuery)
+            db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
             aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
-            sc.Close()
+            db.Close()
         End Try
     End Function
 #End Region

@@ -22,12 +22,12 @@ Public Class crudSystems
     Public ReadOnly Property MaxRows As Integer
         Get
             ' Each read loads the whole Systems table to count it, whatever this object last read.
-            Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+            Dim db As New aiDBFunctions(aiGlobals.sConnString)
             Dim ds As DataSet
 
-            ds = crud.ExecSQL("SELECT * FROM Systems", sqlType.ExecuteReader)
+            ds = db.ExecSQL("SELECT * FROM Systems", sqlType.ExecuteReader)
 
-            crud.Close()
+            db.Close()
 
             Return ds.Tables(0).Rows.Count
         End Get
@@ -60,7 +60,7 @@ Public Class crudSystems
     ''' so that error is not logged here.
     ''' </summary>
     Public Sub CreateSystems()
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sql As New StringBuilder
 
         'Build the SQL Statement
@@ -77,10 +77,10 @@ Public Class crudSystems
 
         Try
             'Execute the Statement 
-            crud.ExecSQL(sql.ToString, sqlType.NonQuery)
+            db.ExecSQL(sql.ToString, sqlType.NonQuery)
 
             'Retrieve the SystemID of the newly created system and add it to the dictionary
-            Dim ds As DataSet = crud.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
+            Dim ds As DataSet = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' last_insert_rowid reports the latest insert on this connection, so it has to run
             ' before Close. The new id is stored under key 0.
             SystemID(0) = ds.Tables(0).Rows(0)(0)
@@ -90,7 +90,7 @@ Public Class crudSystems
             aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
             aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
         Finally
-            crud.Close()
+            db.Close()
         End Try
     End Sub
 
@@ -102,7 +102,7 @@ Public Class crudSystems
     ''' AllRecords.
     ''' </summary>
     Public Sub ReadSystems(ByVal queryType As queryType, Optional ByVal whereClause As String = "")
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sql As New StringBuilder
         Dim ds As DataSet
         Dim dr As DataRow
@@ -123,7 +123,7 @@ Public Class crudSystems
         ' leaves every dictionary empty and RowCount 0.
         Try
             Dim index As Integer
-            ds = crud.ExecSQL(sql.ToString, sqlType.ExecuteReader)
+            ds = db.ExecSQL(sql.ToString, sqlType.ExecuteReader)
             ' Keys run from 0 to Count-1 in result order. An error mid-loop keeps the rows added
             ' so far and does not update RowCount.
             Do While (index <> ds.Tables.Item(0).Rows.Count)
@@ -145,7 +145,7 @@ Public Class crudSystems
             aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
             aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
         Finally
-            crud.Close()
+            db.Close()
         End Try
     End Sub
     ''' <summary>
@@ -153,7 +153,7 @@ Public Class crudSystems
     ''' False only when the statement throws, so an id that matches no row still returns True.
     ''' </summary>
     Public Function UpdateSystems() As Boolean
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sql As New StringBuilder
         Dim results As Boolean
 
@@ -168,7 +168,7 @@ Public Class crudSystems
         sql.AppendFormat(" WHERE SystemID = {0}", SystemID(0))
 
         Try
-            crud.ExecSQL(sql.ToString, sqlType.NonQuery)
+            db.ExecSQL(sql.ToString, sqlType.NonQuery)
             results = True
         Catch ex As Exception
             'log the error
@@ -176,7 +176,7 @@ Public Class crudSystems
             aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
             results = False
         Finally
-            crud.Close()
+            db.Close()
         End Try
 
         Return results
@@ -186,7 +186,7 @@ Public Class crudSystems
     ''' Deletes by SystemID(0) alone. The dictionaries keep their values afterwards.
     ''' </summary>
     Public Function DeleteSystems() As Boolean
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sql As New StringBuilder
         Dim results As Boolean
 
@@ -195,7 +195,7 @@ Public Class crudSystems
         sql.AppendFormat("WHERE SystemID = {0}", SystemID(0))
 
         Try
-            crud.ExecSQL(sql.ToString, sqlType.NonQuery)
+            db.ExecSQL(sql.ToString, sqlType.NonQuery)
             results = True
         Catch ex As Exception
             'log the error
@@ -203,7 +203,7 @@ Public Class crudSystems
             aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
             results = False
         Finally
-            crud.Close()
+            db.Close()
         End Try
 
         Return results

@@ -13,12 +13,12 @@ Public Class crudTeams
     Public ReadOnly Property MaxRows As Integer
         Get
             ' Each read loads the whole Teams table to count it, independent of the last read.
-            Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+            Dim db As New aiDBFunctions(aiGlobals.sConnString)
             Dim ds As DataSet
 
-            ds = crud.ExecSQL("SELECT * FROM Teams", sqlType.ExecuteReader)
+            ds = db.ExecSQL("SELECT * FROM Teams", sqlType.ExecuteReader)
 
-            crud.Close()
+            db.Close()
 
             Return ds.Tables(0).Rows.Count
         End Get
@@ -56,7 +56,7 @@ Public Class crudTeams
     ''' same keys or the loop throws before the Try.
     ''' </summary>
     Public Sub CreateTeam()
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sql As New StringBuilder
         Dim index As Integer
 
@@ -85,10 +85,10 @@ Public Class crudTeams
 
         Try
             'Execute the Statement
-            crud.ExecSQL(sql.ToString, sqlType.NonQuery)
+            db.ExecSQL(sql.ToString, sqlType.NonQuery)
 
             'Retrieve the TeamID of the newly created system(s) and add it to the dictionary
-            Dim ds As DataSet = crud.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
+            Dim ds As DataSet = db.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' After a multi-row insert, last_insert_rowid gives only the last new row's id. It is
             ' stored under that row's key and must be read before Close.
             TeamID(Rating.Count - 1) = ds.Tables(0).Rows(0)(0)
@@ -97,7 +97,7 @@ Public Class crudTeams
             aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
             aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
         Finally
-            crud.Close()
+            db.Close()
         End Try
     End Sub
 
@@ -115,7 +115,7 @@ Public Class crudTeams
         Dim ds As New DataSet
         Dim dr As DataRow
         Dim index As Integer
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim sql As New StringBuilder
 
         'Clear the Object Dictionaries
@@ -133,7 +133,7 @@ Public Class crudTeams
 
         Try
             'Execute SQL
-            ds = crud.ExecSQL(sql.ToString, sqlType.ExecuteReader)
+            ds = db.ExecSQL(sql.ToString, sqlType.ExecuteReader)
 
             ' Keys follow result order from 0. An error mid-loop keeps the rows read so far and
             ' leaves RowCount at the 0 that Clear set.
@@ -156,7 +156,7 @@ Public Class crudTeams
             aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
             aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
         Finally
-            crud.Close()
+            db.Close()
         End Try
 
         Return ds
@@ -167,7 +167,7 @@ Public Class crudTeams
     ''' </summary>
     Public Function UpdateTeams(ByVal fieldList As Dictionary(Of Integer, String)) As Boolean
         Dim sql As New StringBuilder
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim results As Boolean
 
         'Build the SQL Statement
@@ -189,7 +189,7 @@ Public Class crudTeams
         sql.AppendFormat(" WHERE TeamID = {0}", TeamID(0))
 
         Try
-            crud.ExecSQL(sql.ToString, sqlType.NonQuery)
+            db.ExecSQL(sql.ToString, sqlType.NonQuery)
             ' Successful team updates are also written to the SQL log at Debug level.
             aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.SQLLog, logLevel.Debug)
             results = True
@@ -199,7 +199,7 @@ Public Class crudTeams
             aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
             results = False
         Finally
-            crud.Close()
+            db.Close()
         End Try
 
         Return results
@@ -209,7 +209,7 @@ Public Class crudTeams
     ''' </summary>
     Public Function DeleteTeams() As Boolean
         Dim sql As New StringBuilder
-        Dim crud As New aiDBFunctions(aiGlobals.sConnString)
+        Dim db As New aiDBFunctions(aiGlobals.sConnString)
         Dim results As Boolean
 
         'Build the SQL Statement
@@ -217,7 +217,7 @@ Public Class crudTeams
         sql.AppendFormat("WHERE TeamID = {0}", TeamID(0))
 
         Try
-            crud.ExecSQL(sql.ToString, sqlType.NonQuery)
+            db.ExecSQL(sql.ToString, sqlType.NonQuery)
             results = True
 
         Catch ex As Exception
@@ -227,7 +227,7 @@ Public Class crudTeams
             results = False
 
         Finally
-            crud.Close()
+            db.Close()
         End Try
 
         Return results

@@ -463,7 +463,7 @@ Public Class aiLauncherBrowser
         _funcName = "UpdateDatabase"
 
         Dim myDBFunctions As New aiDBFunctions(sConnString)
-        myDBFunctions.UpdataDatabase(_UpdateSQL)
+        myDBFunctions.UpdateDatabase(_UpdateSQL)
         txtUpdate.AppendText(vbCrLf & "Database Updated")
 
     End Sub
