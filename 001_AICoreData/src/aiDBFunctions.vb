@@ -78,7 +78,7 @@ Public Class aiDBFunctions
             Return True
         Catch ex As Exception
             RaiseEvent DBError(ex.Message, 1005, "Function:Init", "")
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly, "AICore_Data, Function - Init")
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error, "AICore_Data, Function - Init")
             Return False
         End Try
     End Function
@@ -120,7 +120,7 @@ Public Class aiDBFunctions
             End Select
         Catch ex As Exception
             RaiseEvent DBError(ex.Message, 1010, "Function:ExecSQL", sql)
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
         End Try
         ' If Fill fails, the new and possibly empty DataSet is returned, not Nothing.
         Return _ds
@@ -149,12 +149,12 @@ Public Class aiDBFunctions
                 sql = My.Computer.FileSystem.ReadAllText(fileList.Item(i))
                 Try
                     _sqlCommand.CommandText = sql
-                    WriteLog("Executing SQL - " & sql, logFiles.DB, logLevel.all)
+                    WriteLog("Executing SQL - " & sql, logFiles.DataLog, logLevel.Verbose)
                     _sqlCommand.ExecuteNonQuery()
                     success = True
                 Catch ex As Exception
                     RaiseEvent DBError(ex.Message, 1011, "Function:Regenerate Database", sql)
-                    WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+                    WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
                     Return False
                 End Try
             End If
@@ -179,7 +179,7 @@ Public Class aiDBFunctions
         Catch ex As Exception
             transString = "Error Source: " & ex.Source & vbCrLf & "Error Message: " & ex.Message
             RaiseEvent DBError(transString, 1009, "Function:Regenerate Database", "Create db File")
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
             Return False
         End Try
         _sqlConn.ConnectionString = _sConn
@@ -190,11 +190,11 @@ Public Class aiDBFunctions
                 If IO.File.Exists("SQL/SQL_Index.txt") = True Then
                     file = My.Computer.FileSystem.OpenTextFileReader("SQL/SQL_Index.txt")
                 Else
-                    WriteLog("SQL_Index file is missing.", logFiles.DB, logLevel.errorOnly)
+                    WriteLog("SQL_Index file is missing.", logFiles.DataLog, logLevel.Error)
                     Return False
                 End If
                 Dim line As String
-                WriteLog("Reading SQL_Index file...", logFiles.DB, logLevel.all)
+                WriteLog("Reading SQL_Index file...", logFiles.DataLog, logLevel.Verbose)
                 ' Each non-empty line is a script path, and the whole file runs as one command
                 ' text.
                 Do While Not file.EndOfStream
@@ -203,14 +203,14 @@ Public Class aiDBFunctions
                         sql = My.Computer.FileSystem.ReadAllText(line)
                         Try
                             _sqlCommand.CommandText = sql
-                            WriteLog("Executing SQL - " & sql, logFiles.DB, logLevel.all)
+                            WriteLog("Executing SQL - " & sql, logFiles.DataLog, logLevel.Verbose)
                             _sqlCommand.ExecuteNonQuery()
                             ' success is never reset; any failure returns early, so reaching the
                             ' end means every index script ran.
                             success = True
                         Catch ex As Exception
                             RaiseEvent DBError(ex.Message, 1011, "Function:Regenerate Database", sql)
-                            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+                            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
                             Return False
                         End Try
                     End If
@@ -223,18 +223,18 @@ Public Class aiDBFunctions
                     Me.FillTables(file)
                     file.Close()
                 Else
-                    WriteLog("SQL_Insert file is missing.", logFiles.DB, logLevel.errorOnly)
+                    WriteLog("SQL_Insert file is missing.", logFiles.DataLog, logLevel.Error)
                     Return False
                 End If
             Catch ex As Exception
                 ' A failure caught here is reported without starting over; the method goes on to
                 ' close and return success as it stands.
                 RaiseEvent DBError(ex.Message, 1013, "Function:Regenerate Database", "Read SQL Files failed")
-                WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+                WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
             End Try
         Catch ex As Exception
             RaiseEvent DBError(ex.Message, 1012, "Function:Regenerate Database", "Read SQL Index File failed")
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
             Return False
         End Try
         _sqlCommand.Dispose()
@@ -256,12 +256,12 @@ Public Class aiDBFunctions
         _sqlConn.Open()
         Try
             _sqlCommand.CommandText = sql
-            WriteLog("Executing SQL - " & sql, logFiles.DB, logLevel.all)
+            WriteLog("Executing SQL - " & sql, logFiles.DataLog, logLevel.Verbose)
             _sqlCommand.ExecuteNonQuery()
         Catch ex As Exception
             bRtn = False
             RaiseEvent DBError(ex.Message, 1006, "Function:Insert", sql)
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
         End Try
         Return bRtn
     End Function
@@ -278,11 +278,11 @@ Public Class aiDBFunctions
         Try
             Dim _sda As New SQLiteDataAdapter("Select * from " & sTable, _sConn)
             ds = New DataSet
-            WriteLog("Executing SQL - " & "'Select * from " & sTable & "'", logFiles.DB, logLevel.all)
+            WriteLog("Executing SQL - " & "'Select * from " & sTable & "'", logFiles.DataLog, logLevel.Verbose)
             _sda.Fill(ds, sTable)
         Catch ex As Exception
             RaiseEvent DBError(ex.Message, 1007, "Function:ReadTable", _sqlCommand.CommandText)
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
             Return Nothing
         Finally
             _sqlConn.Close()
@@ -305,12 +305,12 @@ Public Class aiDBFunctions
             For i As Integer = 0 To schema.Rows.Count - 1
                 If schema.Rows(i)("TABLE_TYPE").ToString = "table" Then
                     arr.Add(i, schema.Rows(i)("TABLE_NAME").ToString)
-                    WriteLog("Adding table '" & schema.Rows(i)("TABLE_NAME").ToString & "' to list", logFiles.DB, logLevel.all)
+                    WriteLog("Adding table '" & schema.Rows(i)("TABLE_NAME").ToString & "' to list", logFiles.DataLog, logLevel.Verbose)
                 End If
             Next
         Catch ex As Exception
             RaiseEvent DBError(ex.Message, 1008, "Function:GetTableList", "")
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
         Finally
             ' The command is disposed here, and Init gives a fresh one for later calls.
             _sqlCommand.Dispose()
@@ -333,19 +333,19 @@ Public Class aiDBFunctions
         Try
             Dim line As String
             Dim sql As String
-            WriteLog("Reading SQL_Insert file...", logFiles.DB, logLevel.all)
+            WriteLog("Reading SQL_Insert file...", logFiles.DataLog, logLevel.Verbose)
             Do While Not file.EndOfStream
                 line = file.ReadLine()
                 If line.Length > 0 Then
                     sql = My.Computer.FileSystem.ReadAllText(line)
                     Try
                         _sqlCommand.CommandText = sql
-                        WriteLog("Executing SQL - " & sql, logFiles.DB, logLevel.all)
+                        WriteLog("Executing SQL - " & sql, logFiles.DataLog, logLevel.Verbose)
                         _sqlCommand.ExecuteNonQuery()
                         bSuccess = True
                     Catch ex As Exception
                         RaiseEvent DBError(ex.Message, 1014, "Function:FillTables", sql)
-                        WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+                        WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
                         bSuccess = False
                     End Try
                 End If
@@ -353,7 +353,7 @@ Public Class aiDBFunctions
         Catch ex As Exception
             bSuccess = False
             RaiseEvent DBError(ex.Message, 1015, "Function:FillTables", "Read SQL Index File failed")
-            WriteLog(ex.Message, logFiles.General, logLevel.errorOnly)
+            WriteLog(ex.Message, logFiles.SystemLog, logLevel.Error)
             Return bSuccess
         End Try
         Return bSuccess

@@ -105,8 +105,8 @@ Public Class crudColonies
             ' The new key is stored under index 0, where Update and Delete read it.
             ColonyID(0) = CInt(dsReturnVal.Tables(0).Rows(0)(0))
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
         Finally
             db.Close()
         End Try
@@ -171,8 +171,8 @@ Public Class crudColonies
 
             _rowCount = i
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
         Finally
             db.Close()
         End Try
@@ -220,8 +220,8 @@ Public Class crudColonies
             ' ColonyID(0).
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
             db.Close()
@@ -247,8 +247,8 @@ Public Class crudColonies
             db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
             db.Close()

@@ -80,8 +80,8 @@ Public Class crudFacilities
         Try
             mydb.execSQL(sSQL.ToString, sqlType.NonQuery)
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
         Finally
             mydb.Close()
         End Try
@@ -130,8 +130,8 @@ Public Class crudFacilities
             ' collections empty and RowCount 0.
             _rowCount = i
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
         Finally
             myDB.Close()
         End Try
@@ -173,12 +173,12 @@ Public Class crudFacilities
         sSQL.AppendFormat(" WHERE FacilityID={0}", FacilityID(0))
 
         Try
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.SQL, aiUtilities.logLevel.Debug)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
             myDB.execSQL(sSQL.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
             Return False
         Finally
             myDB.Close()
@@ -202,8 +202,8 @@ Public Class crudFacilities
             myDB.execSQL(sSQL.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
             Return False
         Finally
             myDB.Close()

@@ -208,7 +208,7 @@ Public Class crudFacilityType
         sbSQL.AppendFormat(" WHERE TypeID = {0}", TypeID(0))
 
         Try
-            WriteLog("SQL Executed: " & sbSQL.ToString, logFiles.SQL, logLevel.Debug)
+            WriteLog("SQL Executed: " & sbSQL.ToString, logFiles.DataLog, logLevel.Verbose)
             db.ExecSQL(sbSQL.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception

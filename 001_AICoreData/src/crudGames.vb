@@ -256,7 +256,7 @@ Public Class crudGames
 
         Try
             ' The debug log gets the masked SQL, never the password itself.
-            aiUtilities.WriteLog("SQL Executed: " & HidePassword(sb.ToString, pw), aiUtilities.logFiles.DEBUGGING_LOG, aiUtilities.logLevel.LOW)
+            aiUtilities.WriteLog("SQL Executed: " & HidePassword(sb.ToString, pw), aiUtilities.logFiles.DebugLog, aiUtilities.logLevel.Normal)
 
             db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Return True

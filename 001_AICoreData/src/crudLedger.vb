@@ -109,8 +109,8 @@ Public Class crudLedger
             ' The new key is stored under index 0, where Update and Delete read it.
             LedgerID(0) = CInt(dsReturnVal.Tables(0).Rows(0)(0))
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
         Finally
             db.Close()
         End Try
@@ -191,8 +191,8 @@ Public Class crudLedger
 
             _rowCount = i
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
         Finally
             db.Close()
         End Try
@@ -245,8 +245,8 @@ Public Class crudLedger
             ' LedgerID(0).
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
             db.Close()
@@ -275,8 +275,8 @@ Public Class crudLedger
             db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.sysLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Critical)
             Return False
         Finally
             db.Close()

@@ -169,15 +169,15 @@ Public Class crudPersonalities
             ' Only this method logs successful statements; Read, Update and Delete log only on
             ' failure.
             DBFunctions.ExecSQL(strSQL.ToString(), sqlType.NonQuery)
-            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.DataLayer, aiUtilities.logLevel.Info)
+            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Normal)
 
             ' Insert Successful - Get Personality ID of last record created.
             Dim dsReadPers As DataSet = DBFunctions.ExecSQL("SELECT last_insert_rowid();", sqlType.ExecuteReader)
             ' The new ID is stored under key 0, with the values it was made from.
             PersonalityID(0) = CInt(dsReadPers.Tables(0).Rows(0).Item(0))
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
         Finally
             DBFunctions.Close()
         End Try
@@ -265,8 +265,8 @@ Public Class crudPersonalities
             ' Save off how many records we read in.
             _rowCount = i
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
         Finally
             DBFunctions.Close()
         End Try
@@ -314,8 +314,8 @@ Public Class crudPersonalities
             ' returns True.
             UpdatePersonalities = True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
             UpdatePersonalities = False
         Finally
             DBFunctions.Close()
@@ -336,8 +336,8 @@ Public Class crudPersonalities
             DBFunctions.ExecSQL(strSQL.ToString(), sqlType.NonQuery)
             DeletePersonalities = True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("SQL Executed: " & strSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
             DeletePersonalities = False
         Finally
             DBFunctions.Close()

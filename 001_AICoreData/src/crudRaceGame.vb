@@ -165,7 +165,7 @@ Public Class crudRaceGame
         sqlStmt.AppendFormat(" WHERE GameID = {0}", GameID(0))
 
         Try
-            WriteLog("SQL Executed: " & sqlStmt.ToString, logFiles.SQL, logLevel.Verbose)
+            WriteLog("SQL Executed: " & sqlStmt.ToString, logFiles.DataLog, logLevel.Verbose)
             dbAccess.ExecSQL(sqlStmt.ToString(), sqlType.NonQuery)
             Return True
 

@@ -37,7 +37,7 @@ Public Class crudRaces
         ' GovtScope and GovtMod are keyed by the row index as a string, such as "0", while every
         ' other column dictionary uses an Integer key.
         GovtScope = New Dictionary(Of String, AICore_General.aiGlobals.govtScope)
-        GovtMod = New Dictionary(Of String, AICore_General.aiGlobals.govtModifer)
+        GovtMod = New Dictionary(Of String, AICore_General.aiGlobals.govtModifier)
         FlagName = New Dictionary(Of Integer, String)
         GroundMod = New Dictionary(Of Integer, Integer)
         IntelMod = New Dictionary(Of Integer, Integer)
@@ -60,7 +60,7 @@ Public Class crudRaces
     Public Property Atmosphere As Dictionary(Of Integer, Integer)
     Public Property ImageName As Dictionary(Of Integer, String)
     Public Property GovtScope As Dictionary(Of String, AICore_General.aiGlobals.govtScope)
-    Public Property GovtMod As Dictionary(Of String, AICore_General.aiGlobals.govtModifer)
+    Public Property GovtMod As Dictionary(Of String, AICore_General.aiGlobals.govtModifier)
     Public Property FlagName As Dictionary(Of Integer, String)
     Public Property GroundMod As Dictionary(Of Integer, Integer)
     Public Property IntelMod As Dictionary(Of Integer, Integer)
@@ -151,9 +151,9 @@ Public Class crudRaces
             ' CreateRaces returns nothing, so these log entries are the only record that an insert
             ' failed.
             WriteLog("SQL Executed: " + sql.ToString,
-                     logFiles.AI_SQLErrors)
+                     logFiles.ErrorsLog)
             WriteLog("Error: " + ex.Message,
-                     logFiles.AI_SQLErrors)
+                     logFiles.ErrorsLog)
         Finally
             DB.Close()
         End Try
@@ -204,7 +204,7 @@ Public Class crudRaces
                 ' The key is CStr(i) to match the String-keyed dictionary, so row 0 is stored
                 ' under "0".
                 GovtScope.Add(CStr(i), CType(rowData.Item("GovtScope"), AICore_General.aiGlobals.govtScope))
-                GovtMod.Add(CStr(i), CType(rowData.Item("GovtMod"), AICore_General.aiGlobals.govtModifer))
+                GovtMod.Add(CStr(i), CType(rowData.Item("GovtMod"), AICore_General.aiGlobals.govtModifier))
                 FlagName.Add(i, CType(rowData.Item("FlagName"), String))
                 IntelMod.Add(i, CType(rowData.Item("IntelMod"), Integer))
                 GroundMod.Add(i, CType(rowData.Item("GroundCombatMod"), Integer))
@@ -222,9 +222,9 @@ Public Class crudRaces
             _rowCount = i
         Catch ex As Exception
             WriteLog("SQL Executed: " + sql.ToString,
-                    logFiles.AI_SQLErrors)
+                    logFiles.ErrorsLog)
             WriteLog("Error: " + ex.Message,
-                     logFiles.AI_SQLErrors)
+                     logFiles.ErrorsLog)
 
         Finally
             DB.Close()
@@ -281,15 +281,15 @@ Public Class crudRaces
         Try
             ' Every update is written to the general log before it runs, at currentLogLevel.
             WriteLog("SQL Executed: " + sql.ToString,
-                     logFiles.AI_General,
+                     logFiles.SystemLog,
                      currentLogLevel)
             DB.ExecSQL(sql.ToString, sqlType.NonQuery)
             UpdateRaces = True
         Catch ex As Exception
             WriteLog("SQL Executed: " + sql.ToString,
-                     logFiles.AI_SQLErrors)
+                     logFiles.ErrorsLog)
             WriteLog("Error: " + ex.Message,
-                     logFiles.AI_SQLErrors)
+                     logFiles.ErrorsLog)
             UpdateRaces = False
         Finally
             DB.Close()
@@ -309,9 +309,9 @@ Public Class crudRaces
             Return True
         Catch ex As Exception
             WriteLog("SQL Executed: " + sql.ToString,
-                     logFiles.AI_SQLErrors)
+                     logFiles.ErrorsLog)
             WriteLog("Error: " + ex.Message,
-                     logFiles.AI_SQLErrors)
+                     logFiles.ErrorsLog)
             Return False
         Finally
             DB.Close()

@@ -63,8 +63,8 @@ Public Class crudRacialTraits
         Try
             mydb.execSQL(sSQL.ToString, sqlType.NonQuery)
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
         Finally
             mydb.Close()
         End Try
@@ -105,8 +105,8 @@ Public Class crudRacialTraits
             ' old value.
             _rowCount = i
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
         Finally
             myDB.Close()
         End Try
@@ -145,12 +145,12 @@ Public Class crudRacialTraits
         sSQL.AppendFormat(" WHERE RaceID = {0}", RaceID(0))
 
         Try
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.SQL, aiUtilities.logLevel.Debug)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
             myDB.execSQL(sSQL.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
             Return False
         Finally
             myDB.Close()
@@ -174,8 +174,8 @@ Public Class crudRacialTraits
             myDB.execSQL(sSQL.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
-            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
-            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Data, aiUtilities.logLevel.All)
+            aiUtilities.WriteLog("SQL Executed: " & sSQL.ToString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
+            aiUtilities.WriteLog("Error: " & ex.Message, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
             Return False
         Finally
             myDB.Close()

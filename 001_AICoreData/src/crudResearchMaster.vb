@@ -273,7 +273,7 @@ Public Class crudResearchMaster
         Try
             ' Logged at Full level before running; a failure logs the statement again through the
             ' shorter overload.
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemFile, aiUtilities.logLevel.Full)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Verbose)
             db.ExecSQL(sb.ToString, sqlType.NonQuery)
             ' Declared without a type, so the Boolean comes back as Object. True means the
             ' statement ran, even if no row matched.

@@ -201,7 +201,7 @@ Public Class crudStellarPrimary
         sb.AppendFormat(" WHERE PrimaryID = {0}", StellarPrimaryID(0))
 
         Try
-            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.DEBUGGING_LOG, aiUtilities.logLevel.LOW)
+            aiUtilities.WriteLog("SQL Executed: " & sb.ToString, aiUtilities.logFiles.DebugLog, aiUtilities.logLevel.Normal)
 
             db.ExecSQL(sb.ToString, sqlType.NonQuery)
             Return True

@@ -170,8 +170,8 @@ Public Class crudSystemBodies
                 BodyID.Add(iLoop, dsRst.Tables(0).Rows(iLoop).Item("BodyID"))
             Next
         Catch ex As Exception
-            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
-            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
+            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
         Finally
             _DB.Close()
         End Try
@@ -281,8 +281,8 @@ Public Class crudSystemBodies
             _rowCount = iPos
 
         Catch ex As Exception
-            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
-            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
+            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
         Finally
             _DB.Close()
         End Try
@@ -341,11 +341,11 @@ Public Class crudSystemBodies
         Try
             _DB.ExecSQL(sbSQL.ToString, sqlType.NonQuery)
             ' Successful updates are also logged, at Detail level, for tracing.
-            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.Logs, aiUtilities.logLevel.Detail)
+            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Verbose)
             Return True
         Catch ex As Exception
-            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
-            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
+            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
             Return False
         Finally
             _DB.Close()
@@ -365,8 +365,8 @@ Public Class crudSystemBodies
             _DB.ExecSQL(sbSQL.ToString, sqlType.NonQuery)
             Return True
         Catch ex As Exception
-            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
-            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.Errors, aiUtilities.logLevel.Errors)
+            WriteLog("SQL Executed: " & sbSQL.ToString, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
+            WriteLog("Error: " & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
             Return False
         Finally
             _DB.Close()

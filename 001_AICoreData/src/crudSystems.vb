@@ -87,8 +87,8 @@ Public Class crudSystems
 
         Catch ex As Exception
             'Log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
         Finally
             db.Close()
         End Try
@@ -142,8 +142,8 @@ Public Class crudSystems
 
         Catch ex As Exception
             'Log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
         Finally
             db.Close()
         End Try
@@ -172,8 +172,8 @@ Public Class crudSystems
             results = True
         Catch ex As Exception
             'log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
             results = False
         Finally
             db.Close()
@@ -199,8 +199,8 @@ Public Class crudSystems
             results = True
         Catch ex As Exception
             'log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
             results = False
         Finally
             db.Close()

@@ -94,8 +94,8 @@ Public Class crudTeams
             TeamID(Rating.Count - 1) = ds.Tables(0).Rows(0)(0)
         Catch ex As Exception
             'Log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
         Finally
             db.Close()
         End Try
@@ -153,8 +153,8 @@ Public Class crudTeams
             _rowCount = index
         Catch ex As Exception
             'log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
         Finally
             db.Close()
         End Try
@@ -191,12 +191,12 @@ Public Class crudTeams
         Try
             db.ExecSQL(sql.ToString, sqlType.NonQuery)
             ' Successful team updates are also written to the SQL log at Debug level.
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.SQLLog, logLevel.Debug)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.DataLog, logLevel.Verbose)
             results = True
         Catch ex As Exception
             'Log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
             results = False
         Finally
             db.Close()
@@ -222,8 +222,8 @@ Public Class crudTeams
 
         Catch ex As Exception
             'log the error
-            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorLog, logLevel.Minimum)
-            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorLog, logLevel.Minimum)
+            aiUtilities.WriteLog("SQL Executed: " & sql.ToString, logFiles.ErrorsLog, logLevel.Normal)
+            aiUtilities.WriteLog("Error: " & ex.Message, logFiles.ErrorsLog, logLevel.Normal)
             results = False
 
         Finally

@@ -228,7 +228,7 @@ Public Class crudWormholes
         sqlStmt.AppendFormat(" WHERE WormholeID = {0}", WormholeID(0))
 
         Try
-            WriteLog("SQL Executed: " & sqlStmt.ToString, logFiles.SQL, logLevel.Verbose)
+            WriteLog("SQL Executed: " & sqlStmt.ToString, logFiles.DataLog, logLevel.Verbose)
             dbAccess.ExecSQL(sqlStmt.ToString(), sqlType.NonQuery)
             Return True
 

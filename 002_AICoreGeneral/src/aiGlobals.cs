@@ -24,42 +24,30 @@ namespace AICore_General
 			GameStarted,
 			GamePaused,
 			GameLoaded = GamePaused,
-			Game = GamePaused,
 			strategic,
 			systemView
 		}
 
-		/// <summary>The main window and the login dialog name the two logins differently.</summary>
 		public enum loginMode
 		{
 			SMLogin,
-			ieSMDecrypt = SMLogin,
-			DesignModeLogin,
-			ieDesignMode = DesignModeLogin
+			DesignModeLogin
 		}
 
 		public enum govtScope
 		{
-			gvIndividual,
-			Individual = gvIndividual,
-			gvTribe,
-			Tribe = gvTribe,
-			gvClan,
-			Clan = gvClan,
-			gvNation,
-			Nation = gvNation
+			Individual,
+			Tribe,
+			Clan,
+			Nation
 		}
 
-		public enum govtModifer
+		public enum govtModifier
 		{
-			gvRepublic,
-			Representative = gvRepublic,
-			gvTheocracy,
-			Theocratic = gvTheocracy,
-			gvPersonality,
-			Personalist = gvPersonality,
-			gvConstitution,
-			Controlled = gvConstitution
+			Representative,
+			Theocratic,
+			Personalist,
+			Controlled
 		}
 
 		public enum rollMethod
@@ -123,7 +111,7 @@ namespace AICore_General
 			public int xenophobia;
 			public string atmosphere;
 			public govtScope govtScope;
-			public govtModifer govtMod;
+			public govtModifier govtMod;
 			public int intelMod;
 			public int groundCombatMod;
 			public int spaceCombatMod;
@@ -139,7 +127,6 @@ namespace AICore_General
 		{
 			public string stellarAge;
 			public string spectrum;
-			public string primaryType;
 			public string hierarchy;
 		}
 

@@ -11,65 +11,23 @@ namespace AICore_General
 	[StandardModule]
 	public static class aiUtilities
 	{
-		/// <summary>
-		/// The program's log files. The parts name them in their own words; each name below is
-		/// one of the files System, Debug, Errors, Game, Combat and Data.
-		/// </summary>
+		/// <summary>The program's log files: System, Debug, Errors, Game, Combat and Data.</summary>
 		public enum logFiles
 		{
 			SystemLog,
-			sysLog = SystemLog,
-			SystemFile = SystemLog,
-			General = SystemLog,
-			AI_General = SystemLog,
-			Logs = SystemLog,
-			LogFile = SystemLog,
-			Launcher = SystemLog,
 			DebugLog,
-			Debug = DebugLog,
-			DEBUGGING_LOG = DebugLog,
-			dbg = DebugLog,
 			ErrorsLog,
-			Errors = ErrorsLog,
-			ErrorLog = ErrorsLog,
-			Error_Log = ErrorsLog,
-			err = ErrorsLog,
-			lfError = ErrorsLog,
-			AI_SQLErrors = ErrorsLog,
 			GameLog,
-			Campaign = GameLog,
-			ExecutionLog = GameLog,
-			Research = GameLog,
 			CombatLog,
-			DataLog,
-			DB = DataLog,
-			Database = DataLog,
-			Data = DataLog,
-			DataLayer = DataLog,
-			SQL = DataLog,
-			SQLLog = DataLog
+			DataLog
 		}
 
 		public enum logLevel
 		{
 			Verbose,
-			All = Verbose,
-			Full = Verbose,
-			Detail = Verbose,
-			Detailed = Verbose,
-			Debug = Verbose,
 			Normal,
-			Info = Normal,
-			LOW = Normal,
-			Minimal = Normal,
-			Minimum = Normal,
 			Warning,
 			Error,
-			Err = Error,
-			Errors = Error,
-			ErrorCheck = Error,
-			errorOnly = Error,
-			llError = Error,
 			Critical
 		}
 
@@ -105,7 +63,7 @@ namespace AICore_General
 
 		public static void WriteDebugLog(string message)
 		{
-			WriteLog(message, logFiles.DebugLog, logLevel.Debug);
+			WriteLog(message, logFiles.DebugLog, logLevel.Verbose);
 		}
 
 		public static Color RandomColor()

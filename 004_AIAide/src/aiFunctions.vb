@@ -35,7 +35,7 @@ Module aiFunctions
         clsGames.GameID.Add(0, iGameID)
         clsGames.CurrentDate.Add(0, dtGameTime.ToString)
         clsGames.UpdateGames(New Dictionary(Of Integer, String) From {{0, "CurrentDate"}})
-        AICore_General.aiUtilities.WriteGameLog("Game Saved with game time of " & dtGameTime, AICore_General.aiUtilities.logFiles.ExecutionLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
+        AICore_General.aiUtilities.WriteGameLog("Game Saved with game time of " & dtGameTime, AICore_General.aiUtilities.logFiles.GameLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
 
         Return
 
@@ -47,26 +47,26 @@ Module aiFunctions
         frm.txtConsoleOut.Text = "Execute Movement Orders"
         ' SpeakAsync queues the phrase and returns, so speech does not hold up the turn.
         If bVoiceEnabled Then gameSynth.SpeakAsync("Executing Movement Orders.")
-        WriteLog("Execute Movement Orders - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.ExecutionLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
+        WriteLog("Execute Movement Orders - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.GameLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
 
         frm.txtConsoleOut.Text = "Collect Income" & vbCrLf & frm.txtConsoleOut.Text
-        WriteLog("Collect Income - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.ExecutionLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
+        WriteLog("Collect Income - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.GameLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
         If bVoiceEnabled Then gameSynth.SpeakAsync("Collecting Income")
 
         frm.txtConsoleOut.Text = "Conduct Research" & vbCrLf & frm.txtConsoleOut.Text
-        WriteLog("Conduct Research - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.ExecutionLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
+        WriteLog("Conduct Research - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.GameLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
         If bVoiceEnabled Then gameSynth.SpeakAsync("Conducting research.")
 
         frm.txtConsoleOut.Text = "Build Ships/Improvements" & vbCrLf & frm.txtConsoleOut.Text
-        WriteLog("Build Ships/Improvements - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.ExecutionLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
+        WriteLog("Build Ships/Improvements - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.GameLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
         If bVoiceEnabled Then gameSynth.SpeakAsync("Building ships and improvements.")
 
         frm.txtConsoleOut.Text = "Conduct Trade/Espionage" & vbCrLf & frm.txtConsoleOut.Text
-        WriteLog("Conduct Trade/Espionage - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.ExecutionLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
+        WriteLog("Conduct Trade/Espionage - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.GameLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
         If bVoiceEnabled Then gameSynth.SpeakAsync("Conducting trade and espionage.")
 
         frm.txtConsoleOut.Text = "Plan Next Turn Movement" & vbCrLf & frm.txtConsoleOut.Text
-        WriteLog("Plan Next Turn Movement - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.ExecutionLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
+        WriteLog("Plan Next Turn Movement - Date:" & dtGameTime, AICore_General.aiUtilities.logFiles.GameLog, AICore_General.aiUtilities.logLevel.verbose, uRace.raceName)
         If bVoiceEnabled Then gameSynth.SpeakAsync("Planning movement for next turn.")
 
 

@@ -16,7 +16,7 @@ Public Class frmDesignMode
         rdoNonQuery.Checked = True
         ' Get a list of tables
         cboTables.Items.Clear()
-        aiUtilities.WriteLog(_locRm.GetString("[CONN_STRING_HDR]") & _oAIData.ConnString, aiUtilities.logFiles.Database, aiUtilities.logLevel.Detailed)
+        aiUtilities.WriteLog(_locRm.GetString("[CONN_STRING_HDR]") & _oAIData.ConnString, aiUtilities.logFiles.DataLog, aiUtilities.logLevel.Verbose)
         Dim ht As Hashtable = _oAIData.GetTableList()
         ' Hashtable enumeration order is unspecified, so the table list is not sorted.
         For Each de As DictionaryEntry In ht
@@ -80,7 +80,7 @@ Public Class frmDesignMode
         Catch ex As Exception
             Dim s As String = _locRm.GetString("[ERR_SRC]") & ex.Source & vbCrLf & _locRm.GetString("[ERR_MSG]") & ex.Message
             TextBox1.Text = s
-            aiUtilities.WriteLog(ex.Message, aiUtilities.logFiles.General, aiUtilities.logLevel.Normal)
+            aiUtilities.WriteLog(ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Normal)
         Finally
         End Try
     End Sub
@@ -117,7 +117,7 @@ Public Class frmDesignMode
                     dgvTable.DataSource = ds.Tables(0)
                     bDS = True
                 Catch ex As Exception
-                    aiUtilities.WriteLog(ex.Message, aiUtilities.logFiles.General, aiUtilities.logLevel.Normal)
+                    aiUtilities.WriteLog(ex.Message, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Normal)
                 End Try
             End If
         End If

@@ -95,7 +95,7 @@ Public Class frmGameList
             uRace.aggressiveness = .Item("Aggressiveness")
             uRace.arrogance = .Item("Arrogance")
             ' The race is saved with the government enums as numbers.
-            uRace.govtMod = CType(CInt(.Item("GovtMod")), govtModifer)
+            uRace.govtMod = CType(CInt(.Item("GovtMod")), govtModifier)
             ' Kept so the atmosphere name can be looked up after this block.
             iAtmos = .Item("Atmosphere")
             uRace.govtScope = CType(CInt(.Item("GovtScope")), govtScope)
@@ -129,10 +129,10 @@ Public Class frmGameList
 
         sMsg = "Game Created with name (" & gameName & "), current date (" & _
                dtGameTime & "), race (" & uRace.raceName & ")"
-        WriteLog(sMsg, logFiles.General, logLevel.Info, gameName)
+        WriteLog(sMsg, logFiles.SystemLog, logLevel.Normal, gameName)
 
         ' Advise the world my state has changed...
-        eGameState = gameState.Game
+        eGameState = gameState.GameLoaded
         Me.Close()
 
     End Sub

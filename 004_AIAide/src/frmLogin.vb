@@ -43,24 +43,24 @@ Public Class frmLogin
         Dim bDoClose As Boolean = True
 
         Select Case eLoginMode
-            Case loginMode.ieDesignMode
+            Case loginMode.DesignModeLogin
                 If PasswordTextBox.Text = My.Resources.DesignModePWD Then
                     bDesignMode = True
-                    WriteLog(_dmSuccess, logFiles.dbg, logLevel.verbose)
+                    WriteLog(_dmSuccess, logFiles.DebugLog, logLevel.verbose)
                 Else
                     bDesignMode = False
-                    WriteLog(_dmFail, logFiles.err, logLevel.normal)
+                    WriteLog(_dmFail, logFiles.ErrorsLog, logLevel.normal)
                     MsgBox(_incPwd)
                     ' A wrong password keeps the dialog open for another try.
                     bDoClose = False
                 End If
-            Case loginMode.ieSMDecrypt
+            Case loginMode.SMLogin
                 If PasswordTextBox.Text = sSMPwd Then
                     bSMMode = True
-                    WriteLog(_smSuccess, logFiles.dbg, logLevel.verbose)
+                    WriteLog(_smSuccess, logFiles.DebugLog, logLevel.verbose)
                 Else
                     bSMMode = False
-                    WriteLog(_smFail, logFiles.dbg, logLevel.verbose)
+                    WriteLog(_smFail, logFiles.DebugLog, logLevel.verbose)
                     MsgBox(_incPwd)
                     bDoClose = False
                 End If
@@ -91,9 +91,9 @@ Public Class frmLogin
 
         ' Any other mode keeps the designer title "Design Mode".
         Select Case eLoginMode
-            Case loginMode.ieDesignMode
+            Case loginMode.DesignModeLogin
                 Me.Text = _dmTitle
-            Case loginMode.ieSMDecrypt
+            Case loginMode.SMLogin
                 Me.Text = _smTitle
         End Select
 

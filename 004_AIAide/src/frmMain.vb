@@ -796,10 +796,10 @@ GetType(frmMain).Assembly)
                 bDebugMode = Not (bDebugMode)
 
                 If bDebugMode Then
-                    Call aiUtilities.WriteLog("Debug Mode Entered", logFiles.DebugLog, logLevel.Debug)
+                    Call aiUtilities.WriteLog("Debug Mode Entered", logFiles.DebugLog, logLevel.Verbose)
 
                 Else
-                    Call aiUtilities.WriteLog("Debug Mode Exited", logFiles.DebugLog, logLevel.Debug)
+                    Call aiUtilities.WriteLog("Debug Mode Exited", logFiles.DebugLog, logLevel.Verbose)
                 End If
 
 

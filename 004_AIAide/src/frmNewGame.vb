@@ -131,7 +131,7 @@ Public Class frmNewGame
         End With
 
         Dim sMsg As String = "Game Created with name (" & txtGameName.Text & "), start date (" & dtGameTime & "), race (" & txtRace.Text & ")"
-        WriteLog(sMsg, logFiles.Campaign, logLevel.Normal, txtGameName.Text)
+        WriteLog(sMsg, logFiles.GameLog, logLevel.Normal, txtGameName.Text)
 
         eGameState = gameState.GameLoaded
         ' The game row exists now, so its starting research can be picked.

@@ -30,7 +30,7 @@ Public Class frmResearch
 		' localize form title
 		Text = _locRm.GetString("[TITLE]")
         'Update log
-        WriteLog("Localization complete.", logFiles.Research, logLevel.ErrorCheck)
+        WriteLog("Localization complete.", logFiles.GameLog, logLevel.Error)
     End Sub
 
     Private Sub frmResearch_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -244,7 +244,7 @@ Public Class frmResearch
             .CreateResearchProject()
         End With
 
-        WriteGameLog("cmdResearch SQL: " & sql.ToString, logFiles.Error_Log, logLevel.ErrorCheck, "")
+        WriteGameLog("cmdResearch SQL: " & sql.ToString, logFiles.ErrorsLog, logLevel.Error, "")
     End Sub
 
 	Private Sub cmdComponentDesign_Click(sender As Object, e As EventArgs) Handles cmdComponentDesign.Click

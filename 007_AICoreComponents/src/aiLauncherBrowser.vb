@@ -177,7 +177,7 @@ Public Class aiLauncherBrowser
 
         Dim files As List(Of String) = fileHelper.GetFilesRecursive(AppDomain.CurrentDomain.BaseDirectory)
         If files Is Nothing Then
-            WriteLog(_msg, logFiles.Launcher, logLevel.Warning)
+            WriteLog(_msg, logFiles.SystemLog, logLevel.Warning)
             Exit Sub
         End If
 
@@ -203,7 +203,7 @@ Public Class aiLauncherBrowser
 
             End If
 
-            WriteLog(_msg, logFiles.Launcher, logLevel.Warning)
+            WriteLog(_msg, logFiles.SystemLog, logLevel.Warning)
 
         Next
     End Sub
@@ -232,7 +232,7 @@ Public Class aiLauncherBrowser
         _fileIndex = 0
 
         Dim remoteManifestReader As StreamReader = My.Computer.FileSystem.OpenTextFileReader(_manifestFileL)
-        WriteLog("Reading remote manifest file: " & manifestFile, logFiles.Launcher, logLevel.Warning)
+        WriteLog("Reading remote manifest file: " & manifestFile, logFiles.SystemLog, logLevel.Warning)
 
         'read database version
         _remoteDBVersion = CInt(remoteManifestReader.ReadLine)
@@ -265,7 +265,7 @@ Public Class aiLauncherBrowser
             End If
         Else
             'remote and local versions are the same.
-            WriteLog("Remote and local versions are the same.", logFiles.Launcher, logLevel.Warning)
+            WriteLog("Remote and local versions are the same.", logFiles.SystemLog, logLevel.Warning)
             txtUpdate.AppendText("Versions are the same. Not update necessary.")
 
         End If
@@ -284,9 +284,9 @@ Public Class aiLauncherBrowser
             Dim i As Integer = prgInfo.RowCount
             If i > 0 Then
                 sSchemaVersion = prgInfo.Version(0)
-                WriteLog("Schema Version:" & sSchemaVersion, logFiles.Launcher, logLevel.Warning)
+                WriteLog("Schema Version:" & sSchemaVersion, logFiles.SystemLog, logLevel.Warning)
             Else
-                WriteLog("Error reading database schema version.", logFiles.Debug, logLevel.Err)
+                WriteLog("Error reading database schema version.", logFiles.DebugLog, logLevel.Error)
             End If
 
             If CDbl(sSchemaVersion) = _remoteDBVersion Then

@@ -546,16 +546,16 @@ Partial Public Class frmRace
         ' stored.
         Select Case iDice
             Case 1
-                uRace.govtMod = govtModifer.Controlled
+                uRace.govtMod = govtModifier.Controlled
                 rdoCon.Checked = True
             Case 2
-                uRace.govtMod = govtModifer.Personalist
+                uRace.govtMod = govtModifier.Personalist
                 rdoPers.Checked = True
             Case 3
-                uRace.govtMod = govtModifer.Representative
+                uRace.govtMod = govtModifier.Representative
                 rdoRep.Checked = True
             Case 4
-                uRace.govtMod = govtModifer.Theocratic
+                uRace.govtMod = govtModifier.Theocratic
                 rdoTheo.Checked = True
         End Select
 
@@ -620,19 +620,19 @@ Partial Public Class frmRace
 
 #Region "Government Radio Button Change Events"
     Private Sub rdoRep_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoRep.CheckedChanged
-        If rdoRep.Checked = True Then uRace.govtMod = govtModifer.Representative
+        If rdoRep.Checked = True Then uRace.govtMod = govtModifier.Representative
     End Sub
 
     Private Sub rdoTheo_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoTheo.CheckedChanged
-        If rdoTheo.Checked = True Then uRace.govtMod = govtModifer.Theocratic
+        If rdoTheo.Checked = True Then uRace.govtMod = govtModifier.Theocratic
     End Sub
 
     Private Sub rdoPers_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoPers.CheckedChanged
-        If rdoPers.Checked = True Then uRace.govtMod = govtModifer.Personalist
+        If rdoPers.Checked = True Then uRace.govtMod = govtModifier.Personalist
     End Sub
 
     Private Sub rdoCon_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoCon.CheckedChanged
-        If rdoCon.Checked = True Then uRace.govtMod = govtModifer.Controlled
+        If rdoCon.Checked = True Then uRace.govtMod = govtModifier.Controlled
     End Sub
 
     Private Sub rdoInd_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoInd.CheckedChanged

@@ -109,23 +109,23 @@ Partial Public Class frmRace
                     ' If no government radio is checked, govtMod keeps whatever value uRace
                     ' already held. The same holds for govtScope below.
                     If rdoRep.Checked = True Then
-                        .govtMod = (aiGlobals.govtModifer.gvRepublic)
+                        .govtMod = aiGlobals.govtModifier.Representative
                     ElseIf rdoTheo.Checked = True Then
-                        .govtMod = (aiGlobals.govtModifer.gvTheocracy)
+                        .govtMod = aiGlobals.govtModifier.Theocratic
                     ElseIf rdoPers.Checked = True Then
-                        .govtMod = (aiGlobals.govtModifer.gvPersonality)
+                        .govtMod = aiGlobals.govtModifier.Personalist
                     ElseIf rdoCon.Checked = True Then
-                        .govtMod = (aiGlobals.govtModifer.gvConstitution)
+                        .govtMod = aiGlobals.govtModifier.Controlled
                     End If
 
                     If rdoInd.Checked = True Then
-                        .govtScope = (aiGlobals.govtScope.gvIndividual)
+                        .govtScope = aiGlobals.govtScope.Individual
                     ElseIf rdoTribe.Checked = True Then
-                        .govtScope = (aiGlobals.govtScope.gvTribe)
+                        .govtScope = aiGlobals.govtScope.Tribe
                     ElseIf rdoClan.Checked = True Then
-                        .govtScope = aiGlobals.govtScope.gvClan
+                        .govtScope = aiGlobals.govtScope.Clan
                     ElseIf rdoNation.Checked = True Then
-                        .govtScope = (aiGlobals.govtScope.gvNation)
+                        .govtScope = aiGlobals.govtScope.Nation
                     End If
 
                     .raceName = txtRacialName.Text
@@ -200,7 +200,7 @@ Partial Public Class frmRace
             Catch ex As Exception
                 WriteLog("Module: AICore_Race, " _
                          & "Function: cmdCreate_Click" & vbNewLine _
-                         & ex.Message, aiUtilities.logFiles.lfError, aiUtilities.logLevel.llError)
+                         & ex.Message, aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error)
                 ' A failed save is told to the user, and the form stays open with the race.
                 bContinue = False
                 MsgBox(ex.Message, MsgBoxStyle.OkOnly, _msgBoxTitle)

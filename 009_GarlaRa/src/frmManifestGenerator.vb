@@ -87,7 +87,7 @@ Public Class frmManifestGenerator
                 myMessage = filePath & ": " & "File Skipped"
             End If
 
-            WriteLog(myMessage, aiUtilities.logFiles.LogFile, aiUtilities.logLevel.Minimal)
+            WriteLog(myMessage, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Normal)
         Next
 
         ' Set file count label
@@ -145,7 +145,7 @@ Public Class frmManifestGenerator
 
         ' Create the file.
         Dim writer As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, True)
-        WriteLog("Generating manifest file: " & fileName, aiUtilities.logFiles.LogFile, aiUtilities.logLevel.Minimal)
+        WriteLog("Generating manifest file: " & fileName, aiUtilities.logFiles.SystemLog, aiUtilities.logLevel.Normal)
         ' Manifest layout is the schema version line, then five lines per file: name, path,
         ' version, hash, action. One update plus one delete gives 11 lines.
         writer.WriteLine(dbVersion)

@@ -112,7 +112,7 @@ Public Class CampaignTests
         Assert.Equal("Zorak", uRace.raceName)
         Assert.Equal("Tainted - Carbon Dioxide", uRace.atmosphere)
         Assert.Equal(govtScope.Nation, uRace.govtScope)
-        Assert.Equal(govtModifer.Theocratic, uRace.govtMod)
+        Assert.Equal(govtModifier.Theocratic, uRace.govtMod)
         Assert.Equal(New Date(2300, 1, 31), dtGameTime)
         Assert.Equal("pw", sSMPwd)
         Assert.Equal(gameState.GamePaused, eGameState)

@@ -47,7 +47,7 @@ Public Class RaceTests
         Assert.Equal("Velan", races.RaceName(0))
         Assert.Equal(2, races.Atmosphere(0))
         Assert.Equal(govtScope.Nation, races.GovtScope(0))
-        Assert.Equal(govtModifer.Representative, races.GovtMod(0))
+        Assert.Equal(govtModifier.Representative, races.GovtMod(0))
         Assert.Equal(10, races.ResearchMod(0))
         Assert.Equal(5, races.GroundMod(0))
         Dim traits As New crudRacialTraits

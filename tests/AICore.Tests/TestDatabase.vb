@@ -43,7 +43,7 @@ Public Module TestRaces
             .RaceName.Add(0, name) : .RacePlural.Add(0, name & "s") : .RaceAdjective.Add(0, name & "an")
             .Willpower.Add(0, 50) : .Arrogance.Add(0, 40) : .Aggressiveness.Add(0, 30) : .Xenophobia.Add(0, 20)
             .Atmosphere.Add(0, 2) : .ImageName.Add(0, "") : .FlagName.Add(0, "")
-            .GovtScope.Add(0, govtScope.Nation) : .GovtMod.Add(0, govtModifer.Theocratic)
+            .GovtScope.Add(0, govtScope.Nation) : .GovtMod.Add(0, govtModifier.Theocratic)
             .IntelMod.Add(0, 5) : .GroundMod.Add(0, 0) : .SpaceMod.Add(0, 0) : .ResearchMod.Add(0, 10)
             .TaxRate.Add(0, 0.15) : .IsPlayer.Add(0, 1) : .RaceColor.Add(0, "Red") : .NamePattern.Add(0, "BVBLVA")
             .CreateRaces()

@@ -29,7 +29,7 @@ namespace AICoreGeneral.Tests
 			aiGlobals.sLogPath = Path.Combine(Path.GetTempPath(), "ailog" + Guid.NewGuid().ToString("N"));
 			try
 			{
-				aiUtilities.WriteLog("first", aiUtilities.logFiles.lfError, aiUtilities.logLevel.llError, "test");
+				aiUtilities.WriteLog("first", aiUtilities.logFiles.ErrorsLog, aiUtilities.logLevel.Error, "test");
 				aiUtilities.WriteLog("second", aiUtilities.logFiles.ErrorsLog);
 				aiUtilities.WriteLog("third");
 				string[] errors = File.ReadAllLines(Path.Combine(aiGlobals.sLogPath, "Errors.log"));
