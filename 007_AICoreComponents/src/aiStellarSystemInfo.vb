@@ -147,27 +147,27 @@ Public Class aiStellarSystemInfo
 
     Private Function GetSize(ByVal modifier As Integer) As Object
 
-        Dim dZ As New aiDice(100, 1, modifier)
-        Dim z As Integer
-        Dim planet As String = ""
-        z = dZ.Roll
+        Dim sizeDice As New aiDice(100, 1, modifier)
+        Dim roll As Integer
+        Dim sizeName As String = ""
+        roll = sizeDice.Roll
         ' A roll below 1 matches no band and returns an empty string; 96 and above is always
         ' Giant.
-        If z >= 1 And z <= 20 Then
-            planet = "Very Small"
-        ElseIf z >= 21 And z <= 45 Then
-            planet = "Small"
-        ElseIf z >= 46 And z <= 70 Then
-            planet = "Medium"
-        ElseIf z >= 71 And z <= 85 Then
-            planet = "Large"
-        ElseIf z >= 86 And z <= 95 Then
-            planet = "Very Large"
-        ElseIf z >= 96 Then
-            planet = "Giant"
+        If roll >= 1 And roll <= 20 Then
+            sizeName = "Very Small"
+        ElseIf roll >= 21 And roll <= 45 Then
+            sizeName = "Small"
+        ElseIf roll >= 46 And roll <= 70 Then
+            sizeName = "Medium"
+        ElseIf roll >= 71 And roll <= 85 Then
+            sizeName = "Large"
+        ElseIf roll >= 86 And roll <= 95 Then
+            sizeName = "Very Large"
+        ElseIf roll >= 96 Then
+            sizeName = "Giant"
         End If
 
-        Return planet
+        Return sizeName
 
     End Function
 
