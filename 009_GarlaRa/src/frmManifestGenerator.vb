@@ -99,9 +99,7 @@ Public Class frmManifestGenerator
     ''' </summary>
     Private Function GetFileVersionInfo(fileName As String) As Version
         If fileName.ToLower.EndsWith(".sql") Or fileName.ToLower.EndsWith(".bmp") Then
-
-            Dim returnV As New Version("0.0.0.0")
-            Return returnV
+            Return New Version("0.0.0.0")
         Else
             ' A file without a version resource, or whose FileVersion text is not plain dotted
             ' numbers, gets 0.0.0.0 as well.
