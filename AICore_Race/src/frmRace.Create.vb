@@ -334,15 +334,15 @@ Partial Public Class frmRace
         lstTraits.Items.Clear()
 
         Dim oCBControl As Control
-        Dim oCbTratis As CheckBox
+        Dim oCbTrait As CheckBox
 
         ' Controls lists only direct children, so a checkbox placed inside a nested container on
         ' the tab is never counted as a trait.
         For Each oCBControl In tabTraitsAdvantage.Controls
             If TypeName(oCBControl) = "CheckBox" Then
-                oCbTratis = CType(oCBControl, CheckBox)
-                If oCbTratis.Checked = True Then
-                    lstTraits.Items.Add(oCbTratis.Text)
+                oCbTrait = CType(oCBControl, CheckBox)
+                If oCbTrait.Checked = True Then
+                    lstTraits.Items.Add(oCbTrait.Text)
                 End If
             End If
         Next oCBControl
