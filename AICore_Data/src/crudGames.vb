@@ -278,8 +278,7 @@ Public Class crudGames
         Dim sb As New StringBuilder
 
         sb.Append("DELETE FROM Games ")
-        ' SQLite matches column names without regard to case, so Gameid refers to GameID.
-        sb.AppendFormat("WHERE Gameid = {0}", GameID(0))
+        sb.AppendFormat("WHERE GameID = {0}", GameID(0))
 
         Try
             db.ExecSQL(sb.ToString, sqlType.NonQuery)
