@@ -83,23 +83,18 @@ Public Class aiStellarSystemInfo
     ''' </summary>
     Private Sub FillPresets()
         Dim i As Integer
-        Dim n As Integer
 
         For i = 0 To dgvOrbits.RowCount - 1
             'Orbit
-            n = gridColumns.Orbit
-            dgvOrbits.Item(n, i).Value = i + 1
+            dgvOrbits.Item(gridColumns.Orbit, i).Value = i + 1
             'Planet Type
-            n = gridColumns.PlanetType
             ' Combo cell values must match their column's item strings exactly, or the grid raises
             ' a DataError.
-            dgvOrbits.Item(n, i).Value = "Empty"
+            dgvOrbits.Item(gridColumns.PlanetType, i).Value = "Empty"
             'Gravity
-            n = gridColumns.Gravity
-            dgvOrbits.Item(n, i).Value = "Microgravity (< 0.1g)"
+            dgvOrbits.Item(gridColumns.Gravity, i).Value = "Microgravity (< 0.1g)"
             'Atmo Comp
-            n = gridColumns.AtmoComp
-            dgvOrbits.Item(n, i).Value = "Vacuum"
+            dgvOrbits.Item(gridColumns.AtmoComp, i).Value = "Vacuum"
         Next
 
     End Sub
@@ -109,8 +104,8 @@ Public Class aiStellarSystemInfo
 
         'Reorder list
         For i = 0 To dgvOrbits.RowCount - 1
-            'Orbit - Column 0
-            dgvOrbits.Item(0, i).Value = i + 1
+            'Orbit
+            dgvOrbits.Item(gridColumns.Orbit, i).Value = i + 1
         Next
 
     End Sub
