@@ -2,11 +2,6 @@ Public Enum queryType
 
     AllRecords
     WhereClause
-    All = AllRecords
-    ID = WhereClause
-    SystemConfig = AllRecords
-    Filtered = WhereClause
-    qRecordCriteria = WhereClause
 
 End Enum
 
@@ -14,7 +9,5 @@ Public Enum sqlType
 
     NonQuery
     ExecuteReader
-    DataSet = ExecuteReader
-    Query = ExecuteReader
 
 End Enum

@@ -139,7 +139,7 @@ Partial Public Class frmRace
                 End With
 
                 Dim oAtmosphere As AICore_Data.crudAtmosphere = New AICore_Data.crudAtmosphere()
-                oAtmosphere.ReadAtmosphere(AICore_Data.queryType.qRecordCriteria,
+                oAtmosphere.ReadAtmosphere(AICore_Data.queryType.WhereClause,
                                            "AtmoName = '" & Replace(uRace.atmosphere, "'", "''") & "'")
 
                 Dim iCount As Integer = oAtmosphere.RowCount

@@ -70,7 +70,7 @@ Public Class frmResearch
         trvTechTree.Nodes.Add(topTheoNode)
         trvTechTree.Nodes.Add(topAppNode)
         ' Populate default tech from database
-        crudResearch.ReadResearchMaster(queryType.SystemConfig, "")
+        crudResearch.ReadResearchMaster(queryType.AllRecords, "")
 
         ' Rows whose type is neither "Theoretical" nor "Applied Science" are skipped and appear
         ' nowhere.

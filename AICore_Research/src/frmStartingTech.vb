@@ -49,7 +49,7 @@ Public Class frmStartingTech
 
         ' Reads every row with no filter, so the tree shows the whole master list each time the
         ' form loads.
-        crudRes.ReadResearchMaster(queryType.All, "")
+        crudRes.ReadResearchMaster(queryType.AllRecords, "")
         For i = 0 To crudRes.RowCount - 1 Step 1
             Select Case crudRes.ProjectType(i)
                 Case "Theoretical"
@@ -268,7 +268,7 @@ Public Class frmStartingTech
                 ElseIf preReq2 = 0 And preReq1 <> 0 Then
                     ' The project is added only if a row for preReq1 in this game and race is
                     ' marked completed. With no matching row, nothing happens.
-                    preReqQuery.ReadResearchProject(queryType.Filtered,
+                    preReqQuery.ReadResearchProject(queryType.WhereClause,
                         "GameID = " & iGameID & " AND RaceID = " &
                             raceID & " AND ProjectID = " & preReq1)
                     For i As Integer = 0 To preReqQuery.RowCount - 1
@@ -294,7 +294,7 @@ Public Class frmStartingTech
                         End If
                     Next
                 ElseIf preReq2 <> 0 Then
-                    preReqQuery.ReadResearchProject(queryType.Filtered,
+                    preReqQuery.ReadResearchProject(queryType.WhereClause,
                         "GameID = " & iGameID & " AND RaceID = " &
                             raceID & " AND ProjectID = " & preReq1)
                     ' preReqComplete ends up holding the last row's value, and stays False when no
@@ -304,7 +304,7 @@ Public Class frmStartingTech
                     Next
                     ' preReq2 is checked only after preReq1 is confirmed as completed.
                     If preReqComplete = True Then
-                        preReqCheck.ReadResearchProject(queryType.Filtered,
+                        preReqCheck.ReadResearchProject(queryType.WhereClause,
                             "GameID = " & iGameID & " AND RaceID = " &
                                 raceID & " AND ProjectID = " & preReq2)
                         For i As Integer = 0 To preReqCheck.RowCount - 1
@@ -363,7 +363,7 @@ Public Class frmStartingTech
                         lvi.SubItems.Add(requiredRP)
                     End If
                 ElseIf preReq2 = 0 And preReq1 <> 0 Then
-                    preReqQuery.ReadResearchProject(queryType.Filtered,
+                    preReqQuery.ReadResearchProject(queryType.WhereClause,
                         "GameID = " & iGameID & " AND RaceID = " &
                             raceID & " AND ProjectID = " & preReq1)
                     For i As Integer = 0 To preReqQuery.RowCount - 1
@@ -389,14 +389,14 @@ Public Class frmStartingTech
                         End If
                     Next
                 ElseIf preReq2 <> 0 Then
-                    preReqQuery.ReadResearchProject(queryType.Filtered,
+                    preReqQuery.ReadResearchProject(queryType.WhereClause,
                         "GameID = " & iGameID & " AND RaceID = " &
                             raceID & " AND ProjectID = " & preReq1)
                     For i As Integer = 0 To preReqQuery.RowCount - 1
                         preReqComplete = preReqQuery.Completed(i)
                     Next
                     If preReqComplete = True Then
-                        preReqCheck.ReadResearchProject(queryType.Filtered,
+                        preReqCheck.ReadResearchProject(queryType.WhereClause,
                             "GameID = " & iGameID & " AND RaceID = " &
                                 raceID & " AND ProjectID = " & preReq2)
                         For i As Integer = 0 To preReqCheck.RowCount - 1

@@ -42,7 +42,7 @@ Public Class aiSystemGeneration
 
                 .Add(0, iGameID)
                 Dim filter As String = "GameID = " & iGameID
-                handleGames.ReadGames(queryType.ID, filter)
+                handleGames.ReadGames(queryType.WhereClause, filter)
 
             End With
 

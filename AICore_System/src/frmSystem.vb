@@ -8,7 +8,6 @@ Public Class frmSystem
     Public Enum mode
         DisplayMode
         GenerateMode
-        investigate = DisplayMode
     End Enum
 
     ''' <summary>

@@ -14,7 +14,7 @@ Module aiFunctions
                 vwSystem = New AICore_System.frmSystem
 
                 'open system view
-                AICore_System.frmSystem.FormMode = AICore_System.frmSystem.mode.investigate
+                AICore_System.frmSystem.FormMode = AICore_System.frmSystem.mode.DisplayMode
                 vwSystem.Show()
                 ' Switching state here makes later calls land in the empty systemView case.
                 eGameState = gameState.systemView

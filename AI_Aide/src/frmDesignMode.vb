@@ -112,7 +112,7 @@ Public Class frmDesignMode
                 ds = _oAIData.ExecSQL(txtSQL.Text, sqlType.NonQuery)
             ElseIf Not rdoNonQuery.Checked And rdoDataset.Checked Then
                 Try
-                    ds = _oAIData.ExecSQL(txtSQL.Text, sqlType.DataSet)
+                    ds = _oAIData.ExecSQL(txtSQL.Text, sqlType.ExecuteReader)
                     ' Only the first result table is shown.
                     dgvTable.DataSource = ds.Tables(0)
                     bDS = True

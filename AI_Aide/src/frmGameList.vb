@@ -35,7 +35,7 @@ Public Class frmGameList
         _gameId = 0
 
         sSQL = "Select * from Games"
-        ds = mdbConn.ExecSQL(sSQL, sqlType.Query)
+        ds = mdbConn.ExecSQL(sSQL, sqlType.ExecuteReader)
         ' With no result table the list stays empty and nothing can be selected.
         If ds.Tables.Count >= 1 Then
             For i = 0 To ds.Tables(0).Rows.Count - 1
@@ -73,7 +73,7 @@ Public Class frmGameList
         'Load our game (start with game info
 
         sSQL = "Select * from Games where GameID = " & _gameId
-        ds = mdbConn.ExecSQL(sSQL, sqlType.Query)
+        ds = mdbConn.ExecSQL(sSQL, sqlType.ExecuteReader)
 
         'Get our race id from the Games table
         raceId = ds.Tables(0).Rows(0).Item("RaceID")
@@ -88,7 +88,7 @@ Public Class frmGameList
 
         'Now load the race information for this game
         sSQL = "Select * from Races where RaceID = " & raceId
-        ds = mdbConn.ExecSQL(sSQL, sqlType.Query)
+        ds = mdbConn.ExecSQL(sSQL, sqlType.ExecuteReader)
         ' Rows(0) throws if no race row comes back; dtGameTime and uRace.raceEmpire have already
         ' been set from the Games row by then.
         With ds.Tables(0).Rows(0)
@@ -115,7 +115,7 @@ Public Class frmGameList
         End With
         ' Cant forget our atmoshere  
         sSQL = "Select AtmoName from Atmosphere where AtmosphereID = " & iAtmos
-        ds2 = mdbConn.ExecSQL(sSQL, sqlType.Query)
+        ds2 = mdbConn.ExecSQL(sSQL, sqlType.ExecuteReader)
         uRace.atmosphere = ds2.Tables(0).Rows(0).Item("AtmoName")
 
         ' The shared game id is set only after all three lookups have succeeded.

@@ -727,7 +727,7 @@ GetType(frmMain).Assembly)
                     strOut.AppendFormat("{0}>> {1}", strBuffer, _noGame)
                 Else
                     Dim ofrmNewSystem As New frmSystem
-                    frmSystem.FormMode = 1
+                    frmSystem.FormMode = frmSystem.mode.GenerateMode
                     ofrmNewSystem.Show()
 
                 End If

@@ -40,10 +40,10 @@ Public Class DataTests
         games.CreateGames()
 
         Dim back As New crudGames
-        back.ReadGames(queryType.ID, "GameID = 1")
+        back.ReadGames(queryType.WhereClause, "GameID = 1")
         Assert.Equal("O'Brien's War", back.GameName(0))
         Assert.Equal(100, back.CoordMax(0))
-        back.ReadGames(queryType.ID, "GameID = 2")
+        back.ReadGames(queryType.WhereClause, "GameID = 2")
         Assert.Equal(0, back.GameName.Count)
     End Sub
 End Class

@@ -13,7 +13,7 @@ Public Class SystemTests
         TestDatabase.Fresh()
         AddGame("Stars", 500, 40)
         For round = 1 To 3
-            frmSystem.FormMode = 1
+            frmSystem.FormMode = frmSystem.mode.GenerateMode
             Dim form As New frmSystem
             form.Show()
             Dim shown = aiSystemGeneration.genSystem
